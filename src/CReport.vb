@@ -1,0 +1,2266 @@
+Imports System.IO
+Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
+
+''' <summary>
+''' Holds the inputs for one insulation study, runs the analysis and writes the report. Surfaces are
+''' numbered 1 to 29: 1 to 26 are pipes, 27 a vertical flat surface, 28 and 29 the top and bottom of
+''' a tank or duct. For each surface, option row 0 is uninsulated and rows 1 to 18 are the
+''' thicknesses in CostData. Rows 7 and 13 start the double and triple layer groups.
+''' </summary>
+Friend Class CReport
+    Public msUserName As String
+    Public msCompanyName As String
+    Public msAddress As String
+    Public msCityStateZip As String
+    Public msPhoneNumber As String
+    Public mbIsEnvironmentalReport As Boolean
+    Public msItemID As String
+    Public msItemDescription As String
+    Public msJobName As String
+    Public mbSaveReport As Boolean
+    Public msPath As String
+    Public mReportingUnit As Ralmetor.CReportingUnit
+    Public msProjectName As String
+    Public msProjectNumber As String
+    Public msSystem As String
+    Public msDate As String
+    Public msLocation As String
+    Public msEngineer As String
+    Public msContact As String
+    Public msPhone As String
+    Public mbIsHotSurface As Boolean
+    Public mbIsNew As Boolean
+    Public mFuel As Ralmetor.CFuel
+    Public msngFuelPrice As Single
+    Public msngFuelHeatingValue As Single
+    Public msngFuelEfficiency As Single
+    Public msngChillerCondensorFactor As Single
+    Public msngChillerCoefficientOfPerformance As Single
+    Public msngChillerWetBulbTemperature As Single
+    Public msngChillerRelativeHumidity As Single
+    Public msngChillerMakeUpWaterCost As Single
+    Public msngChillerMakeUpWaterInflationRate As Single
+    Public msngAnnualInflation As Single
+    Public msngInterestRate As Single
+    Public msngTaxRate As Single
+    Public msngPlantDepreciationPeriod As Single
+    Public msngInsulationDepreciationPeriod As Single
+    Public msngInvestmentRate As Single
+    Public msngInsulationMaintenancePercent As Single
+    Public msngFuelMaintenancePercent As Single
+    Public msngOperatingHours As Single
+    Public msngAverageTemp As Single
+    Public msngAverageWindSpeed As Single
+    Public msngReferenceThickness As Single
+    Public mbReportAllSurfaces As Boolean
+    Public mbIsEngineeringReport As Boolean
+    Public mbFEAMethod As Boolean
+    Public msngStartingTemp As Single
+    Public msngTempIncrement As Single
+    Public msngProcessTemperature As Single
+    Public mInsulationMaterial As Ralmetor.CInsulation
+    Public mExistingInsulationMaterial As Ralmetor.CInsulation
+    Public msngExistingInsulationThickness As Single
+    Public mlInstallationComplexity As Integer
+    Public mRegionalProductivityFactor As Ralmetor.CProductivityFactor
+    Public mPreviousInsulationMaterial As Ralmetor.CInsulation
+    Public msInstallationComplexity As String
+    Public mJacketMaterial As Ralmetor.CJacketMaterial
+    Public mBaseMetal As Ralmetor.CBaseMetal
+    Public msngPipeInsulationCost As Single
+    Public msngBoardInsulationCost As Single
+    Public msngLaborRate As Single
+    Public msngRegionalProductivityFactor As Single
+    Public mlCurrectCostDataSurface As Integer
+    Public CostData As New Ralmetor.CCostData
+    ''' <summary>
+    ''' Indexed by surface number 1 to 26.
+    ''' </summary>
+    Public mcolPipes As Collection
+    ''' <summary>
+    ''' Searched by ID in Analyze, which needs IDs 1, 5, 6 and 7.
+    ''' </summary>
+    Public mcolSurfaceGeometries As New Collection
+    Public mbIsSI As Boolean
+    Public mParent As Ralmetor.CApplication
+
+    ''' <summary>
+    ''' Index is the surface number minus one, 0 to 28.
+    ''' </summary>
+    Private mSelectedSurfaces(28) As Boolean
+    ''' <summary>
+    ''' Indexed by surface number; always holds inches.
+    ''' </summary>
+    Private msngPipeSize(40) As Single
+    ''' <summary>
+    ''' Indexed by surface number; set by Complex.
+    ''' </summary>
+    Public msngComplexityCoefficient(40) As Single
+    Private mlGeometry(30) As Integer
+    Private msngFEABoardCostFactor As Single
+    Private msngFEAPipeCostFactor As Single
+    Private mHeatLossCalculator As New Ralmetor.CHeatLossCalculator
+    Private Irf As Single
+    Private Ppdp As Single
+    Private Nidp As Single
+    Private Afir As Single
+    Private Afirf As Single
+    Private Ufc As Single
+    Private Ppmf As Single
+    Private Eitrf As Single
+    Private Aimf As Single
+    Private Awirf As Single
+    Private Cop As Single
+    Private Cwo As Single
+    Private Wocf As Single
+
+    ''' <summary>
+    ''' First index is the surface number, second the option row 0 to 18. Q is the heat flow per
+    ''' unit length or area from the solver and TS the outer surface temperature.
+    ''' </summary>
+    Private Q(30, 18) As Single
+    Private TS(30, 30) As Single
+    Private Acst(30, 18) As Single
+    Private Pbpa(30, 18) As Single
+    Private Pvhs(30, 18) As Single
+    ''' <summary>
+    ''' EtiValue(surface, field, pass), all for the lowest-cost row. Fields 1 to 8 are thickness,
+    ''' heat flow, surface temperature, payback, annualized cost, Pvhs, savings against row 0 and
+    ''' heat flow reduction. Pass runs 1 to 6 for non-engineering reports and is 1 otherwise.
+    ''' </summary>
+    Private EtiValue(30, 10, 7) As Single
+    Private TempReport As String
+    Private FinalReport As String
+    Private mMainForm As Ralmetor.frmMain
+    Private mlTotalSurfaceCount As Integer
+
+    ''' <summary>
+    ''' Surface is 0 to 28, one less than the surface number; other values raise an index error.
+    ''' </summary>
+    Public Function GetSelectedSurfaces(ByRef Surface As Integer) As Boolean
+        GetSelectedSurfaces = mSelectedSurfaces(Surface)
+    End Function
+
+    Public Sub SetSelectedSurfaces(ByRef Surface As Integer, ByRef Value As Boolean)
+        mSelectedSurfaces(Surface) = Value
+    End Sub
+
+
+    ''' <summary>
+    ''' Builds the whole report: analysis, cover, general economics page, per-surface pages or the
+    ''' results grid, and the disclaimer. The HTML is then written to msPath. MainForm must be
+    ''' supplied, since its properties are read before any check.
+    ''' </summary>
+    Public Sub CreateReport(Optional ByRef MainForm As Ralmetor.frmMain = Nothing)
+        On Error GoTo ErrorHandler
+
+        mMainForm = MainForm
+
+        If mbIsSI Then
+            ConvertUnits()
+        End If
+
+        ' The form's category times ten plus its menu item forms a two-digit code; e.g. category 2
+        ' and item 2 give 22. Code 22 with the all-surfaces option uses all 29 surfaces, and code
+        ' 21 uses one.
+        If MainForm.optReportAllSurfaces.Checked And (MainForm.mlCurrentCategory * 10) + MainForm.mlCurrentMenuItem = 22 Then
+            mlTotalSurfaceCount = 29
+        ElseIf (MainForm.mlCurrentCategory * 10) + MainForm.mlCurrentMenuItem = 21 Then
+            mlTotalSurfaceCount = 1
+        Else
+            mlTotalSurfaceCount = 0
+            For Counter = 0 To 28
+                If mSelectedSurfaces(Counter) = True Then
+                    mlTotalSurfaceCount = mlTotalSurfaceCount + 1
+                End If
+            Next
+
+            ' With nothing selected, surface 1 (index 0) is selected so the analysis always has at
+            ' least one surface.
+            If mlTotalSurfaceCount = 0 Then
+                mlTotalSurfaceCount = 1
+                mSelectedSurfaces(0) = True
+            End If
+        End If
+
+        If mlTotalSurfaceCount = 0 Then
+            MsgBox("Since no surfaces were selected, all will be used in the calculation.")
+            mlTotalSurfaceCount = 29
+            MainForm.optReportAllSurfaces.Checked = True
+        End If
+
+        ' The bar counts one step per included surface. Analyze and each page writer add one step
+        ' per surface, so the bar is reset before the second pass.
+        frmProgress.ProgressBar1.Maximum = mlTotalSurfaceCount
+        frmProgress.ProgressBar1.Value = 0
+        frmProgress.Label1.Text = "Performing Analysis..."
+        frmProgress.Show()
+
+        Me.Analyze()
+
+        ' PrintCover starts FinalReport afresh and the other writers append to it. The cover must
+        ' therefore come first and the disclaimer last, and Analyze must run before any writer.
+        Me.PrintCover()
+        Me.PrintGeneralEconomics()
+
+        frmProgress.ProgressBar1.Maximum = mlTotalSurfaceCount
+        frmProgress.ProgressBar1.Value = 0
+        frmProgress.Label1.Text = "Creating Report ..."
+
+        If mbIsEnvironmentalReport Then
+        ElseIf mbIsEngineeringReport Then
+            If (frmMain.mlCurrentCategory * 10) + frmMain.mlCurrentMenuItem = 22 Then
+                Me.PrintEngineeringEconomic()
+            Else
+                ' The grid is filled instead of per-surface pages, but the cover, general page and
+                ' disclaimer are still written to msPath.
+                Me.CreateOutputTable(MainForm)
+            End If
+        Else
+            Me.PrintEconomic()
+        End If
+
+        Me.PrintDisclaimer()
+        frmProgress.Close()
+
+        ' Degree signs become the HTML entity so the saved file shows them whatever encoding it is
+        ' read with.
+        FinalReport = Replace(FinalReport, "°", "&#176;")
+        ' StreamWriter replaces any existing file at msPath. Any error here or above goes to the
+        ' handler, which shows only the error number and text.
+        Dim w As New StreamWriter(msPath)
+        w.Write(FinalReport)
+
+        w.Close()
+        Exit Sub
+
+ErrorHandler:
+        MsgBox(Err.Number & ": " & Err.Description)
+
+    End Sub
+
+    ''' <summary>
+    ''' Fills flxResults with one row per solved option of each included surface. Columns hold
+    ''' thickness, installed cost, yearly fuel cost, yearly saving against row 0, payback, and
+    ''' yearly heat flow in thousands. Any error ends the method at the empty handler, leaving the
+    ''' rows already written.
+    ''' </summary>
+    Private Sub CreateOutputTable(ByRef MainForm As Ralmetor.frmMain)
+        Dim Counter As Integer
+        On Error GoTo ErrorHandler
+        Dim Thickness As Integer
+        Dim RowCount As Integer
+        Dim Count As Integer
+        Dim Temp As String
+
+        Dim ResultsForm As Ralmetor.frmMain = MainForm
+        ResultsForm.CreateOutputFrame(0)
+
+        With MainForm.flxResults
+            MainForm.SetResultsColumns(6)
+
+            RowCount = 0
+            .Width = MainForm.fraOutput.Width
+            MainForm.flxResults.Item(4, 0).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
+            MainForm.flxResults.Item(5, 0).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
+
+            If msngProcessTemperature > msngAverageTemp Then
+                Temp = "Heat Loss"
+            Else
+                Temp = "Heat Gain"
+            End If
+
+            If mbIsSI Then
+                MainForm.flxResults.Columns.Item(0).HeaderText = "Insulation Thickness (mm)"
+                ' Indexes 26 to 28 are flat surfaces 27 to 29. If any of them is selected, all
+                ' cost and heat headers use area units.
+                If mSelectedSurfaces(26) Or mSelectedSurfaces(27) Or mSelectedSurfaces(28) Then
+                    MainForm.flxResults.Columns.Item(1).HeaderText = "Insulation Cost ($/m^2)"
+                    MainForm.flxResults.Columns.Item(2).HeaderText = "Fuel Cost ($/m^2/yr)"
+                    MainForm.flxResults.Columns.Item(3).HeaderText = "Fuel Savings ($/m^2/yr)"
+                    MainForm.flxResults.Columns.Item(5).HeaderText = Temp & " (kWh/m^2/yr)"
+                Else
+                    MainForm.flxResults.Columns.Item(1).HeaderText = "Insulation Cost ($/m)"
+                    MainForm.flxResults.Columns.Item(2).HeaderText = "Fuel Cost ($/m/yr)"
+                    MainForm.flxResults.Columns.Item(3).HeaderText = "Fuel Savings ($/m/yr)"
+                    MainForm.flxResults.Columns.Item(5).HeaderText = Temp & " (kWh/m/yr)"
+                End If
+                MainForm.flxResults.Columns.Item(4).HeaderText = "Payback Period (yrs)"
+            Else
+                MainForm.flxResults.Columns.Item(0).HeaderText = "Insulation Thickness (in)"
+                If mSelectedSurfaces(26) Or mSelectedSurfaces(27) Or mSelectedSurfaces(28) Then
+                    MainForm.flxResults.Columns.Item(1).HeaderText = "Insulation Cost ($/ft^2)"
+                    MainForm.flxResults.Columns.Item(2).HeaderText = "Fuel Cost ($/ft^2/yr)"
+                    MainForm.flxResults.Columns.Item(3).HeaderText = "Fuel Savings ($/ft^2/yr)"
+                    MainForm.flxResults.Columns.Item(5).HeaderText = Temp & " (kBTU/ft^2/yr)"
+                Else
+                    MainForm.flxResults.Columns.Item(1).HeaderText = "Insulation Cost ($/ft)"
+                    MainForm.flxResults.Columns.Item(2).HeaderText = "Fuel Cost ($/ft/yr)"
+                    MainForm.flxResults.Columns.Item(3).HeaderText = "Fuel Savings ($/ft/yr)"
+                    MainForm.flxResults.Columns.Item(5).HeaderText = Temp & " (kBTU/ft/yr)"
+                End If
+                MainForm.flxResults.Columns.Item(4).HeaderText = "Payback Period (yrs)"
+            End If
+
+            MainForm.SetResultsRows(RowCount + 1)
+
+            ' Counter starts at 0 and is raised before the selection test, so it always equals
+            ' Thickness, the surface number used to index Q.
+            For Thickness = 1 To 29
+                Counter += 1
+                If mSelectedSurfaces(Thickness - 1) Or frmMain.optReportAllSurfaces.Checked Then
+                    For Count = 0 To 18
+                        ' Same row filter as Analyze, so only solved rows are shown; row 0 always
+                        ' appears.
+                        If Count = 0 Or ((CostData.data(Thickness, Count).Thickness > 0) And ((CostData.data(Thickness, Count).Cost > 0) Or _
+                           (CostData.data(Thickness, Count).UserCost > 0))) Then
+                            .Rows.Add()
+
+                            If Count = 0 Then
+                                If Me.mbIsNew Then
+                                    .Item(0, RowCount).Value = "Bare"
+                                Else
+                                    .Item(0, RowCount).Value = "Do Nothing"
+                                End If
+
+                                .Item(1, RowCount).Value = ""
+                            Else
+                                ' Rows 7 and 13 start the double and triple layer groups. The row
+                                ' just added receives the label, and a further row is added for
+                                ' the data.
+                                If Count = 7 Then
+                                    .Item(0, RowCount).Value = "Double Layer"
+                                    RowCount = RowCount + 1
+                                    .Rows.Add()
+                                End If
+
+                                If Count = 13 Then
+                                    .Item(0, RowCount).Value = "Triple Layer"
+                                    RowCount = RowCount + 1
+                                    .Rows.Add()
+                                End If
+
+                                If mbIsSI Then
+                                    .Item(0, RowCount).Value = VB6.Format(InchesToMM(CostData.data(Thickness, Count).Thickness), "0")
+                                    If Not CostData.data(Thickness, Count).UserData Then
+                                        If mSelectedSurfaces(26) Or mSelectedSurfaces(27) Or mSelectedSurfaces(28) Then
+                                            ' Catalog or user cost per foot or square foot times
+                                            ' the complexity coefficient, divided by one foot or
+                                            ' square foot in metres. Example: 10 $/ft with
+                                            ' coefficient 1.25 is 12.50 $/ft. If FootToMeter(1) is
+                                            ' 0.3048, that is about 41.01 $/m.
+                                            .Item(1, RowCount).Value = RoundDollars((CostData.data(Thickness, Count).Cost * Me.msngComplexityCoefficient(Thickness)) / SqftToSqm(1))
+                                        Else
+                                            .Item(1, RowCount).Value = RoundDollars((CostData.data(Thickness, Count).Cost * Me.msngComplexityCoefficient(Thickness)) / FootToMeter(1))
+                                        End If
+                                    Else
+                                        If mSelectedSurfaces(26) Or mSelectedSurfaces(27) Or mSelectedSurfaces(28) Then
+                                            .Item(1, RowCount).Value = RoundDollars((CostData.data(Thickness, Count).UserCost * Me.msngComplexityCoefficient(Thickness)) / SqftToSqm(1))
+                                        Else
+                                            .Item(1, RowCount).Value = RoundDollars((CostData.data(Thickness, Count).UserCost * Me.msngComplexityCoefficient(Thickness)) / FootToMeter(1))
+                                        End If
+                                    End If
+                                Else
+                                    .Item(0, RowCount).Value = VB6.Format(CostData.data(Thickness, Count).Thickness, "0.0")
+                                    If Not CostData.data(Thickness, Count).UserData Then
+                                        .Item(1, RowCount).Value = RoundDollars((CostData.data(Thickness, Count).Cost * Me.msngComplexityCoefficient(Thickness)))
+                                    Else
+                                        .Item(1, RowCount).Value = RoundDollars((CostData.data(Thickness, Count).UserCost * Me.msngComplexityCoefficient(Thickness)))
+                                    End If
+                                End If
+                            End If
+
+                            If mbIsSI Then
+                                If mSelectedSurfaces(26) Or mSelectedSurfaces(27) Or mSelectedSurfaces(28) Then
+                                    .Item(2, RowCount).Value = RoundDollars(Math.Abs((((Q(Counter, Count) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / SqftToSqm(1))))
+                                    If Count > 0 Then
+                                        .Item(3, RowCount).Value = RoundDollars(Math.Abs(((((Q(Counter, Count) - Q(Counter, 0)) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / SqftToSqm(1))))
+                                        .Item(4, RowCount).Value = Format((.Item(1, RowCount).Value / .Item(3, RowCount).Value), "0.0")
+                                    End If
+                                    .Item(5, RowCount).Value = Format(((HeatFlowToSI(Math.Abs(Q(Counter, Count))) * Me.msngOperatingHours) / 1000), "0")
+                                Else
+                                    .Item(2, RowCount).Value = RoundDollars(Math.Abs((((Q(Counter, Count) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / FootToMeter(1))))
+                                    If Count > 0 Then
+                                        .Item(3, RowCount).Value = RoundDollars(Math.Abs(((((Q(Counter, Count) - Q(Counter, 0)) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / FootToMeter(1))))
+                                        .Item(4, RowCount).Value = Format((.Item(1, RowCount).Value / .Item(3, RowCount).Value), "0.0")
+                                    End If
+                                    .Item(5, RowCount).Value = Format(((HeatFlowToSILinear(Math.Abs(Q(Counter, Count))) * Me.msngOperatingHours) / 1000), "0")
+                                End If
+                            Else
+                                ' Yearly fuel cost: |Q| × hours ÷ (heating value × efficiency
+                                ' fraction) × price × the fuel's UnitCostFactor. Example: 100
+                                ' Btu/hr/ft, 8760 h, heating value 1000, 80 % efficiency, price
+                                ' 0.01 and factor 1 give 10.95 $/ft/yr.
+                                .Item(2, RowCount).Value = RoundDollars(Math.Abs((Q(Counter, Count) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100) * msngFuelPrice * Me.mFuel.UnitCostFactor)))
+                                If Count > 0 Then
+                                    ' The saving uses the difference from row 0, so it is the
+                                    ' yearly fuel cost that row avoids.
+                                    .Item(3, RowCount).Value = RoundDollars(Math.Abs(((Q(Counter, Count) - Q(Counter, 0)) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100) * msngFuelPrice * Me.mFuel.UnitCostFactor)))
+                                    ' Payback in years is installed cost over yearly saving; e.g.
+                                    ' 12.50 over 2.50 gives 5.0.
+                                    .Item(4, RowCount).Value = Format((CSng(.Item(1, RowCount).Value) / CSng(.Item(3, RowCount).Value)), "0.0")
+                                End If
+                                ' Yearly heat flow in thousands; e.g. 100 Btu/hr/ft over 8760 h is
+                                ' 876 kBtu/ft/yr.
+                                .Item(5, RowCount).Value = Format(Math.Abs((Q(Counter, Count) * Me.msngOperatingHours) / 1000), "0")
+                            End If
+
+                            RowCount = RowCount + 1
+                        End If
+                    Next
+                End If
+            Next
+        End With
+
+        For intColumCounter = 0 To MainForm.flxResults.ColumnCount - 1
+            MainForm.flxResults.Columns.Item(intColumCounter).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            MainForm.flxResults.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Next
+
+        MainForm.UpdateSelection(500)
+
+        Exit Sub
+
+ErrorHandler:
+
+    End Sub
+
+    ''' <summary>
+    ''' Appends one economic page per included surface from EconomicTemplate.htm, replacing each
+    ''' &lt;Name/&gt; placeholder. Page numbers start at 3. A failure ends the loop at the handler,
+    ''' and pages already appended stay in FinalReport.
+    ''' </summary>
+    Private Sub PrintEconomic()
+        On Error GoTo ErrorHandler
+        Dim Count As Integer
+        Dim PageCount As Integer = 3
+        Dim Thickness As Integer
+        Dim Temp As String
+        Dim TempVal As String
+        Dim ReportText As System.IO.StreamReader
+        Dim tmpReportTemplate As String
+        Dim tmpSearchString As String
+        Dim tmpCompanyName As String
+
+        For Thickness = 1 To 29
+            If mSelectedSurfaces(Thickness - 1) Or Me.mMainForm.optReportAllSurfaces.Checked Then
+                Temp = ""
+                frmProgress.ProgressBar1.Value = frmProgress.ProgressBar1.Value + 1
+                System.Windows.Forms.Application.DoEvents()
+
+                ' The template is read again for each surface, so every page starts from an
+                ' unfilled copy.
+                ReportText = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\EconomicTemplate.htm")
+                Temp = Temp & ReportText.ReadToEnd()
+
+                tmpReportTemplate = Me.TempReport
+                tmpSearchString = "<CompanyName/>"
+                tmpCompanyName = Me.msCompanyName
+                Temp = Replace(Temp, tmpSearchString, tmpCompanyName)
+
+                tmpSearchString = "<Address/>"
+                tmpCompanyName = Me.msAddress
+                Temp = Replace(Temp, tmpSearchString, tmpCompanyName)
+
+                tmpSearchString = "<CityStateZip/>"
+                tmpCompanyName = Me.msCityStateZip
+                Temp = Replace(Temp, tmpSearchString, tmpCompanyName)
+
+                tmpSearchString = "<PhoneNumber/>"
+                tmpCompanyName = Me.msPhoneNumber
+                Temp = Replace(Temp, tmpSearchString, tmpCompanyName)
+
+                Temp = Replace(Temp, "<SurfaceNumber/>", Thickness)
+
+                ' Surface numbers map to geometry: 1 to 26 pipes, 27 vertical flat, 28 top and 29
+                ' bottom of a tank or duct.
+                Select Case Thickness
+                    Case Is < 27
+                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Horizontal Cylinder")
+                        If mbIsSI Then
+                            ' msngPipeSize always holds inches, so SI output converts it back to
+                            ' millimetres.
+                            Temp = Replace(Temp, "<PipeSize/>", "Pipe Size = " & VB6.Format(InchesToMM(Me.msngPipeSize(Thickness)), "0") & " mm")
+                        Else
+                            Temp = Replace(Temp, "<PipeSize/>", "Pipe Size = " & Me.msngPipeSize(Thickness) & " inches")
+                        End If
+                    Case 27
+                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Vertical Flat Surface")
+                        Temp = Replace(Temp, "<PipeSize/>", "")
+                    Case 28
+                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Top of Tank or Duct")
+                        Temp = Replace(Temp, "<PipeSize/>", "")
+                    Case 29
+                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Bottom of Tank or Duct")
+                        Temp = Replace(Temp, "<PipeSize/>", "")
+                End Select
+
+                Temp = Replace(Temp, "<BaseMetalEmittance/>", Me.mBaseMetal.Emittance)
+                Temp = Replace(Temp, "<BaseMetalName/>", Me.mBaseMetal.Name)
+
+                ' Codes outside 1 to 4 leave the placeholder in the page.
+                Select Case Me.mlInstallationComplexity
+                    Case 1
+                        Temp = Replace(Temp, "<InstallationComplexity/>", "Complex")
+                    Case 2
+                        Temp = Replace(Temp, "<InstallationComplexity/>", "Average")
+                    Case 3
+                        Temp = Replace(Temp, "<InstallationComplexity/>", "Simple")
+                    Case 4
+                        Temp = Replace(Temp, "<InstallationComplexity/>", "Very Simple")
+                End Select
+
+                Temp = Replace(Temp, "<ComplexityFactor/>", Me.msngComplexityCoefficient(Thickness))
+                Temp = Replace(Temp, "<LaborRate/>", Me.msngLaborRate)
+                Temp = Replace(Temp, "<ProductivityFactor/>", Me.msngRegionalProductivityFactor)
+
+                If mbIsSI Then
+                    Temp = Replace(Temp, "<PipeInstallationCost/>", Me.msngPipeInsulationCost & " $/m")
+                    Temp = Replace(Temp, "<BoardInstallationCost/>", Me.msngBoardInsulationCost & " $/sqm")
+                Else
+                    Temp = Replace(Temp, "<PipeInstallationCost/>", Me.msngPipeInsulationCost & " $/lnft")
+                    Temp = Replace(Temp, "<BoardInstallationCost/>", Me.msngBoardInsulationCost & " $/sqft")
+                End If
+
+                ' Six columns, one per EtiValue pass. The label temperature for column n is start
+                ' + (n − 1) × increment; e.g. start 200 and increment 50 give 200, 250, …, 450.
+                For Count = 1 To 6
+                    If mbIsSI Then
+                        ' Values are stored in imperial units, and SI output converts each one
+                        ' only for display.
+                        TempVal = VB6.Format(FToC(Me.msngStartingTemp + ((Count - 1) * Me.msngTempIncrement)), "0")
+                        Temp = Replace(Temp, "<Temperature" & Count & "/>", TempVal)
+
+                        TempVal = VB6.Format(InchesToMM(EtiValue(Thickness, 1, Count)), "#####0")
+                        Temp = Replace(Temp, "<Thickness" & Count & "/>", TempVal)
+
+                        ' Pipes use the per-length heat flow conversion and flat surfaces the
+                        ' per-area one.
+                        If Thickness < 27 Then
+                            TempVal = VB6.Format(HeatFlowToSILinear(EtiValue(Thickness, 2, Count)), "#######0")
+                        Else
+                            TempVal = VB6.Format(HeatFlowToSI(EtiValue(Thickness, 2, Count)), "#######0")
+                        End If
+                        Temp = Replace(Temp, "<HeatLoss" & Count & "/>", TempVal)
+
+                        TempVal = VB6.Format(FToC(EtiValue(Thickness, 3, Count)), "#######0")
+                        Temp = Replace(Temp, "<SurfaceTemp" & Count & "/>", TempVal)
+
+                        TempVal = VB6.Format(EtiValue(Thickness, 4, Count), "#####0.0")
+                        Temp = Replace(Temp, "<Payback" & Count & "/>", TempVal)
+
+                        TempVal = VB6.Format(EtiValue(Thickness, 5, Count), "####0.00")
+                        Temp = Replace(Temp, "<AnnualCost" & Count & "/>", TempVal)
+
+                        TempVal = VB6.Format(EtiValue(Thickness, 7, Count), "####0.00")
+                        Temp = Replace(Temp, "<TotalSavings" & Count & "/>", TempVal)
+                    Else
+                        TempVal = VB6.Format(Me.msngStartingTemp + ((Count - 1) * Me.msngTempIncrement), "0")
+                        Temp = Replace(Temp, "<Temperature" & Count & "/>", TempVal)
+
+                        TempVal = VB6.Format(EtiValue(Thickness, 1, Count), "#####0.0")
+                        Temp = Replace(Temp, "<Thickness" & Count & "/>", TempVal)
+
+                        TempVal = VB6.Format(EtiValue(Thickness, 2, Count), "#######0")
+                        Temp = Replace(Temp, "<HeatLoss" & Count & "/>", TempVal)
+
+                        TempVal = VB6.Format(EtiValue(Thickness, 3, Count), "#######0")
+                        Temp = Replace(Temp, "<SurfaceTemp" & Count & "/>", TempVal)
+
+                        TempVal = VB6.Format(EtiValue(Thickness, 4, Count), "#####0.0")
+                        Temp = Replace(Temp, "<Payback" & Count & "/>", TempVal)
+
+                        TempVal = VB6.Format(EtiValue(Thickness, 5, Count), "####0.00")
+                        Temp = Replace(Temp, "<AnnualCost" & Count & "/>", TempVal)
+
+                        TempVal = VB6.Format(EtiValue(Thickness, 7, Count), "####0.00")
+                        Temp = Replace(Temp, "<TotalSavings" & Count & "/>", TempVal)
+                    End If
+                Next
+
+                If mbIsSI Then
+                    Temp = Replace(Temp, "<TemperatureUnits/>", " °C")
+                    Temp = Replace(Temp, "<ThicknessUnits/>", " mm")
+
+                    If Thickness < 27 Then
+                        Temp = Replace(Temp, "<HeatLossUnits/>", " W/m")
+                    Else
+                        Temp = Replace(Temp, "<HeatLossUnits/>", " W/m^2")
+                    End If
+
+                    Temp = Replace(Temp, "<SurfaceTempUnits/>", " °C")
+                    Temp = Replace(Temp, "<PaybackUnits/>", " yr")
+
+                    If Thickness < 27 Then
+                        Temp = Replace(Temp, "<AnnualCostUnits/>", " $/m/yr")
+                    Else
+                        Temp = Replace(Temp, "<AnnualCostUnits/>", " $/m^2/yr")
+                    End If
+
+                    If Thickness < 27 Then
+                        Temp = Replace(Temp, "<TotalSavingsUnits/>", " $/m/yr")
+                    Else
+                        Temp = Replace(Temp, "<TotalSavingsUnits/>", " $/m^2/yr")
+                    End If
+                Else
+                    Temp = Replace(Temp, "<TemperatureUnits/>", " °F")
+                    Temp = Replace(Temp, "<ThicknessUnits/>", " in")
+
+                    If Thickness < 27 Then
+                        Temp = Replace(Temp, "<HeatLossUnits/>", " Btu/ft/hr")
+                    Else
+                        Temp = Replace(Temp, "<HeatLossUnits/>", " Btu/hr/ft^2")
+                    End If
+
+                    Temp = Replace(Temp, "<SurfaceTempUnits/>", " °F")
+                    Temp = Replace(Temp, "<PaybackUnits/>", " yr")
+
+                    If Thickness < 27 Then
+                        Temp = Replace(Temp, "<AnnualCostUnits/>", " $/ft/yr")
+                    Else
+                        Temp = Replace(Temp, "<AnnualCostUnits/>", " $/ft^2/yr")
+                    End If
+
+                    If Thickness < 27 Then
+                        Temp = Replace(Temp, "<TotalSavingsUnits/>", " $/ft/yr")
+                    Else
+                        Temp = Replace(Temp, "<TotalSavingsUnits/>", " $/ft^2/yr")
+                    End If
+                End If
+
+                Temp = Replace(Temp, "<PageNumber/>", PageCount)
+                tmpReportTemplate = Nothing
+                PageCount = PageCount + 1
+
+                FinalReport = FinalReport & Temp
+            End If
+        Next
+
+        Exit Sub
+
+ErrorHandler:
+        MsgBox("An error occured while creating economic page.  " & Err.Number & ": " & Err.Description)
+
+    End Sub
+
+    ''' <summary>
+    ''' Appends one engineering page per included surface from EconomicEngineerTemplate.htm, with an
+    ''' HTML table of the solved rows and the economic thickness. ActualSurfaceCount is raised
+    ''' before the selection test, so it equals Thickness.
+    ''' </summary>
+    Private Sub PrintEngineeringEconomic()
+        Dim Counter As Integer
+        On Error GoTo ErrorHandler
+        Dim PageCount As Integer = 3
+        Dim Thickness As Integer
+        Dim ActualSurfaceCount As Integer = 0
+
+        For Thickness = 1 To 29
+            ActualSurfaceCount = ActualSurfaceCount + 1
+            If mSelectedSurfaces(Thickness - 1) Or frmMain.optReportAllSurfaces.Checked Then
+                frmProgress.ProgressBar1.Value = frmProgress.ProgressBar1.Value + 1
+                System.Windows.Forms.Application.DoEvents()
+
+                Dim Temp As String
+                Dim ReportText As System.IO.StreamReader = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\EconomicEngineerTemplate.htm")
+                Temp = ReportText.ReadToEnd()
+
+                Dim SearchString As String
+                Dim HTML As String
+                Dim CompanyName As String
+
+                CompanyName = Me.msCompanyName
+                Temp = Replace(Temp, "<CompanyName/>", CompanyName)
+
+                CompanyName = Me.msAddress
+                Temp = Replace(Temp, "<Address/>", CompanyName)
+
+                CompanyName = Me.msCityStateZip
+                Temp = Replace(Temp, "<CityStateZip/>", CompanyName)
+
+                CompanyName = Me.msPhoneNumber
+                Temp = Replace(Temp, "<PhoneNumber/>", CompanyName)
+
+                Temp = Replace(Temp, "<SurfaceNumber/>", Thickness)
+
+                Select Case Thickness
+                    Case Is < 27
+                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Horizontal Cylinder")
+                        If mbIsSI Then
+                            Temp = Replace(Temp, "<PipeSize/>", VB6.Format(InchesToMM(Me.msngPipeSize(Thickness)), "0") & " mm")
+                        Else
+                            Temp = Replace(Temp, "<PipeSize/>", Me.msngPipeSize(Thickness) & " inches")
+                        End If
+                    Case 27
+                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Vertical Flat Surface")
+                        Temp = Replace(Temp, "<PipeSize/>", "")
+                    Case 28
+                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Top of Tank or Duct")
+                        Temp = Replace(Temp, "<PipeSize/>", "")
+                    Case 29
+                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Bottom of Tank or Duct")
+                        Temp = Replace(Temp, "<PipeSize/>", "")
+                End Select
+
+                Temp = Replace(Temp, "<BaseMetalEmittance/>", Me.mBaseMetal.Emittance)
+                Temp = Replace(Temp, "<BaseMetalName/>", Me.mBaseMetal.Name)
+
+                Temp = Replace(Temp, "<LaborRate/>", Me.msngLaborRate)
+                Temp = Replace(Temp, "<ProductivityFactor/>", Me.msngRegionalProductivityFactor)
+                Temp = Replace(Temp, "<ComplexityFactor/>", Me.msngComplexityCoefficient(Thickness))
+
+                Temp = Replace(Temp, "<InsulationName/>", Me.mInsulationMaterial.Name)
+
+                ' Ambient above process temperature means heat flows in.
+                If msngAverageTemp > msngProcessTemperature Then
+                    Temp = Replace(Temp, "<HeatGain/>", "Gain")
+                Else
+                    Temp = Replace(Temp, "<HeatGain/>", "Loss")
+                End If
+
+                If mbIsSI Then
+                    Temp = Replace(Temp, "<PipeInstallationCost/>", VB6.Format((Me.msngPipeInsulationCost / FootToMeter(1)), "0.00") & "$/m")
+                    Temp = Replace(Temp, "<BoardInstallationCost/>", VB6.Format(Me.msngBoardInsulationCost / SqftToSqm(1), "0.00") & "$/sqm")
+
+                    Temp = Replace(Temp, "<Temperature/>", (VB6.Format(FToC(Me.msngProcessTemperature), "0") & "°C"))
+
+                    ' Header rows of the six-column table; the units depend on whether the surface
+                    ' is a pipe or flat.
+                    HTML = "<table border><tr><td align=""center""><font size=2>Insulation Thickness</font></td><td align=""center""><font size=2>Insulation Cost</font></td><td align=""center""><font size=2>Annualized Cost</font></td><td align=""center""><font size=2>Payback Period</font></td><td align=""center""><font size=2>Heat Loss</font></td><td align=""center""><font size=2>Surface Temp</font></td></tr>"
+                    HTML = HTML & "<tr><td align=""center""><font size=2>mm</font></td>"
+
+                    If Thickness < 27 Then
+                        HTML = HTML & "<td align=""center""><font size=2>$/m</font></td>"
+                        HTML = HTML & "<td align=""center""><font size=2>$/m</font></td>"
+                        HTML = HTML & "<td align=""center""><font size=2>Years</font></td>"
+                        HTML = HTML & "<td align=""center""><font size=2>J/hr/m</font></td>"
+                    Else
+                        HTML = HTML & "<td align=""center""><font size=2>$/sqm</font></td>"
+                        HTML = HTML & "<td align=""center""><font size=2>$/sqm</font></td>"
+                        HTML = HTML & "<td align=""center""><font size=2>Years</font></td>"
+                        HTML = HTML & "<td align=""center""><font size=2>kJ/hr/sqm</font></td>"
+                    End If
+
+                    HTML = HTML & "<td align=""center""><font size=2>°C</font></td></tr>"
+                Else
+                    Temp = Replace(Temp, "<PipeInstallationCost/>", Me.msngPipeInsulationCost & "$/lnft")
+                    Temp = Replace(Temp, "<BoardInstallationCost/>", Me.msngBoardInsulationCost & "$/sqft")
+
+                    Temp = Replace(Temp, "<Temperature/>", Me.msngProcessTemperature & "°F")
+
+                    HTML = "<table border><tr><td align=""center""><font size=2>Insulation Thickness</font></td><td align=""center""><font size=2>Insulation Cost</font></td><td align=""center""><font size=2>Annualized Cost</font></td><td align=""center""><font size=2>Payback Period</font></td><td align=""center""><font size=2>Heat Loss</font></td><td align=""center""><font size=2>Surface Temp</font></td></tr>"
+                    HTML = HTML & "<tr><td align=""center""><font size=2>Inches</font></td>"
+
+                    If Thickness < 27 Then
+                        HTML = HTML & "<td align=""center""><font size=2>$/ft</font></td>"
+                        HTML = HTML & "<td align=""center""><font size=2>$/ft</font></td>"
+                        HTML = HTML & "<td align=""center""><font size=2>Years</font></td>"
+                        HTML = HTML & "<td align=""center""><font size=2>BTU/hr/ft</font></td>"
+                    Else
+                        HTML = HTML & "<td align=""center""><font size=2>$/sqft</font></td>"
+                        HTML = HTML & "<td align=""center""><font size=2>$/sqft</font></td>"
+                        HTML = HTML & "<td align=""center""><font size=2>Years</font></td>"
+                        HTML = HTML & "<td align=""center""><font size=2>BTU/hr/sqft</font></td>"
+                    End If
+
+                    HTML = HTML & "<td align=""center""><font size=2>°F</font></td></tr>"
+                End If
+
+                SearchString = HTML
+
+                For Count = 0 To 18
+                    If CostData.GetCostData(Thickness, Count).Thickness > 0 And CostData.GetCostData(Thickness, Count).Cost > 0 Then
+                        If Count = 0 Then
+                            If Me.mbIsNew Then
+                                HTML = "<tr><td align=""center""><font size=2>Bare</font></td>"
+                            Else
+                                HTML = "<tr><td align=""center""><font size=2>Do Nothing</font></td>"
+                            End If
+                            SearchString = SearchString & HTML
+                        Else
+                            ' Group labels span all six columns and sit before rows 7 and 13.
+                            If Count = 7 Then
+                                SearchString = SearchString & "<tr><td align=""center"" colspan=6><font size=2>Double Layer</font></td></tr>"
+                            End If
+
+                            If Count = 13 Then
+                                SearchString = SearchString & "<tr><td align=""center"" colspan=6><font size=2>Triple Layer</font></td></tr>"
+                            End If
+
+                            If mbIsSI Then
+                                HTML = VB6.Format(InchesToMM(CostData.data(Thickness, Count).Thickness), "0")
+                                SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                                If Thickness < 27 Then
+                                    If Not CostData.data(Thickness, Count).UserData Then
+                                        HTML = VB6.Format((CostData.GetCostData(Thickness, Count).Cost * Me.msngComplexityCoefficient(Thickness)) / FootToMeter(1), "0.00")
+                                    Else
+                                        HTML = VB6.Format((CostData.GetCostData(Thickness, Count).UserCost * Me.msngComplexityCoefficient(Thickness)) / FootToMeter(1), "0.00")
+                                    End If
+                                Else
+                                    If Not CostData.data(Thickness, Count).UserData Then
+                                        HTML = VB6.Format((CostData.GetCostData(Thickness, Count).Cost * Me.msngComplexityCoefficient(Thickness)) / SqftToSqm(1), "0.00")
+                                    Else
+                                        HTML = VB6.Format((CostData.GetCostData(Thickness, Count).UserCost * Me.msngComplexityCoefficient(Thickness)) / SqftToSqm(1), "0.00")
+                                    End If
+                                End If
+                                SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            Else
+                                HTML = VB6.Format(CostData.GetCostData(Thickness, Count).Thickness, "0.0")
+                                SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                                If Not CostData.data(Thickness, Count).UserData Then
+                                    HTML = VB6.Format(CostData.GetCostData(Thickness, Count).Cost * Me.msngComplexityCoefficient(Thickness), "0.00")
+                                Else
+                                    HTML = VB6.Format(CostData.GetCostData(Thickness, Count).UserCost * Me.msngComplexityCoefficient(Thickness), "0.00")
+                                End If
+                                SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            End If
+                        End If
+
+                        If mbIsSI Then
+                            HTML = VB6.Format(Me.Acst(ActualSurfaceCount, Count) / FootToMeter(1), "0.00")
+                            SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            HTML = VB6.Format(Me.Pbpa(ActualSurfaceCount, Count), "0.00")
+                            SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            HTML = VB6.Format(BTUtoJ(Math.Abs(Me.Q(ActualSurfaceCount, Count))) / FootToMeter(1), "0")
+                            SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            HTML = VB6.Format(FToC(Me.TS(ActualSurfaceCount, Count)), "0")
+                            SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            SearchString = SearchString & "</tr>"
+                        Else
+                            HTML = VB6.Format(Me.Acst(ActualSurfaceCount, Count), "0.00")
+                            SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            HTML = VB6.Format(Me.Pbpa(ActualSurfaceCount, Count), "0.00")
+                            SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            HTML = VB6.Format(Math.Abs(Me.Q(ActualSurfaceCount, Count)), "0")
+                            SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            HTML = VB6.Format(Me.TS(ActualSurfaceCount, Count), "0")
+                            SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            SearchString = SearchString & "</tr>"
+                        End If
+                    End If
+                Next
+
+                SearchString = SearchString & "</table>"
+
+                Temp = Replace(Temp, "<ResultsTable/>", SearchString & vbCr)
+
+                ' Counter receives the lowest-cost row. Rows under 7 are single layer, 7 to 12
+                ' double and 13 up triple, matching the table's group labels. The thickness shown
+                ' is EtiValue pass 1, which Analyze took from the same choice.
+                Call Me.Etival(ActualSurfaceCount, Counter)
+                If mbIsSI Then
+                    If Counter < 7 Then
+                        HTML = "single layer " & VB6.Format(InchesToMM(Me.EtiValue(Thickness, 1, 1)), "0") & " mm"
+                    ElseIf Counter < 13 Then
+                        HTML = "double layer " & VB6.Format(InchesToMM(Me.EtiValue(Thickness, 1, 1)), "0") & " mm"
+                    Else
+                        HTML = "triple layer " & VB6.Format(InchesToMM(Me.EtiValue(Thickness, 1, 1)), "0") & " mm"
+                    End If
+
+                    If Thickness < 27 Then
+                        ' Savings come from EtiValue field 7, pass 1.
+                        Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Thickness, 7, 1) / FootToMeter(1), "0.00") & " $/m/yr")
+                    Else
+                        Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Thickness, 7, 1) / SqftToSqm(1), "0.00") & " $/sqm/yr")
+                    End If
+                Else
+                    If Counter < 7 Then
+                        HTML = "single layer " & VB6.Format(Me.EtiValue(Thickness, 1, 1), "0.00") & " inches"
+                    ElseIf Counter < 13 Then
+                        HTML = "double layer " & VB6.Format(Me.EtiValue(Thickness, 1, 1), "0.0") & " inches"
+                    Else
+                        HTML = "triple layer " & VB6.Format(Me.EtiValue(Thickness, 1, 1), "0.0") & " inches"
+                    End If
+
+                    If Thickness < 27 Then
+                        Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Thickness, 7, 1), "0.00") & " $/lnft/yr")
+                    Else
+                        Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Thickness, 7, 1), "0.00") & " $/sqft/yr")
+                    End If
+                End If
+
+                Temp = Replace(Temp, "<EconomicThickness/>", HTML)
+                Temp = Replace(Temp, "<PageNumber/>", PageCount)
+                PageCount = PageCount + 1
+
+                FinalReport = FinalReport & Temp
+            End If
+        Next
+
+        Exit Sub
+
+ErrorHandler:
+        MsgBox("An error occured while creating economic page.  " & Err.Number & ": " & Err.Description)
+
+    End Sub
+
+    ''' <summary>
+    ''' Builds fixed-width text pages from EnvironmentalEngineerTemplate.htm, with columns padded by
+    ''' spaces, plus pollutant reductions for the fuel.
+    ''' </summary>
+    Private Sub PrintEngineeringEnvironmental()
+        Dim Counter2 As Integer
+        Dim Counter As Integer
+        On Error GoTo ErrorHandler
+        Dim PageCount As Integer = 3
+        Dim tmpIntBufferSize As Integer
+        Dim Thickness As Integer
+        Dim Temp As String
+        Dim EnvironmentalStr As String
+        Dim ReportText As System.IO.StreamReader
+        Dim HTML As String
+        Dim CompanyName As String
+        Dim tempPollutant As CPollutant
+        Dim TempC As String
+
+        For Thickness = 1 To 29
+            If mSelectedSurfaces(Thickness - 1) Or frmMain.optReportAllSurfaces.Checked Then
+                frmProgress.ProgressBar1.Value = frmProgress.ProgressBar1.Value + 1
+                System.Windows.Forms.Application.DoEvents()
+
+                ReportText = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\EnvironmentalEngineerTemplate.htm")
+                Temp = ReportText.ReadToEnd()
+
+                TempC = Me.TempReport
+
+                CompanyName = Me.msCompanyName
+                ' Centres text within 80 characters using (80 − length) / 2 spaces, rounded to
+                ' even on assignment. Example: a 21-character name gets 30 spaces (29.5 rounded).
+                ' Text over 80 characters gives a negative count, so Space raises an error that
+                ' ends at the handler.
+                tmpIntBufferSize = (80 - Len(CompanyName)) / 2
+                Temp = Replace(Temp, "<CompanyName/>", Space(tmpIntBufferSize) & CompanyName)
+
+                CompanyName = Me.msAddress
+                tmpIntBufferSize = (80 - Len(CompanyName)) / 2
+                Temp = Replace(Temp, "<Address/>", Space(tmpIntBufferSize) & CompanyName)
+
+                CompanyName = Me.msCityStateZip
+                tmpIntBufferSize = (80 - Len(CompanyName)) / 2
+                Temp = Replace(Temp, "<CityStateZip/>", Space(tmpIntBufferSize) & CompanyName)
+
+                CompanyName = Me.msPhoneNumber
+                tmpIntBufferSize = (80 - Len(CompanyName)) / 2
+                Temp = Replace(Temp, "<PhoneNumber/>", Space(tmpIntBufferSize) & CompanyName)
+
+                Temp = Replace(Temp, "<SurfaceNumber/>", Thickness)
+
+                Select Case Thickness
+                    Case Is < 27
+                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Horizontal Cylinder")
+                        Temp = Replace(Temp, "<PipeSize/>", "Pipe Size = " & Me.msngPipeSize(Thickness) & " inches")
+                    Case 27
+                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Vertical Flat Surface")
+                    Case 28
+                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Top of Tank or Duct")
+                    Case 29
+                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Bottom of Tank or Duct")
+                End Select
+
+                Temp = Replace(Temp, "<BaseMetalEmittance/>", Me.mBaseMetal.Emittance)
+                Temp = Replace(Temp, "<BaseMetalName/>", Me.mBaseMetal.Name)
+
+                Select Case Me.mlInstallationComplexity
+                    Case 1
+                        Temp = Replace(Temp, "<InstallationComplexity/>", "Complex")
+                    Case 2
+                        Temp = Replace(Temp, "<InstallationComplexity/>", "Average")
+                    Case 3
+                        Temp = Replace(Temp, "<InstallationComplexity/>", "Simple")
+                    Case 4
+                        Temp = Replace(Temp, "<InstallationComplexity/>", "Very Simple")
+                End Select
+
+                Temp = Replace(Temp, "<ComplexityFactor/>", Me.msngComplexityCoefficient(Thickness))
+                Temp = Replace(Temp, "<LaborRate/>", Me.msngLaborRate)
+                Temp = Replace(Temp, "<ProductivityFactor/>", Me.msngRegionalProductivityFactor)
+                Temp = Replace(Temp, "<PipeInstallationCost/>", Me.msngPipeInsulationCost)
+                Temp = Replace(Temp, "<BoardInstallationCost/>", Me.msngBoardInsulationCost)
+
+                Temp = Replace(Temp, "<Temperature/>", Me.msngStartingTemp)
+
+                CompanyName = VB6.Format(Me.msngStartingTemp + ((Counter2 - 1) * Me.msngTempIncrement), "0")
+                tmpIntBufferSize = 8 - Len(CompanyName)
+                Temp = Replace(Temp, "<Temperature" & Counter2 & "/>", Space(tmpIntBufferSize) & CompanyName)
+
+                HTML = ""
+
+                For Counter2 = 0 To 18
+                    If CostData.GetCostData(Thickness, Counter2).Thickness > 0 And CostData.GetCostData(Thickness, Counter2).Cost > 0 Then
+                        If Counter2 = 0 Then
+                            If Me.mbIsNew Then
+                                CompanyName = Space(16) & "Bare" & Space(4)
+                            Else
+                                CompanyName = Space(13) & "Do Nothing" & Space(1)
+                            End If
+                            HTML = HTML & CompanyName
+                        Else
+                            If Counter2 = 7 Then
+                                HTML = HTML & Space(12) & "Double Layer" & vbCr
+                            End If
+
+                            If Counter2 = 13 Then
+                                HTML = HTML & Space(12) & "Triple Layer" & vbCr
+                            End If
+
+                            CompanyName = VB6.Format(CostData.GetCostData(Thickness, Counter2).Thickness, "0.0")
+                            ' Right-aligns each value in a fixed width: 16 for thickness, 8 for
+                            ' cost, then 8, 9, 13, 10 and 10 for the rest.
+                            tmpIntBufferSize = 16 - Len(CompanyName)
+                            HTML = HTML & Space(tmpIntBufferSize) & CompanyName
+
+                            CompanyName = VB6.Format(CostData.GetCostData(Thickness, Counter2).Cost, "0.00")
+                            tmpIntBufferSize = 8 - Len(CompanyName)
+                            HTML = HTML & Space(tmpIntBufferSize) & CompanyName
+                        End If
+
+                        CompanyName = VB6.Format(Me.Acst(Thickness, Counter2), "0.00")
+                        tmpIntBufferSize = 8 - Len(CompanyName)
+                        HTML = HTML & Space(tmpIntBufferSize) & CompanyName
+
+                        CompanyName = VB6.Format(Me.Pbpa(Thickness, Counter2), "0.00")
+                        tmpIntBufferSize = 9 - Len(CompanyName)
+                        HTML = HTML & Space(tmpIntBufferSize) & CompanyName
+
+                        CompanyName = VB6.Format(Me.Pvhs(Thickness, Counter2), "0.00")
+                        tmpIntBufferSize = 13 - Len(CompanyName)
+                        HTML = HTML & Space(tmpIntBufferSize) & CompanyName
+
+                        CompanyName = VB6.Format(Me.Q(Thickness, Counter2), "0")
+                        tmpIntBufferSize = 10 - Len(CompanyName)
+                        HTML = HTML & Space(tmpIntBufferSize) & CompanyName
+
+                        CompanyName = VB6.Format(Me.TS(Thickness, Counter2), "0")
+                        tmpIntBufferSize = 10 - Len(CompanyName)
+                        HTML = HTML & Space(tmpIntBufferSize) & CompanyName
+
+                        HTML = HTML & vbCr
+                    End If
+                Next
+
+                Temp = Replace(Temp, "<TableData/>", HTML & vbCr)
+
+                Call Me.Etival(Thickness, Counter)
+                If Counter < 7 Then
+                    CompanyName = "single layer " & VB6.Format(Me.EtiValue(Thickness, 1, 1), "0.00")
+                ElseIf Counter < 13 Then
+                    CompanyName = "double layer " & VB6.Format(Me.EtiValue(Thickness, 1, 1), "0.0")
+                Else
+                    CompanyName = "triple layer " & VB6.Format(Me.EtiValue(Thickness, 1, 1), "0.0")
+                End If
+                Temp = Replace(Temp, "<EconomicThickness/>", CompanyName)
+                Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Thickness, 7, 1), "0.00"))
+
+                EnvironmentalStr = ""
+                For Each tempPollutant In mFuel.Pollutants
+                    EnvironmentalStr = EnvironmentalStr & Space(9) & "The reduction in " & tempPollutant.Name & " is "
+                    ' Pollutant reduction: heat saved × hours ÷ 1,000,000 ÷ efficiency fraction ×
+                    ' the pollutant's Amount. Example: 50 Btu/hr/ft, 8760 h, 80 % and Amount 100
+                    ' give about 54.75 per foot per year.
+                    EnvironmentalStr = EnvironmentalStr & VB6.Format(Me.EtiValue(Thickness, 8, 1) * Me.msngOperatingHours / 1000000 / (msngFuelEfficiency / 100) * tempPollutant.Amount, "0.0")
+                    If Thickness < 27 Then
+                        EnvironmentalStr = EnvironmentalStr & " Lbs/lnft/yr" & vbCr
+                    Else
+                        EnvironmentalStr = EnvironmentalStr & " Lbs/sqft/yr" & vbCr
+                    End If
+                Next
+
+                Temp = Replace(Temp, "<PollutionData/>", EnvironmentalStr & vbCr)
+                Temp = Replace(Temp, "<PageNumber/>", PageCount)
+                TempC = Nothing
+                PageCount = PageCount + 1
+
+                FinalReport = FinalReport & Temp
+            End If
+        Next
+
+        Exit Sub
+
+ErrorHandler:
+        MsgBox("An error occured while creating environmental page.  " & Err.Number & ": " & Err.Description)
+
+    End Sub
+
+    ''' <summary>
+    ''' Appends the general economics page from GeneralEconomicTemplate.htm, filled with the
+    ''' economic inputs in the chosen unit system.
+    ''' </summary>
+    Private Sub PrintGeneralEconomics()
+
+        On Error GoTo ErrorHandler
+        Dim GeneralEconomicReport As String
+
+        Dim ReportText As System.IO.StreamReader = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\GeneralEconomicTemplate.htm")
+        GeneralEconomicReport = ReportText.ReadToEnd()
+
+        Dim SearchString As String
+
+        Dim TempC As String = Me.TempReport
+
+        SearchString = Me.msCompanyName
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<CompanyName/>", SearchString)
+
+        SearchString = Me.msAddress
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<Address/>", SearchString)
+
+        SearchString = Me.msCityStateZip
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<CityStateZip/>", SearchString)
+
+        SearchString = Me.msPhoneNumber
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<PhoneNumber/>", SearchString)
+
+
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelName/>", Me.mFuel.Name)
+        If mbIsSI Then
+
+            ' Fuel IDs 1 to 5 have metric price and heating units; in SI any other ID leaves those
+            ' placeholders unfilled. ID 5 is already priced per kWh, so its price is not
+            ' converted.
+            Select Case Me.mFuel.ID
+                Case 1
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(CSng(Me.msngFuelPrice) / cufttom3(1), "0.00"))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelCostUnits/>", "$/m^3")
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(CSng(msngFuelHeatingValue)) / (cufttom3(1))))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTUUnits/>", "J/m^3")
+                Case 2
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(CSng(Me.msngFuelPrice) / GallonsToLiters(1), "0.00"))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelCostUnits/>", "$/l")
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(CSng(msngFuelHeatingValue)) / GallonsToLiters(1)))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTUUnits/>", "J/l")
+                Case 3
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(CSng(Me.msngFuelPrice) / GallonsToLiters(1), "0.00"))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelCostUnits/>", "$/l")
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(CSng(msngFuelHeatingValue)) / GallonsToLiters(1)))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTUUnits/>", "J/l")
+                Case 4
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(CSng(Me.msngFuelPrice) / TonToTonne(1), "0.00"))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelCostUnits/>", "$/tonne")
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(CSng(msngFuelHeatingValue)) / (TonToTonne(1))))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTUUnits/>", "J/tonne")
+                Case 5
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(CSng(Me.msngFuelPrice), "0.00"))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelCostUnits/>", "$/kwh")
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(CSng(msngFuelHeatingValue))))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTUUnits/>", "J/kwh")
+            End Select
+
+            GeneralEconomicReport = Replace(GeneralEconomicReport, "<AverageTemp/>", VB6.Format(FToC(Me.msngAverageTemp), "0.0") & " °C")
+
+            GeneralEconomicReport = Replace(GeneralEconomicReport, "<AverageWindSpeed/>", VB6.Format(WindSpeedToSI(Me.msngAverageWindSpeed), "0.0") & " m/s")
+
+            GeneralEconomicReport = Replace(GeneralEconomicReport, "<ReferenceThickness/>", VB6.Format(InchesToMM(Me.msngReferenceThickness), "0") & " mm")
+
+            GeneralEconomicReport = Replace(GeneralEconomicReport, "<PipeInstallationCost/>", VB6.Format(Me.msngPipeInsulationCost / FootToMeter(1), "0.00") & "$/m")
+            GeneralEconomicReport = Replace(GeneralEconomicReport, "<BoardInstallationCost/>", VB6.Format(Me.msngBoardInsulationCost / SqftToSqm(1), "0.00") & "$/sqm")
+
+            GeneralEconomicReport = Replace(GeneralEconomicReport, "<ProcessTemperature/>", VB6.Format(FToC(Me.msngProcessTemperature), "0") & "°C")
+        Else
+
+            GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", Me.msngFuelPrice)
+            GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelCostUnits/>", Me.mFuel.CostUnits)
+            GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Me.msngFuelHeatingValue)
+            GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTUUnits/>", Me.mFuel.BTUUnits)
+            GeneralEconomicReport = Replace(GeneralEconomicReport, "<AverageTemp/>", Me.msngAverageTemp & " °F")
+            GeneralEconomicReport = Replace(GeneralEconomicReport, "<AverageWindSpeed/>", Me.msngAverageWindSpeed & " mph")
+            GeneralEconomicReport = Replace(GeneralEconomicReport, "<ReferenceThickness/>", Me.msngReferenceThickness & " inches")
+
+            GeneralEconomicReport = Replace(GeneralEconomicReport, "<PipeInstallationCost/>", Me.msngPipeInsulationCost & "$/lnft")
+            GeneralEconomicReport = Replace(GeneralEconomicReport, "<BoardInstallationCost/>", Me.msngBoardInsulationCost & "$/sqft")
+            GeneralEconomicReport = Replace(GeneralEconomicReport, "<ProcessTemperature/>", Me.msngProcessTemperature & "°F")
+        End If
+
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelEfficiency/>", Me.msngFuelEfficiency & " %")
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelInflationRate/>", Me.msngAnnualInflation & " %/yr")
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<OperatingHours/>", Me.msngOperatingHours)
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<InterestRate/>", Me.msngInterestRate & " %")
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<TaxRate/>", Me.msngTaxRate & " %")
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<PlantDepreciationPeriod/>", Me.msngPlantDepreciationPeriod)
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<InsulationDepreciationPeriod/>", Me.msngInsulationDepreciationPeriod)
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<InvestmentRate/>", Me.msngInvestmentRate)
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<InsulationMaintenancePercent/>", Me.msngInsulationMaintenancePercent & " %")
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelMaintenancePercent/>", Me.msngFuelMaintenancePercent & " %")
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<JacketEmittance/>", Me.mJacketMaterial.Emittance)
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<LaborRate/>", Me.msngLaborRate)
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<JacketName/>", Me.mJacketMaterial.Name)
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<BaseEmittance/>", Me.mBaseMetal.Emittance)
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<ReferenceThickness/>", Me.msngReferenceThickness)
+
+        Select Case Me.mlInstallationComplexity
+            Case 1
+                GeneralEconomicReport = Replace(GeneralEconomicReport, "<InstallationComplexity/>", "Complex")
+            Case 2
+                GeneralEconomicReport = Replace(GeneralEconomicReport, "<InstallationComplexity/>", "Average")
+            Case 3
+                GeneralEconomicReport = Replace(GeneralEconomicReport, "<InstallationComplexity/>", "Simple")
+            Case 4
+                GeneralEconomicReport = Replace(GeneralEconomicReport, "<InstallationComplexity/>", "Very Simple")
+        End Select
+
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<ProductivityFactor/>", Me.msngRegionalProductivityFactor)
+
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<Date/>", Me.msDate)
+        ' The report date is today's date, while <Date/> takes msDate as entered.
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<ReportDate/>", VB6.Format(Now(), "mm/dd/yyyy"))
+
+        TempC = Nothing
+
+        FinalReport = FinalReport + GeneralEconomicReport
+
+        Exit Sub
+ErrorHandler:
+        MsgBox("An error occured while creating economic page.  " & Err.Number & ": " & Err.Description)
+    End Sub
+
+    ''' <summary>
+    ''' Starts FinalReport with the cover page, dropping anything left from an earlier call, so it
+    ''' must run before the other writers.
+    ''' </summary>
+    Private Sub PrintCover()
+        On Error GoTo ErrorHandler
+
+        Dim ReportText As System.IO.StreamReader = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\CoverTemplate.htm")
+        Dim HTML As String = ReportText.ReadToEnd()
+
+        Dim SearchData As String
+        Dim TempC As String = Me.TempReport
+
+        'OUTPUT COMPANY
+        SearchData = Me.msCompanyName
+        HTML = Replace(HTML, "<CompanyName/>", SearchData)
+
+        'OUTPUT ADDRESS
+        SearchData = Me.msAddress
+        HTML = Replace(HTML, "<Address/>", SearchData)
+
+        'OUTPUT CITYSTATEZIP
+        SearchData = Me.msCityStateZip
+        HTML = Replace(HTML, "<CityStateZip/>", SearchData)
+
+        'OUTPUT PHONE NUMBER
+        SearchData = Me.msPhoneNumber
+        HTML = Replace(HTML, "<PhoneNumber/>", SearchData)
+
+        'OUTPUT ITEM ID
+        HTML = Replace(HTML, "<ItemID/>", Me.msItemID)
+
+        'OUTPUT ITEM DESCRIPTION
+        HTML = Replace(HTML, "<ItemDescription/>", Me.msItemDescription)
+
+        TempC = Nothing
+
+        Me.FinalReport = HTML
+
+        Exit Sub
+
+ErrorHandler:
+        MsgBox("An error occured while creating cover page.  " & Err.Number & ": " & Err.Description)
+    End Sub
+
+    ''' <summary>
+    ''' Appends the disclaimer template, so it must run after all other pages.
+    ''' </summary>
+    Private Sub PrintDisclaimer()
+        On Error GoTo ErrorHandler
+
+        Dim ReportText As System.IO.StreamReader = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\DisclaimerTemplate.htm")
+        FinalReport = FinalReport & ReportText.ReadToEnd()
+
+        Exit Sub
+
+ErrorHandler:
+        MsgBox("An error occured while creating cover page.  " & Err.Number & ": " & Err.Description)
+    End Sub
+
+
+    Private Sub ConvertUnits()
+        'N/A: Pipe size is processed from other functions
+    End Sub
+
+
+    ''' <summary>
+    ''' Sets Ufc, the fuel price per unit of heat, which Acost and GetDpp multiply by heat flow and
+    ''' hours. IDs 1 and 4 divide the price by 1000 and 2000 before dividing by the heating value,
+    ''' and ID 5 does not use the heating value. Example: ID 2 with price 3 and heating value 100000
+    ''' gives 0.00003. A heating value of 0 gives an infinite Ufc, since Single division raises no
+    ''' error.
+    ''' </summary>
+    Public Sub UnitFuelCost()
+        Select Case Me.mFuel.ID
+
+            Case 1
+                Ufc = (Me.msngFuelPrice / 1000) / Me.msngFuelHeatingValue
+            Case 2
+                Ufc = Me.msngFuelPrice / Me.msngFuelHeatingValue
+            Case 3
+                Ufc = Me.msngFuelPrice / Me.msngFuelHeatingValue
+            Case 4
+                Ufc = (Me.msngFuelPrice / 2000) / Me.msngFuelHeatingValue
+            Case 5
+                Ufc = Me.msngFuelPrice / 3412.87
+            Case Else
+                Ufc = (Me.msngFuelPrice / 1000) / 1000
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Finds the dew point in °F of air at msngAverageTemp and msngChillerRelativeHumidity by
+    ''' Newton iteration on Logp, working in the ratio returned by Theta.
+    ''' </summary>
+    Private Function DewPoint() As Single
+        Dim DeltaTheta As Single
+        Dim NewTheta As Single
+        Dim PDP As Single
+        Dim Theta As Single
+        Dim Ftdb As Single
+
+        Dim Temp As Single, Temp2 As Single, Temp3 As Single
+        Dim Count As Short
+
+        Theta = 273.16 / ((((5 * (Me.msngAverageTemp - 32)) / 9) + 273.16))
+        ' Log10 of the humidity fraction is taken below, so humidity under 1 % is raised to 1 %.
+        ' This changes the stored field.
+        If msngChillerRelativeHumidity < 1 Then
+            msngChillerRelativeHumidity = 1
+        End If
+
+        Temp = Logp(Theta)
+        ' Target value: Logp at ambient plus log10 of the humidity fraction; e.g. 50 % humidity
+        ' lowers it by about 0.301.
+        Temp2 = Temp + Log10(msngChillerRelativeHumidity / 100)
+        ' Starting guess: ambient minus 29 °F scaled by the dryness; e.g. 80 °F at 50 % starts at
+        ' 65.5 °F.
+        Temp3 = msngAverageTemp - (29 * (1 - (msngChillerRelativeHumidity / 100)))
+        Theta = Me.Theta(Temp3)
+
+        Count = 0
+        ' Runs at least 11 Newton steps, then continues only while the relative step stays above
+        ' 0.00001.
+        Do While Count < 11 Or DeltaTheta > 0.00001
+            Count = Count + 1
+            Ftdb = Logp(Theta) - Temp2
+            PDP = Dedx(Theta)
+            NewTheta = Theta - (Ftdb / PDP)
+            DeltaTheta = (NewTheta - Theta) / NewTheta
+            Theta = NewTheta
+        Loop
+
+        ' Inverse of Theta: 2458.44 is 9 × 273.16, so this turns the ratio back into °F. Example:
+        ' a ratio of 1 gives 32 °F.
+        Temp3 = 32 + 2458.44 * ((1 / NewTheta) - 1) / 5
+
+        DewPoint = Temp3
+    End Function
+
+    ''' <summary>
+    ''' Slope used as the Newton derivative in DewPoint; Gamma is a Theta ratio.
+    ''' </summary>
+    Private Function Dedx(ByRef Xx As Single) As Single
+        Dim Gamma As Single
+        Gamma = Xx
+        Dedx = -10.79586 + (2.1836188058 / Gamma) + _
+            ((0.0012484375524 * 10 ^ (-8.29692 * ((1.0 / Gamma) - 1.0))) / Gamma ^ 2) - _
+            (0.0020448491715 * 10 ^ (4.76955 * (1.0 - Gamma)))
+    End Function
+
+    ''' <summary>
+    ''' Turns °F into 273.16 divided by (°C + 273.16). Example: 32 °F gives 1, and warmer
+    ''' temperatures give values below 1.
+    ''' </summary>
+    Private Function Theta(ByRef T As Single) As Single
+        Theta = 273.16 / (((5.0 * (T - 32.0)) / 9.0) + 273.16)
+    End Function
+
+    ''' <summary>
+    ''' Xx must be positive, because Log10 of zero or less gives negative infinity or NaN.
+    ''' </summary>
+    Private Function Logp(ByRef Xx As Single) As Single
+        Logp = 10.79586 * (1.0 - Xx) + _
+                5.02802 * Log10(Xx) + _
+                0.000150474 * (1.0 - 10 ^ (-8.29692 * ((1.0 / Xx) - 1.0))) + _
+                0.00042873 * ((10 ^ (4.76955 * (1.0 - Xx))) - 1.0) - _
+                2.2195983
+    End Function
+
+    ''' <summary>
+    ''' Base-10 logarithm by change of base. An input of 0 gives negative infinity and a negative
+    ''' input gives NaN, not an error.
+    ''' </summary>
+    Private Function Log10(ByRef Xx As Single) As Single
+        Log10 = System.Math.Log(Xx) / System.Math.Log(10)
+    End Function
+
+    ''' <summary>
+    ''' Sets msngComplexityCoefficient(Index) from the pipe size band and mlInstallationComplexity.
+    ''' Levels 1 to 3 take the band's first, second or third coefficient and level 4 gives 1. Any
+    ''' other level leaves the entry unchanged. Example: a 6 inch pipe at level 2 gets 1.15.
+    ''' </summary>
+    Public Sub Complex(ByRef Index As Integer)
+        Dim tempCoefficient As Single
+        Dim tempCoefficient2 As Single
+        Dim tempCoefficient3 As Single
+        If mbIsSI Then
+            ' Flat surfaces 27 to 29 are tested first because mcolPipes is read only for surfaces
+            ' 1 to 26. They share the largest-pipe band.
+            If Index >= 27 Then
+                tempCoefficient = 1.3
+                tempCoefficient2 = 1.2
+                tempCoefficient3 = 1.15
+            ElseIf MMToInches(CStr(Me.mcolPipes.Item(Index).USMetric)) >= 12 Then
+                tempCoefficient = 1.3
+                tempCoefficient2 = 1.2
+                tempCoefficient3 = 1.15
+            ElseIf MMToInches(CStr(Me.mcolPipes.Item(Index).USMetric)) >= 8 Then
+                tempCoefficient = 1.28
+                tempCoefficient2 = 1.15
+                tempCoefficient3 = 1.12
+            ElseIf MMToInches(CStr(Me.mcolPipes.Item(Index).USMetric)) >= 4 Then
+                tempCoefficient = 1.25
+                tempCoefficient2 = 1.15
+                tempCoefficient3 = 1.1
+            ElseIf MMToInches(CStr(Me.mcolPipes.Item(Index).USMetric)) >= 2 Then
+                tempCoefficient = 1.35
+                tempCoefficient2 = 1.2
+                tempCoefficient3 = 1.15
+            Else
+                tempCoefficient = 1.6
+                tempCoefficient2 = 1.3
+                tempCoefficient3 = 1.2
+            End If
+        Else
+            If Index >= 27 Then
+                tempCoefficient = 1.3
+                tempCoefficient2 = 1.2
+                tempCoefficient3 = 1.15
+            ElseIf Me.mcolPipes.Item(Index).USNPS >= 12 Then
+                tempCoefficient = 1.3
+                tempCoefficient2 = 1.2
+                tempCoefficient3 = 1.15
+            ElseIf Me.mcolPipes.Item(Index).USNPS >= 8 Then
+                tempCoefficient = 1.28
+                tempCoefficient2 = 1.15
+                tempCoefficient3 = 1.12
+            ElseIf Me.mcolPipes.Item(Index).USNPS >= 4 Then
+                tempCoefficient = 1.25
+                tempCoefficient2 = 1.15
+                tempCoefficient3 = 1.1
+            ElseIf Me.mcolPipes.Item(Index).USNPS >= 2 Then
+                tempCoefficient = 1.35
+                tempCoefficient2 = 1.2
+                tempCoefficient3 = 1.15
+            Else
+                tempCoefficient = 1.6
+                tempCoefficient2 = 1.3
+                tempCoefficient3 = 1.2
+            End If
+        End If
+
+        Select Case mlInstallationComplexity
+            Case 1
+                Me.msngComplexityCoefficient(Index) = tempCoefficient
+            Case 2
+                Me.msngComplexityCoefficient(Index) = tempCoefficient2
+            Case 3
+                Me.msngComplexityCoefficient(Index) = tempCoefficient3
+            Case 4
+                Me.msngComplexityCoefficient(Index) = 1
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Fills Q, TS, Acst, Pbpa, Pvhs and EtiValue for every included surface. All values stay in
+    ''' imperial units, and conversion happens only when printing. Analyze must run before any Print
+    ''' method or CreateOutputTable, since those only read these arrays.
+    ''' </summary>
+    Private Sub Analyze()
+        Dim Acst1 As Single
+        Dim PB As Single
+        Dim NonCnv As Short
+        Dim RefQ As Single
+        Dim TermB As Single
+        Dim TermC As Single
+        Dim TermD As Single
+        Dim TermE As Single
+        Dim AnnCst As Single
+        Dim InsulationCost As Single
+        Dim Dpp As Single
+        Dim U As Single
+        Dim Spd As Single
+        Dim Counter As Integer
+        Dim Num As Integer
+        Dim ThermalEff As Single
+        Dim Count2 As Integer
+        Dim Counter3 As Integer
+        Dim Count3 As Integer
+        Dim Count As Integer
+        Dim Index2 As Integer
+        Dim Acst3 As Single
+        Dim Counter5 As Integer
+        Dim Counter6 As Integer
+        Dim Counter7 As Integer
+
+        ' Percent inputs become fractions, e.g. a 7 % interest rate gives Irf = 0.07. Acost and
+        ' GetDpp read these fields, so they must be set before the first call.
+        Ppdp = Me.msngPlantDepreciationPeriod
+        Nidp = Me.msngInsulationDepreciationPeriod
+        Cwo = Me.msngChillerMakeUpWaterCost
+        Wocf = Me.msngChillerCondensorFactor
+        Cop = Me.msngChillerCoefficientOfPerformance
+        Irf = Me.msngInterestRate / 100
+        Afir = Me.msngAnnualInflation
+        Afirf = Afir / 100
+        Aimf = Me.msngInsulationMaintenancePercent / 100
+        Ppmf = Me.msngFuelMaintenancePercent / 100
+        Eitrf = Me.msngTaxRate / 100
+
+        ' Ufc must be set before Acost and GetDpp read it.
+        Call Me.UnitFuelCost()
+
+        If Not Me.mbIsHotSurface Then
+            ThermalEff = DewPoint()
+        End If
+
+        ' Non-engineering reports fill six passes per surface, one per column of the economic
+        ' page. Engineering reports need only the first.
+        If Not Me.mbIsEngineeringReport Then
+            Index2 = 6
+        Else
+            Index2 = 1
+        End If
+
+        Num = 0
+        ' The investment rate is divided by one million; e.g. 500 becomes 0.0005.
+        Spd = Me.msngInvestmentRate / 1000 / 1000
+
+        Count2 = 0
+        For Counter3 = 1 To 29
+            ' Count2 runs in step with Counter3, so both equal the surface number. Count2 indexes
+            ' the result arrays and the cost data. Counter3 indexes the selection, the pipes and
+            ' the coefficients.
+            Count2 = Count2 + 1
+            If mSelectedSurfaces(Counter3 - 1) Or frmMain.optReportAllSurfaces.Checked Then
+                frmProgress.ProgressBar1.Value = frmProgress.ProgressBar1.Value + 1
+                System.Windows.Forms.Application.DoEvents()
+
+                ' Only surfaces 1 to 26 have a pipe entry. In SI the metric size is converted so
+                ' that msngPipeSize always holds inches.
+                If Counter3 < 27 Then
+                    If mbIsSI Then
+                        Me.msngPipeSize(Counter3) = MMToInches(CStr(Me.mcolPipes.Item(Counter3).USMetric))
+                    Else
+                        Me.msngPipeSize(Counter3) = Me.mcolPipes.Item(Counter3).USNPS
+                    End If
+                End If
+
+                ' Complex must run before the cost lines below read msngComplexityCoefficient for
+                ' this surface.
+                Call Complex(Counter3)
+
+                Num = Num + 1
+                If Counter3 < 27 Then
+                    mHeatLossCalculator.Pipe = Me.mcolPipes.Item(Counter3)
+                End If
+
+                For Count3 = 1 To Index2
+                    With mHeatLossCalculator
+                        .ProcessTemp = Me.msngProcessTemperature
+                        .AmbientTemp = Me.msngAverageTemp
+                        .WindSpeed = Me.msngAverageWindSpeed
+                        .HoursPerYear = Me.msngOperatingHours
+                        .JacketMaterial = mJacketMaterial
+                        .BaseMetal = mBaseMetal
+                    End With
+
+                    For Count = 0 To 18
+                        ' Row 0 is always solved, as the uninsulated case. Other rows are solved
+                        ' only with a positive thickness and a positive catalog or user cost. For
+                        ' the rest, Q, Acst, Pbpa and Pvhs are zeroed so that values from an
+                        ' earlier run are not read.
+                        If Count = 0 Or ((CostData.data(Count2, Count).Thickness > 0) And ((CostData.data(Count2, Count).Cost > 0) Or (CostData.data(Count2, Count).UserCost > 0))) Then
+
+                            ' Empties the layer list. The loop bound is read once, so removing
+                            ' item 1 that many times removes every layer.
+                            For Counter5 = 1 To mHeatLossCalculator.InsulationLayers.Count
+                                Call mHeatLossCalculator.InsulationLayers.Remove(1)
+                            Next
+
+                            'Surface Geometry
+                            Counter6 = Counter3
+                            ' Geometry IDs 1, 5, 6 and 7 serve pipes, the vertical flat surface,
+                            ' the top and the bottom. If no entry has the ID, the geometry from
+                            ' the previous solve stays in place.
+                            If Counter6 < 27 Then
+                                For Counter7 = 1 To Me.mcolSurfaceGeometries.Count
+                                    If Me.mcolSurfaceGeometries.Item(Counter7).ID = 1 Then
+                                        mHeatLossCalculator.SurfaceGeometry = Me.mcolSurfaceGeometries.Item(Counter7)
+                                        Exit For
+                                    End If
+                                Next
+
+                            ElseIf Counter6 = 27 Then
+
+                                For Counter7 = 1 To Me.mcolSurfaceGeometries.Count
+                                    If Me.mcolSurfaceGeometries.Item(Counter7).ID = 5 Then
+                                        mHeatLossCalculator.SurfaceGeometry = Me.mcolSurfaceGeometries.Item(Counter7)
+                                        Exit For
+                                    End If
+                                Next
+
+                            ElseIf Counter6 = 28 Then
+
+                                For Counter7 = 1 To Me.mcolSurfaceGeometries.Count
+                                    If Me.mcolSurfaceGeometries.Item(Counter7).ID = 6 Then
+                                        mHeatLossCalculator.SurfaceGeometry = Me.mcolSurfaceGeometries.Item(Counter7)
+                                        Exit For
+                                    End If
+                                Next
+
+                            ElseIf Counter6 = 29 Then
+                                For Counter7 = 1 To Me.mcolSurfaceGeometries.Count
+                                    If Me.mcolSurfaceGeometries.Item(Counter7).ID = 7 Then
+                                        mHeatLossCalculator.SurfaceGeometry = Me.mcolSurfaceGeometries.Item(Counter7)
+                                        Exit For
+                                    End If
+                                Next
+                            End If
+
+                            ' Reset for every row so that a bare row never inherits the outer
+                            ' diameter set for an earlier insulated row.
+                            mHeatLossCalculator.InsulationOD = -1
+
+                            ' An insulated row on an existing system stacks the existing material
+                            ' and thickness under the new material; a new system gets the new
+                            ' material alone. Row 0 adds no layers in either case. Thickness and
+                            ' outer diameter come from the catalog thickness through mParent.
+                            If Not Me.mbIsNew Then
+                                If Count <> 0 Then
+                                    With mHeatLossCalculator
+                                        .InsulationLayers.Add(Me.mExistingInsulationMaterial)
+                                        .InsulationLayers.Item(1).Thickness = Me.msngExistingInsulationThickness
+                                        .InsulationLayers.Add(Me.mInsulationMaterial)
+                                        .InsulationLayers.Item(2).Thickness = Me.mParent.GetInsulationThickness(.SurfaceGeometry.ID, .InsulationLayers.Item(2).Name, CostData.data(Count2, Count).Thickness, modApplication.mcApplication.SystemUnits, .Pipe, Nothing)
+                                        .InsulationOD = Me.mParent.GetInsulationOD(.SurfaceGeometry.ID, .InsulationLayers.Item(2).Name, CostData.data(Count2, Count).Thickness, .Pipe, Nothing)
+                                    End With
+                                End If
+                            Else
+                                If Count <> 0 Then
+                                    With mHeatLossCalculator
+                                        .InsulationLayers.Add(Me.mInsulationMaterial)
+                                        .InsulationLayers.Item(1).Thickness = Me.mParent.GetInsulationThickness(.SurfaceGeometry.ID, .InsulationLayers.Item(1).Name, CostData.data(Count2, Count).Thickness, modApplication.mcApplication.SystemUnits, .Pipe, Nothing)
+                                        .InsulationOD = Me.mParent.GetInsulationOD(.SurfaceGeometry.ID, .InsulationLayers.Item(1).Name, CostData.data(Count2, Count).Thickness, .Pipe, Nothing)
+                                    End With
+                                End If
+                            End If
+                            Call mHeatLossCalculator.Solve()
+
+                            ' TS keeps the outermost surface temperature: the base metal for row
+                            ' 0, otherwise the last layer.
+                            Q(Count2, Count) = mHeatLossCalculator.UnitHeatFlow
+                            If Count = 0 Then
+                                TS(Count2, Count) = mHeatLossCalculator.BaseMetal.OutsideTemp
+                            Else
+                                TS(Count2, Count) = mHeatLossCalculator.InsulationLayers.Item(mHeatLossCalculator.InsulationLayers.Count).OutsideTemp
+                            End If
+
+                            Acst3 = Q(Count2, Count)
+
+                            If Not CostData.data(Count2, Count).UserData Then
+                                InsulationCost = CostData.data(Count2, Count).Cost * Me.msngComplexityCoefficient(Counter3)
+                            Else
+                                InsulationCost = CostData.data(Count2, Count).UserCost * Me.msngComplexityCoefficient(Counter3)
+                            End If
+                            ' Acost receives the magnitude of the heat flow, so heat gain on a
+                            ' cold surface is costed like heat loss. TermB and TermC come back
+                            ' from this call and are reused for U below, so Acost must come first.
+                            Me.Acost(Math.Abs(Acst3), InsulationCost, Acst1, TermB, TermC, TermD, TermE)
+
+                            ' Stored as a positive value rounded to cents. Etival ignores zero
+                            ' entries, so a cost that rounds to 0.00 drops the row from the
+                            ' choice.
+                            Me.Acst(Count2, Count) = Math.Round(Math.Abs(Acst1), 2)
+
+                            ' RefQ and PB hold the reference row. They start as the bare row at
+                            ' zero cost. Each later row whose thickness does not exceed
+                            ' msngReferenceThickness then replaces them, so the last such row
+                            ' visited becomes the reference.
+                            If Count = 0 Then
+                                AnnCst = 0
+                                PB = 0
+                                RefQ = Q(Count2, 0)
+                            Else
+                                ' A zero coefficient is replaced by 1 from here on.
+                                If Me.msngComplexityCoefficient(Counter3) = 0 Then
+                                    Me.msngComplexityCoefficient(Counter3) = 1
+                                End If
+                                If Not CostData.data(Count2, Count).UserData Then
+                                    AnnCst = CostData.data(Count2, Count).Cost * Me.msngComplexityCoefficient(Counter3)
+                                Else
+                                    AnnCst = CostData.data(Count2, Count).UserCost * Me.msngComplexityCoefficient(Counter3)
+                                End If
+                            End If
+
+                            Dpp = 0
+
+                            ' Only rows thicker than the reference get a payback, measured against
+                            ' the current reference. Example: with a 1.0 in reference and rows of
+                            ' 0.5, 1.0 and 1.5 in, the 1.5 in row is compared with the 1.0 in row.
+                            ' The first two keep a payback of 0. Pvhs is set only for these
+                            ' thicker rows.
+                            If Count > 0 And CostData.data(Count2, Count).Thickness > Me.msngReferenceThickness Then
+                                Me.GetDpp(RefQ, PB, AnnCst, Acst3, Dpp, NonCnv)
+                                U = Spd + Ufc * Me.msngOperatingHours / Me.msngFuelEfficiency * TermB * TermC * Ppmf * (1 - Eitrf) - Eitrf + 1
+                                Me.Pvhs(Count2, Count) = Math.Abs(U * (RefQ - Acst3))
+                            End If
+
+                            Me.Pbpa(Count2, Count) = Dpp
+
+                            ' The reference is updated after the payback step, so a row never
+                            ' serves as its own reference.
+                            If Count > 0 And CostData.data(Count2, Count).Thickness <= Me.msngReferenceThickness Then
+                                PB = AnnCst
+                                RefQ = Acst3
+                            End If
+                        Else
+                            Me.Q(Count2, Count) = 0
+                            Me.Acst(Count2, Count) = 0
+                            Me.Pbpa(Count2, Count) = 0
+                            Me.Pvhs(Count2, Count) = 0
+                        End If
+                    Next
+                    ' Etival returns in Counter the row with the lowest positive annualized cost.
+                    ' That row's values fill this pass of EtiValue.
+                    Call Me.Etival(Count2, Counter)
+                    Me.EtiValue(Counter3, 1, Count3) = CostData.data(Count2, Counter).Thickness
+                    Me.EtiValue(Counter3, 2, Count3) = Me.Q(Count2, Counter)
+                    ' On a cold surface whose outer surface ends warmer than ambient, the heat
+                    ' flow is stored negated.
+                    If Not Me.mbIsHotSurface And Me.TS(Count2, Counter) > Me.msngAverageTemp Then
+                        Me.EtiValue(Counter3, 2, Count3) = -1 * Me.EtiValue(Counter3, 2, Count3)
+                    End If
+                    Me.EtiValue(Counter3, 3, Count3) = Me.TS(Count2, Counter)
+                    Me.EtiValue(Counter3, 4, Count3) = Me.Pbpa(Count2, Counter)
+                    Me.EtiValue(Counter3, 5, Count3) = Me.Acst(Count2, Counter)
+                    Me.EtiValue(Counter3, 6, Count3) = Me.Pvhs(Count2, Counter)
+                    ' Savings is the bare row's annualized cost minus the chosen row's; e.g. 12.40
+                    ' − 7.15 = 5.25 per unit per year.
+                    Me.EtiValue(Counter3, 7, Count3) = Me.Acst(Count2, 0) - Me.Acst(Count2, Counter)
+                    Me.EtiValue(Counter3, 8, Count3) = Math.Abs(Me.Q(Count2, 0) - Me.Q(Count2, Counter))
+                Next
+
+            End If
+
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Returns in K the row, 0 to 18, with the smallest positive annualized cost for the surface.
+    ''' Zero entries mark skipped rows and are ignored. On a tie the lower row wins because the test
+    ''' is strict. If no entry is positive, K stays 0. Costs of one million or more are never
+    ''' picked.
+    ''' </summary>
+    Private Sub Etival(ByRef Surface As Integer, ByRef K As Integer)
+        Dim Count As Short
+        K = 0
+        Dim Minimum As Single = 1000000
+
+        For Count = 0 To 18
+            If Me.Acst(Surface, Count) > 0 Then
+                If Me.Acst(Surface, Count) < Minimum Then
+                    K = Count
+                    Minimum = Me.Acst(Surface, Count)
+                End If
+            End If
+        Next
+
+    End Sub
+
+    ''' <summary>
+    ''' Finds the payback period in years for moving from a reference row (cost Cr, heat flow Qr) to
+    ''' a thicker row (cost Ci, heat flow Qs). F is the extra first cost and G the heat flow saved.
+    ''' The result goes to Dpp. NonCnv is set to 1 when no root lies inside the search range and the
+    ''' simple estimate is used instead.
+    ''' </summary>
+    Private Sub GetDpp(ByRef Qr As Single, ByRef Cr As Single, ByRef Ci As Single, ByRef Qs As Single, ByRef Dpp As Single, ByRef NonCnv As Short)
+        Dim Result As Double
+        NonCnv = 0
+        Dim B As Single
+        Dim Y1 As Double
+        Dim C As Single
+        Dim D As Single
+        Dim dtQs As Single
+        Dim dtCio As Single
+        Dim E As Single
+        Dim F As Single
+        Dim G As Single
+        Dim A As Single
+        Dim Z1 As Short
+        Dim X1 As Single
+        Dim SPD As Single = Me.msngInvestmentRate / 1000 / 1000
+        F = Ci - Cr
+        G = Math.Abs(Qr - Qs)
+        Dim Largest As Single
+        Dim DX As Double
+        Dim X5 As Double
+        Dim P2 As Single
+        Dim P3 As Single
+        Dim P4 As Single
+        Dim X2 As Single
+        Dim XMid As Single
+        Dim Sign2 As Double
+        Dim Sign1 As Double
+
+        ' Ppdp is a class field, so raising it to at least 1 here also holds for every later Acost
+        ' call in the same run. It keeps B from dividing by zero or by a fraction of a year.
+        If Ppdp < 1 Then
+            Ppdp = 1
+        End If
+        ' These are the yearly terms of the balance. B is the tax effect of the SPD × G plant
+        ' amount over Ppdp. C is the after-tax fuel cost of the heat saved, with fuel maintenance
+        ' added. D is the after-tax insulation maintenance on the extra cost. E is the tax
+        ' deduction for depreciating the extra cost over Nidp. A is the makeup-water term, nonzero
+        ' only for cold surfaces.
+        B = G * SPD * Eitrf / Ppdp
+        C = G * (1 + Ppmf) * (1 - Eitrf) * Ufc * Me.msngOperatingHours / (Me.msngFuelEfficiency / 100)
+        D = F * (1 - Eitrf) * Aimf
+        E = F * Eitrf / Nidp
+        If Me.mbIsHotSurface Then
+            A = 0
+        Else
+            A = (1 - Eitrf) * Cwo * (Wocf / 12000) * G * Me.msngOperatingHours
+        End If
+
+        dtQs = G * SPD
+        dtCio = F
+        ' DX is the undiscounted payback: net first cost over net yearly saving. Example: F = 10,
+        ' G × SPD = 0 and −B + C − D + E + A = 2.5 give 4 years. A zero denominator gives an
+        ' infinite or NaN DX, because these are floating-point divisions.
+        DX = (dtCio - dtQs) / (-B + C - D + E + A)
+
+        ' Any estimate of 100 years or more, including an infinite one, is replaced by 25.
+        If DX >= 100 Then
+            DX = 25
+        End If
+
+        Z1 = 0
+        ' With interest at or below 0.0001 and inflation within 0.0001 of it, discounting has no
+        ' effect. The simple estimate is then used directly, with a floor of 0.1 year.
+        If Irf <= 0.0001 And Math.Abs(Afirf - Irf) <= 0.0001 Then
+            Dpp = DX
+            If Dpp < 0.1 Then
+                Dpp = 0.1
+            End If
+            Z1 = -1
+        End If
+
+        ' Otherwise the period x is bisected between 0 and three insulation depreciation periods,
+        ' looking for the point where X5 changes sign. X5 is the present worth of the yearly terms
+        ' less the net first cost. FnPoa discounts level amounts and FnPoao discounts amounts that
+        ' grow at Afirf. When the two rates are equal FnPoao would divide by zero, so x itself is
+        ' used.
+        If Z1 = 0 Then
+            Y1 = 1
+            X1 = 0
+            P2 = Me.FnPoa(X1)
+
+            If Irf <> Afirf Then
+                P3 = Me.FnPoao(Irf, X1, Afirf)
+            Else
+                P3 = X1
+            End If
+
+            If Me.mbIsHotSurface Then
+                P4 = 0
+            Else
+                P4 = Me.FnPoao(Irf, X1, Awirf)
+            End If
+
+            X5 = ((E - B) * P2) + ((C - D) * P3) + dtQs - dtCio + (A * P4)
+            Sign1 = Me.FnDsign(Y1, X5)
+
+            ' Upper end of the search range. Example: a 10-year insulation period searches 0 to 30
+            ' years.
+            X2 = 3 * Nidp
+            P2 = Me.FnPoa(X2)
+
+            If Irf <> Afirf Then
+                P3 = Me.FnPoao(Irf, X2, Afirf)
+            Else
+                P3 = X2
+            End If
+
+            If Me.mbIsHotSurface Then
+                P4 = 0
+            Else
+                P4 = Me.FnPoao(Irf, X2, Awirf)
+            End If
+
+            X5 = ((E - B) * P2) + ((C - D) * P3) + dtQs - dtCio + (A * P4)
+            Sign2 = Me.FnDsign(Y1, X5)
+            ' Equal signs at both ends mean no root lies in the range. The result falls back to
+            ' DX, floored at 0, and NonCnv reports that no root was found.
+            If Sign1 = Sign2 Then
+                NonCnv = 1
+                Dpp = DX
+                If Dpp < 0 Then
+                    Dpp = 0
+                End If
+
+                Z1 = -1
+            End If
+
+            ' Z1 is -1 here only when Dpp already holds the result.
+            If Z1 <> 0 Then Exit Sub
+
+            Do
+                XMid = 0.5 * (X1 + X2)
+
+                P2 = FnPoa(XMid)
+
+                If Irf <> Afirf Then
+                    P3 = Me.FnPoao(Irf, XMid, Afirf)
+                Else
+                    P3 = XMid
+                End If
+
+                If Me.mbIsHotSurface Then
+                    P4 = 0
+                Else
+                    P4 = Me.FnPoao(Irf, XMid, Awirf)
+                End If
+
+                X5 = ((E - B) * P2) + ((C - D) * P3) + dtQs - dtCio + (A * P4)
+                Sign1 = Me.FnDsign(Y1, X5)
+
+                ' Z1 is a Short used as a flag, with -1 for true. Not -1 is 0, which ends the
+                ' loop. Any other nonzero value would keep Not Z1 nonzero and the loop running.
+                Z1 = 0
+                Largest = Math.Abs(X1)
+                If Math.Abs(X2) > Largest Then
+                    Largest = Math.Abs(X2)
+                End If
+
+                ' The search stops when the range is narrower than 0.5 % of its larger end.
+                ' Example: ends 4.000 and 4.015 differ by about 0.37 %, so 4.0075 is returned.
+                If Math.Abs(X1 - X2) / Largest < 0.005 Then
+                    Result = XMid
+                    Z1 = -1
+                ElseIf Sign1 = Sign2 Then
+                    X2 = XMid
+                    Sign2 = Sign1
+                Else
+                    X1 = XMid
+                End If
+            Loop While Not Z1
+
+            Dpp = Result
+            ' Very short paybacks are reported as 0.1 year and negative ones as 0.
+            If Dpp > 0 And Dpp < 0.1 Then
+                Dpp = 0.1
+            End If
+            If Dpp < 0 Then
+                Dpp = 0
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Returns the magnitude of A with the sign of B; a B of zero counts as positive. GetDpp passes
+    ''' A = 1, so the result is just the sign of B.
+    ''' </summary>
+    Private Function FnDsign(ByRef A As Double, ByRef B As Double) As Double
+        FnDsign = Math.Abs(A)
+        If B < 0 Then FnDsign = -FnDsign
+    End Function
+
+    ''' <summary>
+    ''' Present worth of 1 per year for Xx years at rate Irf. Example: Irf 0.10 over 10 years gives
+    ''' about 6.145. Xx of 0 gives 0. Irf of 0 makes this 0/0, which is NaN in Single arithmetic.
+    ''' </summary>
+    Private Function FnPoa(ByRef Xx As Single) As Single
+        FnPoa = (((1 + Irf) ^ Xx) - 1) / (Irf * (1 + Irf) ^ Xx)
+    End Function
+
+    ''' <summary>
+    ''' Sum over years 1 to Xx of ((1 + Afirf)/(1 + Irf)) raised to the year, i.e. the present worth
+    ''' of a yearly amount growing at Afirf. Example: Irf 0.10, Afirf 0.05 and 10 years give about
+    ''' 7.81. The parameters shadow the class fields of the same names. Irf equal to Afirf divides
+    ''' by zero, which is why callers test for that case first.
+    ''' </summary>
+    Private Function FnPoao(ByRef Irf As Single, ByRef Xx As Single, ByRef Afirf As Single) As Single
+        FnPoao = ((1 + Afirf) * (1 - ((1 + Afirf) / (1 + Irf)) ^ Xx)) / (Irf - Afirf)
+    End Function
+
+    ''' <summary>
+    ''' Annualized cost A, per unit length or area, for one row with heat flow Qs and installed cost
+    ''' Ci. TermB and TermC are passed back so Analyze can build U from the same escalation factors.
+    ''' TermD and TermE carry the makeup-water escalation for cold surfaces.
+    ''' </summary>
+    Private Sub Acost(ByRef Qs As Single, ByRef Ci As Single, ByRef A As Single, ByRef TermB As Single, ByRef TermC As Single, ByRef TermD As Single, ByRef TermE As Single)
+        System.Diagnostics.Debug.Assert(True, "")
+
+        Dim PB As Single
+        Dim PA As Single
+        Dim Term3 As Single
+        Dim Term4 As Single
+        Dim SPD As Single = Me.msngInvestmentRate / 1000 / 1000
+        Dim Term2 As Single
+        Dim Term1 As Single
+
+        If Irf <= 0.0001 Then
+            PA = 1 / Ppdp
+        Else
+            PA = (Irf * (Irf + 1) ^ Ppdp) / ((Irf + 1) ^ Ppdp - 1)
+        End If
+
+        If Irf <= 0.0001 Then
+            PB = 1 / Nidp
+        Else
+            PB = (Irf * (Irf + 1) ^ Nidp) / ((Irf + 1) ^ Nidp - 1)
+        End If
+
+        ' Term3 levelizes a cost that escalates at Afirf: the escalating present worth factor
+        ' times PB. With equal rates each year's discounted amount is 1, so the present worth is
+        ' simply Nidp.
+        If Irf = Afirf Then
+            TermB = 1
+            TermC = Nidp
+            Term3 = Nidp * PB
+        Else
+            TermB = (1 + Afirf) / (Irf - Afirf)
+            TermC = (1 - ((1 + Afirf) / (1 + Irf)) ^ Nidp)
+            Term3 = TermB * TermC * PB
+        End If
+
+        Term1 = Ci / Nidp
+        Term2 = SPD * Qs / Ppdp
+        ' On hot surfaces the lost heat is paid for as fuel. Cold surfaces divide the fuel term by
+        ' Cop and add a makeup-water term built from TermD and TermE. In both, − Eitrf × (Term1 +
+        ' Term2) is the tax deduction for straight-line depreciation of Ci over Nidp and of SPD ×
+        ' Qs over Ppdp.
+        If Me.mbIsHotSurface Then
+            TermD = 0
+            TermE = 0
+            A = SPD * Qs * PA + Ufc * Me.msngOperatingHours * Qs * Term3 / (Me.msngFuelEfficiency / 100) * (Ppmf * (1 - Eitrf) - Eitrf + 1) + Ci * PB + Ci * (Aimf * Term3) * (1 - Eitrf) - Eitrf * (Term1 + Term2)
+        Else
+            If Irf = Awirf Then
+                TermD = 1
+                TermE = Nidp
+                Term4 = Nidp * PB
+            Else
+                TermD = (1 + Awirf) / (Irf - Awirf)
+                TermE = (1 - ((1 + Awirf) / (1 + Irf)) ^ Nidp)
+                Term4 = PB * TermD * TermE
+            End If
+            A = SPD * Qs * PA + Ufc * Me.msngOperatingHours * Qs * Term3 / (Me.msngFuelEfficiency / 100 * Cop) * (Ppmf * (1 - Eitrf) - Eitrf + 1) + Ci * PB + Ci * (Aimf * Term3) * (1 - Eitrf) - Eitrf * (Term1 + Term2) + (Qs * Cwo * (Wocf / 12000) * Me.msngOperatingHours * Term4 * (1 - Eitrf))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Builds CostData from FEAratio.dta in the program folder. The file holds one line of up to 18
+    ''' comma-separated thicknesses, then 27 lines of labor ratios (rows 0 to 25 for pipe sizes, row
+    ''' 26 for flat board). Four blocks follow, each a line whose first field is an insulation type
+    ''' followed by 27 lines of material ratios. An error before ClearCostData leaves the existing
+    ''' cost data in place. IsCostDataLoaded is set only after every row is written.
+    ''' </summary>
+    Public Sub GetFEA()
+        Dim BmMat As Single
+        Dim BMFac As Single
+        Dim Counter As Integer
+        Dim tmpIntFirstCount As Integer
+        Dim tmpIntFEAMaterialFirstIndex As Integer
+        Dim tmpSurface As Single(,) = New Single(30, 20) {}
+        Dim tmpIntegerVal As Integer
+        Dim tmpMaterial As Single(,) = New Single(30, 20) {}
+        Dim FEAData As System.IO.StreamReader
+        Dim SplitPiece As String()
+        Dim FEAStr As String
+        Dim FEACostPerInch(17) As Single
+        Dim tmpIntFirstIndex As Integer
+        Dim tmpIntFEAInsulationTypeSecondIndex As Integer
+        On Error GoTo ErrorHandler
+
+        If Not Microsoft.VisualBasic.FileIO.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\FEAratio.dta") Then
+            MsgBox("File FEAratio.dta cannot be found in the 3E Plus program directory.  This program will terminate.")
+            Exit Sub
+        End If
+
+        FEAStr = ""
+        FEAData = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\FEARatio.dta")
+        FEAStr = FEAStr & FEAData.ReadLine()
+        SplitPiece = Split(FEAStr, ",")
+
+        ' Each value is converted to Single using the current culture. A 19th value overflows
+        ' FEACostPerInch and ends the method at the handler.
+        For tmpIntFirstIndex = LBound(SplitPiece) To UBound(SplitPiece)
+            SplitPiece(tmpIntFirstIndex) = Trim(SplitPiece(tmpIntFirstIndex))
+            FEACostPerInch(tmpIntFirstIndex) = SplitPiece(tmpIntFirstIndex)
+        Next
+
+        ' A zero labor rate or productivity factor falls back to a default. The factor is a
+        ' percentage and is divided by 100 below.
+        If Me.msngLaborRate = 0 Then
+            Me.msngLaborRate = 38.35
+        End If
+
+        If Me.msngRegionalProductivityFactor = 0 Then
+            Me.msngRegionalProductivityFactor = 100
+        End If
+
+        ' Types 1 and 2 share factors. Types outside 1 to 4 get 1 and a warning.
+        Select Case Me.mInsulationMaterial.InsulationType
+            Case 1
+                Me.msngFEAPipeCostFactor = 0.87
+                Me.msngFEABoardCostFactor = 0.92
+            Case 2
+                Me.msngFEAPipeCostFactor = 0.87
+                Me.msngFEABoardCostFactor = 0.92
+            Case 3
+                Me.msngFEAPipeCostFactor = 1
+                Me.msngFEABoardCostFactor = 1
+            Case 4
+                Me.msngFEAPipeCostFactor = 1.15
+                Me.msngFEABoardCostFactor = 1.1
+            Case Else
+                MsgBox(" The FEA procedure cannot supply estimated cost information for type OTHER insulation material")
+                Me.msngFEAPipeCostFactor = 1
+                Me.msngFEABoardCostFactor = 1
+        End Select
+
+        ' If either unit cost is zero, both are replaced by the defaults for the insulation type.
+        If Me.msngPipeInsulationCost = 0 Or Me.msngBoardInsulationCost = 0 Then
+            Select Case Me.mInsulationMaterial.InsulationType
+                Case 1
+                    Me.msngPipeInsulationCost = 4.97
+                    Me.msngBoardInsulationCost = 1.71
+                Case 2
+                    Me.msngPipeInsulationCost = 4.97
+                    Me.msngBoardInsulationCost = 1.71
+                Case 3
+                    Me.msngPipeInsulationCost = 4.88
+                    Me.msngBoardInsulationCost = 1.9
+                Case 4
+                    Me.msngPipeInsulationCost = 4.63
+                    Me.msngBoardInsulationCost = 1.92
+                Case Else
+                    Me.msngPipeInsulationCost = 5
+                    Me.msngBoardInsulationCost = 2
+
+            End Select
+        End If
+
+        ' Labor multipliers: cost factor × productivity/100 × labor rate × 0.012, BMFac for pipe
+        ' rows and BmMat for the board row. Example: 0.87, 100 % and 38.35 give about 0.4004.
+        BMFac = (Me.msngFEAPipeCostFactor * Me.msngRegionalProductivityFactor / 100) * Me.msngLaborRate * 0.012
+        BmMat = (Me.msngFEABoardCostFactor * Me.msngRegionalProductivityFactor / 100) * Me.msngLaborRate * 0.012
+
+        For Counter = 0 To 26
+            FEAStr = FEAData.ReadLine()
+            SplitPiece = Split(FEAStr, ",")
+            For tmpIntFirstCount = LBound(SplitPiece) To UBound(SplitPiece)
+                SplitPiece(tmpIntFirstCount) = Trim(SplitPiece(tmpIntFirstCount))
+                tmpSurface(Counter, tmpIntFirstCount) = SplitPiece(tmpIntFirstCount)
+
+                ' Row 26 is the board row and uses the board multiplier; the pipe rows use the
+                ' pipe one.
+                If Counter = 26 Then
+                    tmpSurface(Counter, tmpIntFirstCount) = tmpSurface(Counter, tmpIntFirstCount) * BmMat
+                Else
+                    tmpSurface(Counter, tmpIntFirstCount) = tmpSurface(Counter, tmpIntFirstCount) * BMFac
+                End If
+
+                If Counter = 16 Then
+                    Debug.Print(tmpSurface(Counter, tmpIntFirstCount))
+                End If
+
+            Next
+        Next
+
+        For tmpIntFEAMaterialFirstIndex = 1 To 4
+            FEAStr = FEAData.ReadLine()
+            SplitPiece = Split(FEAStr, ",")
+            For tmpIntFirstCount = LBound(SplitPiece) To UBound(SplitPiece)
+                SplitPiece(tmpIntFirstCount) = Trim(SplitPiece(tmpIntFirstCount))
+            Next
+
+            tmpIntegerVal = SplitPiece(0)
+
+            ' Blocks for other insulation types are skipped by reading past their 27 lines.
+            If tmpIntegerVal <> mInsulationMaterial.InsulationType Then
+                For Counter = 1 To 27
+                    FEAStr = FEAData.ReadLine()
+                Next
+            Else
+                For Counter = 0 To 26
+                    FEAStr = FEAData.ReadLine()
+                    SplitPiece = Split(FEAStr, ",")
+                    For tmpIntFEAInsulationTypeSecondIndex = LBound(SplitPiece) To UBound(SplitPiece)
+                        SplitPiece(tmpIntFEAInsulationTypeSecondIndex) = Trim(SplitPiece(tmpIntFEAInsulationTypeSecondIndex))
+                        tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) = SplitPiece(tmpIntFEAInsulationTypeSecondIndex)
+                        ' Zero ratios stay zero. Nonzero board ratios become ratio × board cost +
+                        ' labor, and positive pipe ratios become ratio × pipe cost + labor. Pipe
+                        ' results under 0.5, including those from negative ratios, are set to 0,
+                        ' which the later Cost > 0 filters treat as unavailable.
+                        If tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) <> 0 Then
+                            If Counter = 26 Then
+                                tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) = tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) * Me.msngBoardInsulationCost + tmpSurface(Counter, tmpIntFEAInsulationTypeSecondIndex)
+                            Else
+                                If tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) > 0 Then
+                                    tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) = tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) * Me.msngPipeInsulationCost + tmpSurface(Counter, tmpIntFEAInsulationTypeSecondIndex)
+                                End If
+
+                                If tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) < 0.5 Then
+                                    tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) = 0
+                                End If
+                            End If
+                        End If
+                    Next
+                Next
+            End If
+        Next
+
+        CostData.ClearCostData()
+
+        ' Surfaces 1 to 27 take rows 0 to 26, so the vertical flat surface takes board row 26, and
+        ' surfaces 28 and 29 reuse that row. Row 0 of each surface stays at zero thickness and
+        ' cost as the bare case. Rows 1 to 18 take the thickness list in order.
+        For Counter = 0 To 28
+            CostData.data(Counter + 1, 0).Thickness = 0
+            CostData.data(Counter + 1, 0).Cost = 0
+            If Counter < 27 Then
+                For tmpIntFEAInsulationTypeSecondIndex = 0 To 17
+                    CostData.data(Counter + 1, tmpIntFEAInsulationTypeSecondIndex + 1).Thickness = FEACostPerInch(tmpIntFEAInsulationTypeSecondIndex)
+                    CostData.data(Counter + 1, tmpIntFEAInsulationTypeSecondIndex + 1).Cost = tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex)
+                Next
+            Else
+                For tmpIntFEAInsulationTypeSecondIndex = 0 To 17
+                    CostData.data(Counter + 1, tmpIntFEAInsulationTypeSecondIndex + 1).Thickness = FEACostPerInch(tmpIntFEAInsulationTypeSecondIndex)
+                    CostData.data(Counter + 1, tmpIntFEAInsulationTypeSecondIndex + 1).Cost = tmpMaterial(26, tmpIntFEAInsulationTypeSecondIndex)
+                Next
+            End If
+        Next
+
+        CostData.IsCostDataLoaded = True
+        Exit Sub
+ErrorHandler:
+
+    End Sub
+
+    ''' <summary>
+    ''' Defaults for a new report: no surface selected, report saved, hot surface, new installation.
+    ''' </summary>
+    Private Sub Class_Initialize_Renamed()
+        Dim Count As Short
+
+        For Count = 0 To 28
+            mSelectedSurfaces(Count) = False
+        Next
+
+        mbSaveReport = True
+        mbIsHotSurface = True
+        mbIsNew = True
+    End Sub
+
+    Public Sub New()
+        MyBase.New()
+        Class_Initialize_Renamed()
+    End Sub
+End Class
