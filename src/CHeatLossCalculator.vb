@@ -259,7 +259,7 @@ Friend Class CHeatLossCalculator
 	End Function
 
 	'---
-	Private Sub Dp()
+	Public Sub Dp()
 		Dim Xx, LogpDew, dXx As Single
 		Dim Iter As Short
 		Dim Lp2, Del As Single
@@ -892,7 +892,7 @@ Ge_Iter:
     Public Function Logp(ByRef Xx As Single) As Single
 		' Log10 of saturation vapour pressure as a function of Xx = 273.16 / T(K), the variable
 		' Theta produces.
-		Logp = 10.79574 * (1.0# - Xx) - 5.028 * Log10(Xx) + 0.000150475 * (1.0# - 10.0# ^ (-8.29692 * (1.0# / Xx - 1.0#))) + 0.00042873 * (10 ^ (4.76955 * (1.0# - Xx)) - 1.0#) + 0.78614
+		Logp = 10.79574 * (1.0# - Xx) + 5.028 * Log10(Xx) + 0.000150475 * (1.0# - 10.0# ^ (-8.29692 * (1.0# / Xx - 1.0#))) + 0.00042873 * (10 ^ (4.76955 * (1.0# - Xx)) - 1.0#) + 0.78614
     End Function
     Public Function Log10(ByRef Xx As Single) As Single
         Log10 = Math.Log(Xx) / Math.Log(10.0#)

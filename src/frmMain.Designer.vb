@@ -205,8 +205,11 @@
 	Public WithEvents cboJacketMaterials As System.Windows.Forms.ComboBox
 	Public WithEvents lblInsulations As System.Windows.Forms.Label
 	Public WithEvents cboInsulations As System.Windows.Forms.ComboBox
+	Public WithEvents cmdAddLayer As System.Windows.Forms.Button
+	Public WithEvents cmdRemoveLayer As System.Windows.Forms.Button
 	Public WithEvents fraOutput As System.Windows.Forms.GroupBox
 	Public WithEvents flxResults As System.Windows.Forms.DataGridView
+	Public WithEvents cmdCalculate As System.Windows.Forms.Button
 	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
 		Me.MainMenu1 = New System.Windows.Forms.MenuStrip()
 		Me.mnuFile = New System.Windows.Forms.ToolStripMenuItem()
@@ -397,8 +400,11 @@
 		Me.cboJacketMaterials = New System.Windows.Forms.ComboBox()
 		Me.lblInsulations = New System.Windows.Forms.Label()
 		Me.cboInsulations = New System.Windows.Forms.ComboBox()
+		Me.cmdAddLayer = New System.Windows.Forms.Button()
+		Me.cmdRemoveLayer = New System.Windows.Forms.Button()
 		Me.fraOutput = New System.Windows.Forms.GroupBox()
 		Me.flxResults = New System.Windows.Forms.DataGridView()
+		Me.cmdCalculate = New System.Windows.Forms.Button()
 		Me.SuspendLayout()
 		'
 		'mnuFileExit
@@ -1961,6 +1967,8 @@
 		Me.pnlLayers.Controls.Add(Me.cboJacketMaterials)
 		Me.pnlLayers.Controls.Add(Me.lblInsulations)
 		Me.pnlLayers.Controls.Add(Me.cboInsulations)
+		Me.pnlLayers.Controls.Add(Me.cmdAddLayer)
+		Me.pnlLayers.Controls.Add(Me.cmdRemoveLayer)
 		'
 		'flxInsulationLayers
 		'
@@ -2023,12 +2031,28 @@
 		Me.cboInsulations.TabIndex = 183
 		Me.cboInsulations.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
 		'
+		'cmdAddLayer
+		'
+		Me.cmdAddLayer.Location = New System.Drawing.Point(105, 207)
+		Me.cmdAddLayer.Name = "cmdAddLayer"
+		Me.cmdAddLayer.Size = New System.Drawing.Size(100, 25)
+		Me.cmdAddLayer.TabIndex = 184
+		Me.cmdAddLayer.Text = "Add Layer"
+		'
+		'cmdRemoveLayer
+		'
+		Me.cmdRemoveLayer.Location = New System.Drawing.Point(210, 207)
+		Me.cmdRemoveLayer.Name = "cmdRemoveLayer"
+		Me.cmdRemoveLayer.Size = New System.Drawing.Size(110, 25)
+		Me.cmdRemoveLayer.TabIndex = 185
+		Me.cmdRemoveLayer.Text = "Remove Layer"
+		'
 		'fraOutput
 		'
 		Me.fraOutput.Location = New System.Drawing.Point(560, 410)
 		Me.fraOutput.Name = "fraOutput"
 		Me.fraOutput.Size = New System.Drawing.Size(430, 245)
-		Me.fraOutput.TabIndex = 184
+		Me.fraOutput.TabIndex = 186
 		Me.fraOutput.Text = "Results"
 		Me.fraOutput.Controls.Add(Me.flxResults)
 		'
@@ -2037,13 +2061,21 @@
 		Me.flxResults.Location = New System.Drawing.Point(5, 18)
 		Me.flxResults.Name = "flxResults"
 		Me.flxResults.Size = New System.Drawing.Size(420, 220)
-		Me.flxResults.TabIndex = 185
+		Me.flxResults.TabIndex = 187
 		Me.flxResults.AllowUserToAddRows = False
 		Me.flxResults.AllowUserToDeleteRows = False
 		Me.flxResults.ReadOnly = True
 		Me.flxResults.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
 		Me.flxResults.RowHeadersVisible = False
 		Me.flxResults.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+		'
+		'cmdCalculate
+		'
+		Me.cmdCalculate.Location = New System.Drawing.Point(10, 660)
+		Me.cmdCalculate.Name = "cmdCalculate"
+		Me.cmdCalculate.Size = New System.Drawing.Size(120, 28)
+		Me.cmdCalculate.TabIndex = 188
+		Me.cmdCalculate.Text = "Calculate"
 		'
 		'frmMain
 		'
@@ -2061,6 +2093,7 @@
 		Me.Controls.Add(Me.pnlConditions)
 		Me.Controls.Add(Me.pnlLayers)
 		Me.Controls.Add(Me.fraOutput)
+		Me.Controls.Add(Me.cmdCalculate)
 		Me.ResumeLayout(False)
 		Me.PerformLayout()
 	End Sub

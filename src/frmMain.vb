@@ -72,6 +72,10 @@ NoExcel:
         flxInsulationLayers.Columns(2).HeaderText = "Material"
         flxInsulationLayers.Columns(3).HeaderText = "Locked"
         flxInsulationLayers.Columns(4).HeaderText = "Thickness"
+        'Only the Locked and Thickness cells are edited
+        flxInsulationLayers.Columns(0).ReadOnly = True
+        flxInsulationLayers.Columns(1).ReadOnly = True
+        flxInsulationLayers.Columns(2).ReadOnly = True
         flxInsulationLayers.Rows.Add(0, "Base Metal")
         flxInsulationLayers.Rows.Add(1, "Insulation", "", "Vary")
         flxInsulationLayers.Rows.Add("", "Jacket Material")
@@ -144,6 +148,318 @@ NoExcel:
     Private Sub cboSystemUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSystemUnits.SelectedIndexChanged
         mcApplication.SystemUnits = cboSystemUnits.SelectedIndex
     End Sub
+
+#Region "Layers"
+    Private Sub cboBaseMetals_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboBaseMetals.SelectedIndexChanged
+        flxInsulationLayers.Item(2, 0).Value = cboBaseMetals.Text
+    End Sub
+
+    Private Sub cboJacketMaterials_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboJacketMaterials.SelectedIndexChanged
+        Dim cJacketMaterial As CJacketMaterial
+
+        For Each cJacketMaterial In mcApplication.JacketMaterials
+            If cJacketMaterial.ID = VB6.GetItemData(cboJacketMaterials, cboJacketMaterials.SelectedIndex) Then
+                'Emittance, a space and the name, as OpenJob and SaveJob match it
+                flxInsulationLayers.Item(2, flxInsulationLayers.Rows.Count - 1).Value = cJacketMaterial.Emittance & " " & cJacketMaterial.Name
+                Exit For
+            End If
+        Next cJacketMaterial
+    End Sub
+
+    ''' <summary>
+    ''' Adds the insulation chosen in cboInsulations as a fixed layer before the jacket.
+    ''' </summary>
+    Private Sub cmdAddLayer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddLayer.Click
+        If cboInsulations.SelectedIndex < 0 Then Exit Sub
+        flxInsulationLayers.Rows.Insert(flxInsulationLayers.Rows.Count - 1, flxInsulationLayers.Rows.Count - 1, "Insulation", cboInsulations.Text, "Fix", IIf(mbShownSI, "25", "1"))
+    End Sub
+
+    ''' <summary>
+    ''' Removes the selected insulation layer and numbers the layers after it again.
+    ''' </summary>
+    Private Sub cmdRemoveLayer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRemoveLayer.Click
+        Dim lRow As Integer
+
+        If flxInsulationLayers.CurrentRow Is Nothing Then Exit Sub
+        If flxInsulationLayers.CurrentRow.Cells(1).Value <> "Insulation" Then Exit Sub
+        flxInsulationLayers.Rows.Remove(flxInsulationLayers.CurrentRow)
+        For lRow = 1 To flxInsulationLayers.Rows.Count - 2
+            flxInsulationLayers.Item(0, lRow).Value = lRow
+        Next lRow
+    End Sub
+#End Region
+
+#Region "Calculations"
+    Private Sub cmdCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCalculate.Click
+        If mlCurrentCategory = 1 Then CalculateInsulationThickness()
+    End Sub
+
+    ''' <summary>
+    ''' Names the first box that holds no number, or returns "" when all do.
+    ''' </summary>
+    Private Function NotANumber(ByVal ParamArray txtBoxes() As TextBox) As String
+        Dim txtBox As TextBox
+
+        For Each txtBox In txtBoxes
+            If Not IsNumeric(txtBox.Text) Then
+                If txtBox.Parent.Controls.ContainsKey("lbl" & Mid(txtBox.Name, 4)) Then Return txtBox.Parent.Controls("lbl" & Mid(txtBox.Name, 4)).Text
+                Return txtBox.Parent.Controls("opt" & Mid(txtBox.Name, 4)).Text
+            End If
+        Next txtBox
+        Return ""
+    End Function
+
+    ''' <summary>
+    ''' A box's number in English units (°F, inches, mph, Btu/hr/ft²); SI screens go through ToEnglish.
+    ''' </summary>
+    Private Function EnglishValue(ByVal txtBox As TextBox, ByVal ToEnglish As Func(Of Single, Single)) As Single
+        If mbShownSI Then Return ToEnglish(CSng(txtBox.Text))
+        Return CSng(txtBox.Text)
+    End Function
+
+    ''' <summary>
+    ''' Fills the calculator from the screen: geometry, pipe or tube, duct, conditions, base metal,
+    ''' jacket and one copy of each insulation layer. Returns the index of the first layer set to
+    ''' Vary (0 when all are fixed), or -1 when a field is not a number.
+    ''' </summary>
+    Private Function FillHeatLossCalculator() As Integer
+        Dim cBaseMetal As CBaseMetal
+        Dim cJacketMaterial As CJacketMaterial
+        Dim cInsulation As CInsulation
+        Dim cLayer As CInsulation
+        Dim lRow As Integer
+        Dim sField As String
+
+        sField = NotANumber(txtProcessTemp, txtAmbientTemp, txtWindSpeed, txtHoursPerYear)
+        If sField = "" And SelectedGeometry().ID >= 8 Then sField = NotANumber(txtDuctWidth, txtDuctDepth)
+        For lRow = 1 To flxInsulationLayers.Rows.Count - 2
+            If sField = "" And Not IsNumeric(flxInsulationLayers.Item(4, lRow).Value) Then sField = "Thickness of layer " & lRow
+        Next lRow
+        If sField <> "" Then
+            MsgBox(sField & " is not a number.")
+            Return -1
+        End If
+
+        FillHeatLossCalculator = 0
+        With mcApplication.HeatLossCalculator
+            .CalculationType = cboInsulationThicknessCalculationType.SelectedIndex
+            .SurfaceGeometry = SelectedGeometry()
+            .Pipe = Nothing
+            .Tube = Nothing
+            Select Case .SurfaceGeometry.ID
+                Case 1, 2
+                    .Pipe = mcApplication.Pipes.Item(cboPipeSize.SelectedIndex + 1)
+                Case 3, 4
+                    .Tube = mcApplication.Tubes.Item(cboPipeSize.SelectedIndex + 1)
+                Case 8, 9
+                    .DuctWidth = EnglishValue(txtDuctWidth, Function(v) MMToInches(v))
+                    .DuctDepth = EnglishValue(txtDuctDepth, Function(v) MMToInches(v))
+            End Select
+            .ProcessTemp = EnglishValue(txtProcessTemp, Function(v) CToF(v))
+            .AmbientTemp = EnglishValue(txtAmbientTemp, Function(v) CToF(v))
+            .WindSpeed = EnglishValue(txtWindSpeed, Function(v) WindSpeedToImperial(v))
+            .HoursPerYear = CSng(txtHoursPerYear.Text)
+            .InsulationOD = -1
+
+            For Each cBaseMetal In mcApplication.BaseMetals
+                If cBaseMetal.Name = flxInsulationLayers.Item(2, 0).Value Then .BaseMetal = cBaseMetal
+            Next cBaseMetal
+            For Each cJacketMaterial In mcApplication.JacketMaterials
+                If cJacketMaterial.Emittance & " " & cJacketMaterial.Name = flxInsulationLayers.Item(2, flxInsulationLayers.Rows.Count - 1).Value Then .JacketMaterial = cJacketMaterial
+            Next cJacketMaterial
+
+            Do While .InsulationLayers.Count > 0
+                .InsulationLayers.Remove(1)
+            Loop
+            For lRow = 1 To flxInsulationLayers.Rows.Count - 2
+                For Each cInsulation In mcApplication.Insulations
+                    If cInsulation.Name = flxInsulationLayers.Item(2, lRow).Value Then
+                        'Each layer is a copy, so that it keeps its own thickness
+                        cLayer = New CInsulation
+                        cInsulation.Copy(cLayer)
+                        cLayer.Thickness = CSng(flxInsulationLayers.Item(4, lRow).Value)
+                        If mbShownSI Then cLayer.Thickness = MMToInches(cLayer.Thickness)
+                        .InsulationLayers.Add(cLayer)
+                        If FillHeatLossCalculator = 0 And flxInsulationLayers.Item(3, lRow).Value <> "Fix" Then FillHeatLossCalculator = .InsulationLayers.Count
+                        Exit For
+                    End If
+                Next cInsulation
+            Next lRow
+        End With
+    End Function
+
+    ''' <summary>
+    ''' Runs the calculation type chosen on the calculation screen: one solve per thickness of the
+    ''' varied layer (or one as entered), shown in flxResults; types 1 to 3 then select the
+    ''' thinnest row that meets their limit.
+    ''' </summary>
+    Private Sub CalculateInsulationThickness()
+        Dim cCalculator As CHeatLossCalculator = mcApplication.HeatLossCalculator
+        Dim cNominalThickness As CNominalThickness
+        Dim colThicknesses As New Collection
+        Dim lVaryLayer As Integer
+        Dim lRow As Integer
+        Dim lNumber As Integer
+        Dim sngThickness As Single
+        Dim sngLargest As Single
+        Dim sngIncrement As Single
+        Dim sngSurfaceTemp As Single
+        Dim sngHeatFlow As Single
+        Dim sngLimit As Single
+        Dim sField As String = ""
+        Dim bPerArea As Boolean
+
+        lVaryLayer = FillHeatLossCalculator()
+        If lVaryLayer < 0 Then Exit Sub
+
+        'The limit of the calculation type, in English units
+        Select Case cCalculator.CalculationType
+            Case 1
+                sField = NotANumber(txtMaxSurfaceTemp)
+                If sField = "" Then sngLimit = EnglishValue(txtMaxSurfaceTemp, Function(v) CToF(v))
+                cCalculator.MaxSurfaceTemp = sngLimit
+            Case 2
+                If optDewPoint.Checked Then
+                    sField = NotANumber(txtDewPoint)
+                    If sField = "" Then cCalculator.DewPointTemp = EnglishValue(txtDewPoint, Function(v) CToF(v))
+                ElseIf optWetBulbTemperature.Checked Then
+                    sField = NotANumber(txtWetBulbTemperature)
+                    If sField = "" Then
+                        cCalculator.RelativeHumidity = RelativeHumidityFromWetBulb(cCalculator.AmbientTemp, EnglishValue(txtWetBulbTemperature, Function(v) CToF(v)))
+                        cCalculator.Dp()
+                    End If
+                Else
+                    sField = NotANumber(txtRelativeHumidity)
+                    If sField = "" Then
+                        cCalculator.RelativeHumidity = CSng(txtRelativeHumidity.Text)
+                        cCalculator.Dp()
+                    End If
+                End If
+                sngLimit = cCalculator.DewPointTemp
+            Case 3
+                sField = NotANumber(txtHeatFlowLimit)
+                If sField = "" Then sngLimit = EnglishValue(txtHeatFlowLimit, Function(v) HeatFlowToImperial(v))
+                cCalculator.HeatFlowLimit = sngLimit
+        End Select
+        If sField = "" And lVaryLayer > 0 And mcApplication.SystemUnits = 2 Then sField = NotANumber(txtEvenIncrement)
+        If sField <> "" Then
+            MsgBox(sField & " is not a number.")
+            Exit Sub
+        End If
+
+        'The thicknesses of the varied layer, in inches
+        If lVaryLayer = 0 Then
+            colThicknesses.Add(0)
+        ElseIf mcApplication.SystemUnits = 2 Then
+            'Straight metric: multiples of the even increment up to the largest nominal thickness
+            sngIncrement = EnglishValue(txtEvenIncrement, Function(v) MMToInches(v))
+            For Each cNominalThickness In mcApplication.NominalThicknesses
+                If cNominalThickness.US > sngLargest Then sngLargest = cNominalThickness.US
+            Next cNominalThickness
+            sngThickness = sngIncrement
+            Do While sngThickness <= sngLargest And sngIncrement > 0
+                colThicknesses.Add(sngThickness)
+                sngThickness = sngThickness + sngIncrement
+            Loop
+        Else
+            'The nominal thicknesses of this pipe or tube, ascending, until they repeat or run out
+            On Error GoTo NoMoreThicknesses
+            For lNumber = 2 To mcApplication.NominalThicknesses.Count + 1
+                cNominalThickness = mcApplication.NextNominalThickness(lNumber, cCalculator.Pipe, cCalculator.Tube)
+                If colThicknesses.Count > 0 Then
+                    If cNominalThickness.US <= colThicknesses.Item(colThicknesses.Count) Then Exit For
+                End If
+                colThicknesses.Add(cNominalThickness.US)
+            Next lNumber
+NoMoreThicknesses:
+            On Error GoTo 0
+        End If
+
+        bPerArea = (cCalculator.SurfaceGeometry.ID >= 5 And cCalculator.SurfaceGeometry.ID <= 7) Or (cCalculator.CalculationType = 3 And cCalculator.SurfaceGeometry.ID <= 4)
+        CreateOutputFrame(0)
+        SetResultsColumns(4)
+        SetResultsRows(colThicknesses.Count)
+        flxResults.Columns(0).HeaderText = IIf(mbShownSI, "Thickness (mm)", "Thickness (in)")
+        flxResults.Columns(1).HeaderText = IIf(mbShownSI, "Surface Temp. (°C)", "Surface Temp. (°F)")
+        flxResults.Columns(2).HeaderText = "Heat Flow (" & IIf(mbShownSI, "W/m", "Btu/hr/ft") & IIf(bPerArea, "²)", ")")
+        flxResults.Columns(3).HeaderText = "Heat Flow (" & IIf(mbShownSI, "kWh/m", "kBtu/ft") & IIf(bPerArea, "²/yr)", "/yr)")
+
+        lNumber = -1
+        For lRow = 0 To colThicknesses.Count - 1
+            With cCalculator
+                If lVaryLayer = 0 Then
+                    sngThickness = 0
+                    For Each cLayer As CInsulation In .InsulationLayers
+                        sngThickness = sngThickness + cLayer.Thickness
+                    Next cLayer
+                ElseIf mcApplication.SystemUnits = 2 Then
+                    sngThickness = colThicknesses.Item(lRow + 1)
+                    .InsulationLayers.Item(lVaryLayer).Thickness = sngThickness
+                Else
+                    sngThickness = colThicknesses.Item(lRow + 1)
+                    .InsulationLayers.Item(lVaryLayer).Thickness = mcApplication.GetInsulationThickness(.SurfaceGeometry.ID, .InsulationLayers.Item(lVaryLayer).Name, sngThickness, mcApplication.SystemUnits, .Pipe, .Tube)
+                    'The table's outer diameter holds for a single layer only
+                    If .InsulationLayers.Count = 1 Then .InsulationOD = mcApplication.GetInsulationOD(.SurfaceGeometry.ID, .InsulationLayers.Item(lVaryLayer).Name, sngThickness, .Pipe, .Tube)
+                End If
+                .Solve()
+
+                If .InsulationLayers.Count = 0 Then
+                    sngSurfaceTemp = .BaseMetal.OutsideTemp
+                Else
+                    sngSurfaceTemp = .InsulationLayers.Item(.InsulationLayers.Count).OutsideTemp
+                End If
+                sngHeatFlow = .UnitHeatFlow
+            End With
+
+            If mbShownSI Then
+                flxResults.Item(0, lRow).Value = VB6.Format(InchesToMM(sngThickness), "0")
+                flxResults.Item(1, lRow).Value = VB6.Format(FToC(sngSurfaceTemp), "0.0")
+                flxResults.Item(2, lRow).Value = VB6.Format(IIf(bPerArea, HeatFlowToSI(sngHeatFlow), HeatFlowToSILinear(sngHeatFlow)), "0.0")
+                flxResults.Item(3, lRow).Value = VB6.Format(IIf(bPerArea, HeatFlowToSI(sngHeatFlow), HeatFlowToSILinear(sngHeatFlow)) * cCalculator.HoursPerYear / 1000, "0")
+            Else
+                flxResults.Item(0, lRow).Value = VB6.Format(sngThickness, "0.0#")
+                flxResults.Item(1, lRow).Value = VB6.Format(sngSurfaceTemp, "0.0")
+                flxResults.Item(2, lRow).Value = VB6.Format(sngHeatFlow, "0.0")
+                flxResults.Item(3, lRow).Value = VB6.Format(sngHeatFlow * cCalculator.HoursPerYear / 1000, "0")
+            End If
+
+            'The thinnest row that meets the limit
+            If lNumber < 0 Then
+                Select Case cCalculator.CalculationType
+                    Case 1
+                        If sngSurfaceTemp <= sngLimit Then lNumber = lRow
+                    Case 2
+                        If sngSurfaceTemp >= sngLimit Then lNumber = lRow
+                    Case 3
+                        If Math.Abs(sngHeatFlow) <= sngLimit Then lNumber = lRow
+                End Select
+            End If
+        Next lRow
+
+        UpdateSelection(lNumber)
+        If cCalculator.CalculationType > 0 And lNumber < 0 Then MsgBox("No thickness in the list meets the " & cboInsulationThicknessCalculationType.Text & " limit.")
+    End Sub
+
+    ''' <summary>
+    ''' Relative humidity (%) of air at DryBulb whose wet bulb reads WetBulb (both °F), from the
+    ''' psychrometer equation at sea level with Magnus's saturation pressure.
+    ''' </summary>
+    Private Function RelativeHumidityFromWetBulb(ByVal DryBulb As Single, ByVal WetBulb As Single) As Single
+        Dim dDry As Double = FToC(DryBulb)
+        Dim dWet As Double = FToC(WetBulb)
+        Dim dVapourPressure As Double
+
+        dVapourPressure = SaturationPressure(dWet) - 0.00066 * (1 + 0.00115 * dWet) * 101.325 * (dDry - dWet)
+        Return 100 * dVapourPressure / SaturationPressure(dDry)
+    End Function
+
+    ''' <summary>
+    ''' Saturation vapour pressure of water in kPa at a temperature in °C.
+    ''' </summary>
+    Private Function SaturationPressure(ByVal Temperature As Double) As Double
+        Return 0.61094 * Math.Exp(17.625 * Temperature / (Temperature + 243.04))
+    End Function
+#End Region
 
 #Region "Navigation"
     ''' <summary>

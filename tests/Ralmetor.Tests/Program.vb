@@ -7,4 +7,44 @@ Module Program
         If Not frm.Visible Then frm.Show()
         Return frm
     End Function
+
+    ''' <summary>
+    ''' Opens the default job again, so that each test starts from the screen the program starts with.
+    ''' </summary>
+    Public Function DefaultJob() As frmMain
+        Dim frm As frmMain = Started()
+        mcApplication.JobPath = Ralmetor.My.MyProject.Application.Info.DirectoryPath & "\Default.3e+"
+        mcApplication.OpenJob()
+        Return frm
+    End Function
+
+    ''' <summary>
+    ''' Column Column of flxResults, as numbers.
+    ''' </summary>
+    Public Function ResultColumn(ByVal frm As frmMain, ByVal Column As Integer) As Double()
+        Return Enumerable.Range(0, frm.flxResults.RowCount).Select(Function(r) CDbl(frm.flxResults.Item(Column, r).Value)).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Runs Action, closing each message box it shows; returns the boxes' texts, one a line.
+    ''' </summary>
+    Public Function Messages(ByVal Action As Action) As String
+        Dim sTexts As String = ""
+        Dim tmrClose As New Timer With {.Interval = 100}
+
+        AddHandler tmrClose.Tick, Sub()
+                                      For Each frmOpen As Form In Application.OpenForms
+                                          Dim fText = frmOpen.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                          If fText IsNot Nothing AndAlso frmOpen.Visible Then
+                                              sTexts &= fText.GetValue(frmOpen) & vbLf
+                                              frmOpen.Close()
+                                              Exit For
+                                          End If
+                                      Next
+                                  End Sub
+        tmrClose.Start()
+        Action()
+        tmrClose.Dispose()
+        Return sTexts
+    End Function
 End Module
