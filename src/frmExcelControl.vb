@@ -5,7 +5,7 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 
 Partial Friend Class frmExcelControl
 	Inherits System.Windows.Forms.Form
-    Private mxlApp As Object = New Object() 'Excel.Application
+    Private mxlApp As Object = mcApplication.ExcelApp 'Excel.Application
     Private mxlWorkbook As Object 'Excel.Workbook
     Private mxlWorksheet As Object 'Excel.Worksheet
 	Private msPath As String

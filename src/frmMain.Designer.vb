@@ -18,6 +18,7 @@
 	Private components As System.ComponentModel.IContainer
 	Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip
 	Public WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFileImport As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents mnuFileExit As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents mnuUnits As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents mnuUnitsEnglish As System.Windows.Forms.ToolStripMenuItem
@@ -213,6 +214,7 @@
 	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
 		Me.MainMenu1 = New System.Windows.Forms.MenuStrip()
 		Me.mnuFile = New System.Windows.Forms.ToolStripMenuItem()
+		Me.mnuFileImport = New System.Windows.Forms.ToolStripMenuItem()
 		Me.mnuFileExit = New System.Windows.Forms.ToolStripMenuItem()
 		Me.mnuUnits = New System.Windows.Forms.ToolStripMenuItem()
 		Me.mnuUnitsEnglish = New System.Windows.Forms.ToolStripMenuItem()
@@ -407,6 +409,11 @@
 		Me.cmdCalculate = New System.Windows.Forms.Button()
 		Me.SuspendLayout()
 		'
+		'mnuFileImport
+		'
+		Me.mnuFileImport.Name = "mnuFileImport"
+		Me.mnuFileImport.Text = "&Import from Excel..."
+		'
 		'mnuFileExit
 		'
 		Me.mnuFileExit.Name = "mnuFileExit"
@@ -414,7 +421,7 @@
 		'
 		'mnuFile
 		'
-		Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFileExit})
+		Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFileImport, Me.mnuFileExit})
 		Me.mnuFile.Name = "mnuFile"
 		Me.mnuFile.Text = "&File"
 		'

@@ -33,6 +33,7 @@ Friend Class frmMain
         mcApplication.bExcelInstalled = True
 NoExcel:
         On Error GoTo 0
+        mnuFileImport.Enabled = mcApplication.bExcelInstalled
 
         mcApplication.JobPath = My.Application.Info.DirectoryPath & "\Default.3e+"
         mcApplication.OpenJob()
@@ -608,6 +609,10 @@ NoMoreThicknesses:
         If Row >= 0 And Row < flxResults.RowCount Then flxResults.Rows(Row).Selected = True
     End Sub
 #End Region
+
+    Private Sub mnuFileImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileImport.Click
+        frmExcelControl.Show()
+    End Sub
 
     Private Sub mnuFileExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileExit.Click
         Me.Close()

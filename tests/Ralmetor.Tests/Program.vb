@@ -26,6 +26,26 @@ Module Program
     End Function
 
     ''' <summary>
+    ''' Runs Action, answering the file dialog it shows with Path, as a user who types the name and
+    ''' presses Open or Save.
+    ''' </summary>
+    Public Sub AnswerFileDialog(ByVal dlgFile As FileDialog, ByVal Path As String, ByVal Action As Action)
+        Dim tmrAnswer As New Timer With {.Interval = 100}
+        Dim Field = Function(Name As String) GetType(FileDialog).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dlgFile)
+
+        AddHandler tmrAnswer.Tick, Sub()
+                                       If Field("form") IsNot Nothing AndAlso CType(Field("form"), Form).Visible Then
+                                           tmrAnswer.Stop()
+                                           CType(Field("fileNameComboBox"), ComboBox).Text = Path
+                                           CType(Field("openSaveButton"), Button).PerformClick()
+                                       End If
+                                   End Sub
+        tmrAnswer.Start()
+        Action()
+        tmrAnswer.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Runs Action, closing each message box it shows; returns the boxes' texts, one a line.
     ''' </summary>
     Public Function Messages(ByVal Action As Action) As String

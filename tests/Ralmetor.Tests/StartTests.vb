@@ -1,7 +1,7 @@
 Public Class StartTests
     <Fact>
     Public Sub StartFillsListsFromConfigurationAndScreenFromDefaultJob()
-        Dim frm As frmMain = Started()
+        Dim frm As frmMain = DefaultJob()
 
         Assert.True(FileIO.FileSystem.FileExists(Ralmetor.My.MyProject.Computer.FileSystem.SpecialDirectories.MyDocuments & "/3EPlus/RalmetorConfig.xml"))
         Assert.Equal(26, frm.cboPipeSize.Items.Count)
@@ -19,7 +19,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub UnitsChangeConvertsTheShownValuesAndBack()
-        Dim frm As frmMain = Started()
+        Dim frm As frmMain = DefaultJob()
 
         frm.UnitsChange("SI")
         Assert.True(mcApplication.SI And mcApplication.Report.mbIsSI)
