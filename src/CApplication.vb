@@ -636,8 +636,8 @@ ExitSub:
                         ' Layer is the grid row this insulation is written to. Row 0 holds the
                         ' base metal and the last row holds the jacket.
                         lngRow = cAttribute.Value
-                        'Remove any rows
-                        Do While .flxInsulationLayers.Rows.Count > 4
+                        'Before the first layer, remove the rows of any earlier layers
+                        Do While lngRow = 1 And .flxInsulationLayers.Rows.Count > 3
                             .flxInsulationLayers.Rows.RemoveAt(2)
                         Loop
                         'Add this row

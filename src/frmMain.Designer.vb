@@ -18,6 +18,8 @@
 	Private components As System.ComponentModel.IContainer
 	Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip
 	Public WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFileOpen As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFileSave As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents mnuFileImport As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents mnuFileExit As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents mnuUnits As System.Windows.Forms.ToolStripMenuItem
@@ -211,9 +213,13 @@
 	Public WithEvents fraOutput As System.Windows.Forms.GroupBox
 	Public WithEvents flxResults As System.Windows.Forms.DataGridView
 	Public WithEvents cmdCalculate As System.Windows.Forms.Button
+	Public WithEvents dlgOpenJob As System.Windows.Forms.OpenFileDialog
+	Public WithEvents dlgSaveJob As System.Windows.Forms.SaveFileDialog
 	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
 		Me.MainMenu1 = New System.Windows.Forms.MenuStrip()
 		Me.mnuFile = New System.Windows.Forms.ToolStripMenuItem()
+		Me.mnuFileOpen = New System.Windows.Forms.ToolStripMenuItem()
+		Me.mnuFileSave = New System.Windows.Forms.ToolStripMenuItem()
 		Me.mnuFileImport = New System.Windows.Forms.ToolStripMenuItem()
 		Me.mnuFileExit = New System.Windows.Forms.ToolStripMenuItem()
 		Me.mnuUnits = New System.Windows.Forms.ToolStripMenuItem()
@@ -407,7 +413,19 @@
 		Me.fraOutput = New System.Windows.Forms.GroupBox()
 		Me.flxResults = New System.Windows.Forms.DataGridView()
 		Me.cmdCalculate = New System.Windows.Forms.Button()
+		Me.dlgOpenJob = New System.Windows.Forms.OpenFileDialog()
+		Me.dlgSaveJob = New System.Windows.Forms.SaveFileDialog()
 		Me.SuspendLayout()
+		'
+		'mnuFileOpen
+		'
+		Me.mnuFileOpen.Name = "mnuFileOpen"
+		Me.mnuFileOpen.Text = "&Open Job..."
+		'
+		'mnuFileSave
+		'
+		Me.mnuFileSave.Name = "mnuFileSave"
+		Me.mnuFileSave.Text = "&Save Job..."
 		'
 		'mnuFileImport
 		'
@@ -421,7 +439,7 @@
 		'
 		'mnuFile
 		'
-		Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFileImport, Me.mnuFileExit})
+		Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFileOpen, Me.mnuFileSave, Me.mnuFileImport, Me.mnuFileExit})
 		Me.mnuFile.Name = "mnuFile"
 		Me.mnuFile.Text = "&File"
 		'
@@ -2083,6 +2101,16 @@
 		Me.cmdCalculate.Size = New System.Drawing.Size(120, 28)
 		Me.cmdCalculate.TabIndex = 188
 		Me.cmdCalculate.Text = "Calculate"
+		'
+		'dlgOpenJob
+		'
+		Me.dlgOpenJob.DefaultExt = "3e+"
+		Me.dlgOpenJob.Filter = "Job Files (*.3e+)|*.3e+"
+		'
+		'dlgSaveJob
+		'
+		Me.dlgSaveJob.DefaultExt = "3e+"
+		Me.dlgSaveJob.Filter = "Job Files (*.3e+)|*.3e+"
 		'
 		'frmMain
 		'

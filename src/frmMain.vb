@@ -610,6 +610,19 @@ NoMoreThicknesses:
     End Sub
 #End Region
 
+    Private Sub mnuFileOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileOpen.Click
+        If dlgOpenJob.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        mcApplication.JobPath = dlgOpenJob.FileName
+        mcApplication.OpenJob()
+        ShowScreen()
+    End Sub
+
+    Private Sub mnuFileSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileSave.Click
+        If dlgSaveJob.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        mcApplication.JobPath = dlgSaveJob.FileName
+        mcApplication.SaveJob()
+    End Sub
+
     Private Sub mnuFileImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileImport.Click
         frmExcelControl.Show()
     End Sub
