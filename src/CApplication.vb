@@ -1395,7 +1395,7 @@ Err:
                         ' equal their load order: ID 5 reads the fifth insulation loaded. A
                         ' missing Active attribute, or an ID past the end of the collection, ends
                         ' the method without saving.
-                        cNodeItem.ChildNodes.Item(lngCounter).Attributes.Item("Active").Value = mcolInsulations.Item(CInt(cNodeItem.ChildNodes.Item(lngCounter).Attributes.GetNamedItem("ID").Value)).active
+                        cNodeItem.ChildNodes.Item(lngCounter).Attributes.GetNamedItem("Active").Value = mcolInsulations.Item(CInt(cNodeItem.ChildNodes.Item(lngCounter).Attributes.GetNamedItem("ID").Value)).active
                     End If
                 Next lngCounter
                 'Now Put in the ones from the collection
@@ -1470,7 +1470,7 @@ Err:
                     Else 'Just update the active field
                         ' Uses the same ID-as-position lookup as the insulation section, against
                         ' mcolBaseMetals.
-                        cNodeItem.ChildNodes.Item(lngCounter).Attributes.Item("Active").Value = mcolBaseMetals.Item(CInt(cNodeItem.ChildNodes.Item(lngCounter).Attributes.GetNamedItem("ID").Value)).active
+                        cNodeItem.ChildNodes.Item(lngCounter).Attributes.GetNamedItem("Active").Value = mcolBaseMetals.Item(CInt(cNodeItem.ChildNodes.Item(lngCounter).Attributes.GetNamedItem("ID").Value)).active
                     End If
                 Next lngCounter
                 For Each cBaseMetal In mcolBaseMetals
@@ -1509,7 +1509,7 @@ Err:
                         cNodeItem.RemoveChild(cNodeItem.ChildNodes.Item(lngCounter))
                     Else 'Just update the active field
                         ' Uses the same ID-as-position lookup against mcolJacketMaterials.
-                        cNodeItem.ChildNodes.Item(lngCounter).Attributes.Item("Active").Value = mcolJacketMaterials.Item(CInt(cNodeItem.ChildNodes.Item(lngCounter).Attributes.GetNamedItem("ID").Value)).active
+                        cNodeItem.ChildNodes.Item(lngCounter).Attributes.GetNamedItem("Active").Value = mcolJacketMaterials.Item(CInt(cNodeItem.ChildNodes.Item(lngCounter).Attributes.GetNamedItem("ID").Value)).active
                     End If
                 Next lngCounter
                 For Each cJacketMaterial In mcolJacketMaterials
@@ -1545,7 +1545,7 @@ Err:
                         cNodeItem.RemoveChild(cNodeItem.ChildNodes.Item(lngCounter))
                     Else
                         ' Uses the same ID-as-position lookup against mcolFuels.
-                        cNodeItem.ChildNodes.Item(lngCounter).Attributes.Item("Active").Value = mcolFuels.Item(CInt(cNodeItem.ChildNodes.Item(lngCounter).Attributes.GetNamedItem("ID").Value)).active
+                        cNodeItem.ChildNodes.Item(lngCounter).Attributes.GetNamedItem("Active").Value = mcolFuels.Item(CInt(cNodeItem.ChildNodes.Item(lngCounter).Attributes.GetNamedItem("ID").Value)).active
                     End If
                 Next lngCounter
                 For Each cFuel In mcolFuels

@@ -25,6 +25,11 @@
 	Public WithEvents mnuUnits As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents mnuUnitsEnglish As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents mnuUnitsSI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuMaterials As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuMaterialsAddInsulation As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuMaterialsEditInsulation As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuMaterialsAddFuel As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuMaterialsEditFuel As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents lblHeader As System.Windows.Forms.Label
 	Public WithEvents pnlCompany As System.Windows.Forms.Panel
 	Public WithEvents lblUserName As System.Windows.Forms.Label
@@ -225,6 +230,11 @@
 		Me.mnuUnits = New System.Windows.Forms.ToolStripMenuItem()
 		Me.mnuUnitsEnglish = New System.Windows.Forms.ToolStripMenuItem()
 		Me.mnuUnitsSI = New System.Windows.Forms.ToolStripMenuItem()
+		Me.mnuMaterials = New System.Windows.Forms.ToolStripMenuItem()
+		Me.mnuMaterialsAddInsulation = New System.Windows.Forms.ToolStripMenuItem()
+		Me.mnuMaterialsEditInsulation = New System.Windows.Forms.ToolStripMenuItem()
+		Me.mnuMaterialsAddFuel = New System.Windows.Forms.ToolStripMenuItem()
+		Me.mnuMaterialsEditFuel = New System.Windows.Forms.ToolStripMenuItem()
 		Me.lblHeader = New System.Windows.Forms.Label()
 		Me.pnlCompany = New System.Windows.Forms.Panel()
 		Me.lblUserName = New System.Windows.Forms.Label()
@@ -459,9 +469,35 @@
 		Me.mnuUnits.Name = "mnuUnits"
 		Me.mnuUnits.Text = "&Units"
 		'
+		'mnuMaterialsAddInsulation
+		'
+		Me.mnuMaterialsAddInsulation.Name = "mnuMaterialsAddInsulation"
+		Me.mnuMaterialsAddInsulation.Text = "Add Insulation..."
+		'
+		'mnuMaterialsEditInsulation
+		'
+		Me.mnuMaterialsEditInsulation.Name = "mnuMaterialsEditInsulation"
+		Me.mnuMaterialsEditInsulation.Text = "Edit Insulation..."
+		'
+		'mnuMaterialsAddFuel
+		'
+		Me.mnuMaterialsAddFuel.Name = "mnuMaterialsAddFuel"
+		Me.mnuMaterialsAddFuel.Text = "Add Fuel..."
+		'
+		'mnuMaterialsEditFuel
+		'
+		Me.mnuMaterialsEditFuel.Name = "mnuMaterialsEditFuel"
+		Me.mnuMaterialsEditFuel.Text = "Edit Fuel..."
+		'
+		'mnuMaterials
+		'
+		Me.mnuMaterials.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuMaterialsAddInsulation, Me.mnuMaterialsEditInsulation, Me.mnuMaterialsAddFuel, Me.mnuMaterialsEditFuel})
+		Me.mnuMaterials.Name = "mnuMaterials"
+		Me.mnuMaterials.Text = "&Materials"
+		'
 		'MainMenu1
 		'
-		Me.MainMenu1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuUnits})
+		Me.MainMenu1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuUnits, Me.mnuMaterials})
 		Me.MainMenu1.Location = New System.Drawing.Point(0, 0)
 		Me.MainMenu1.Name = "MainMenu1"
 		Me.MainMenu1.Size = New System.Drawing.Size(1000, 24)

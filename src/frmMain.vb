@@ -462,6 +462,89 @@ NoMoreThicknesses:
     End Function
 #End Region
 
+#Region "Materials"
+    Private Sub mnuMaterialsAddInsulation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMaterialsAddInsulation.Click
+        EditInsulation(Nothing)
+    End Sub
+
+    Private Sub mnuMaterialsEditInsulation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMaterialsEditInsulation.Click
+        If cboInsulations.SelectedIndex >= 0 Then EditInsulation(MaterialOf(cboInsulations, mcApplication.Insulations))
+    End Sub
+
+    Private Sub mnuMaterialsAddFuel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMaterialsAddFuel.Click
+        EditFuel(Nothing)
+    End Sub
+
+    Private Sub mnuMaterialsEditFuel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMaterialsEditFuel.Click
+        If cboFuelType.SelectedIndex >= 0 Then EditFuel(MaterialOf(cboFuelType, mcApplication.Fuels))
+    End Sub
+
+    ''' <summary>
+    ''' The entry of colMaterials whose ID the list's chosen item carries.
+    ''' </summary>
+    Private Function MaterialOf(ByVal cboList As ComboBox, ByVal colMaterials As Collection) As Object
+        Dim oMaterial As Object
+
+        For Each oMaterial In colMaterials
+            If oMaterial.ID = VB6.GetItemData(cboList, cboList.SelectedIndex) Then Return oMaterial
+        Next oMaterial
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' A new user entry of a materials collection: Active, created by the user, with the next free ID.
+    ''' </summary>
+    Private Function NewMaterial(ByVal oMaterial As Object, ByVal colMaterials As Collection) As Object
+        Dim oEntry As Object
+
+        oMaterial.ID = 1
+        For Each oEntry In colMaterials
+            If oEntry.ID >= oMaterial.ID Then oMaterial.ID = oEntry.ID + 1
+        Next oEntry
+        oMaterial.Active = True
+        oMaterial.CreatedBy = "User"
+        Return oMaterial
+    End Function
+
+    ''' <summary>
+    ''' Shows frmAddEditInsulation for cInsulation, or for a new insulation when it is Nothing.
+    ''' </summary>
+    Private Sub EditInsulation(ByVal cInsulation As CInsulation)
+        Dim frmEdit As New frmAddEditInsulation
+
+        frmEdit.mTempInsulation = If(cInsulation, NewMaterial(New CInsulation, mcApplication.Insulations))
+        frmEdit.LoadData()
+        ShowMaterialDialog(frmEdit, frmEdit.mTempInsulation, cInsulation Is Nothing, mcApplication.Insulations, cboInsulations)
+    End Sub
+
+    ''' <summary>
+    ''' Shows frmAddEditFuel for cFuel, or for a new fuel when it is Nothing.
+    ''' </summary>
+    Private Sub EditFuel(ByVal cFuel As CFuel)
+        Dim frmEdit As New frmAddEditFuel
+
+        frmEdit.mTempFuel = If(cFuel, NewMaterial(New CFuel, mcApplication.Fuels))
+        frmEdit.LoadData()
+        ShowMaterialDialog(frmEdit, frmEdit.mTempFuel, cFuel Is Nothing, mcApplication.Fuels, cboFuelType)
+    End Sub
+
+    ''' <summary>
+    ''' Shows a materials dialog; when it is applied, a new entry joins its collection, the
+    ''' configuration file is saved and the list is filled again.
+    ''' </summary>
+    Private Sub ShowMaterialDialog(ByVal frmEdit As Object, ByVal oMaterial As Object, ByVal bNew As Boolean, ByVal colMaterials As Collection, ByVal cboList As ComboBox)
+        'Only Apply clears Cancel
+        frmEdit.Cancel = True
+        frmEdit.ShowDialog()
+        'Mono leaves the other forms disabled when a dialog ends by hiding itself
+        Me.Enabled = True
+        If frmEdit.Cancel Then Exit Sub
+        If bNew Then colMaterials.Add(oMaterial)
+        mcApplication.SaveConfigurationFile()
+        FillMaterialList(cboList, colMaterials)
+    End Sub
+#End Region
+
 #Region "Navigation"
     ''' <summary>
     ''' Category c's menu is HeaderText(c, 0) and its item i is HeaderText(c, i); an item's Tag

@@ -46,6 +46,26 @@ Module Program
     End Sub
 
     ''' <summary>
+    ''' Runs Action, handing the TForm dialog it shows to Answer once the dialog is up.
+    ''' </summary>
+    Public Sub AnswerDialog(Of TForm As Form)(ByVal Answer As Action(Of TForm), ByVal Action As Action)
+        Dim tmrAnswer As New Timer With {.Interval = 100}
+
+        AddHandler tmrAnswer.Tick, Sub()
+                                       For Each frmOpen As Form In Application.OpenForms
+                                           If TypeOf frmOpen Is TForm AndAlso frmOpen.Visible Then
+                                               tmrAnswer.Stop()
+                                               Answer(frmOpen)
+                                               Exit For
+                                           End If
+                                       Next
+                                   End Sub
+        tmrAnswer.Start()
+        Action()
+        tmrAnswer.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Runs Action, closing each message box it shows; returns the boxes' texts, one a line.
     ''' </summary>
     Public Function Messages(ByVal Action As Action) As String
