@@ -1562,7 +1562,12 @@ ErrorHandler:
 
                 For Count3 = 1 To Index2
                     With mHeatLossCalculator
-                        .ProcessTemp = Me.msngProcessTemperature
+                        ' Pass n solves at the temperature of the economic page's column n.
+                        If Me.mbIsEngineeringReport Then
+                            .ProcessTemp = Me.msngProcessTemperature
+                        Else
+                            .ProcessTemp = Me.msngStartingTemp + ((Count3 - 1) * Me.msngTempIncrement)
+                        End If
                         .AmbientTemp = Me.msngAverageTemp
                         .WindSpeed = Me.msngAverageWindSpeed
                         .HoursPerYear = Me.msngOperatingHours

@@ -192,6 +192,7 @@
 	Public WithEvents lblReportTemperatureIncrement As System.Windows.Forms.Label
 	Public WithEvents txtReportTemperatureIncrement As System.Windows.Forms.TextBox
 	Public WithEvents lblReportTemperatureIncrementUnits As System.Windows.Forms.Label
+	Public WithEvents cmdSelectSurfaces As System.Windows.Forms.Button
 	Public WithEvents pnlConditions As System.Windows.Forms.Panel
 	Public WithEvents lblProcessTemp As System.Windows.Forms.Label
 	Public WithEvents txtProcessTemp As System.Windows.Forms.TextBox
@@ -397,6 +398,7 @@
 		Me.lblReportTemperatureIncrement = New System.Windows.Forms.Label()
 		Me.txtReportTemperatureIncrement = New System.Windows.Forms.TextBox()
 		Me.lblReportTemperatureIncrementUnits = New System.Windows.Forms.Label()
+		Me.cmdSelectSurfaces = New System.Windows.Forms.Button()
 		Me.pnlConditions = New System.Windows.Forms.Panel()
 		Me.lblProcessTemp = New System.Windows.Forms.Label()
 		Me.txtProcessTemp = New System.Windows.Forms.TextBox()
@@ -1215,6 +1217,7 @@
 		Me.pnlEconomics.Controls.Add(Me.lblReportTemperatureIncrement)
 		Me.pnlEconomics.Controls.Add(Me.txtReportTemperatureIncrement)
 		Me.pnlEconomics.Controls.Add(Me.lblReportTemperatureIncrementUnits)
+		Me.pnlEconomics.Controls.Add(Me.cmdSelectSurfaces)
 		'
 		'fraHotCold
 		'
@@ -1904,12 +1907,20 @@
 		Me.lblReportTemperatureIncrementUnits.TabIndex = 162
 		Me.lblReportTemperatureIncrementUnits.Text = "°F"
 		'
+		'cmdSelectSurfaces
+		'
+		Me.cmdSelectSurfaces.Location = New System.Drawing.Point(5, 410)
+		Me.cmdSelectSurfaces.Name = "cmdSelectSurfaces"
+		Me.cmdSelectSurfaces.Size = New System.Drawing.Size(130, 26)
+		Me.cmdSelectSurfaces.TabIndex = 163
+		Me.cmdSelectSurfaces.Text = "Select Surfaces..."
+		'
 		'pnlConditions
 		'
 		Me.pnlConditions.Location = New System.Drawing.Point(560, 55)
 		Me.pnlConditions.Name = "pnlConditions"
 		Me.pnlConditions.Size = New System.Drawing.Size(430, 110)
-		Me.pnlConditions.TabIndex = 163
+		Me.pnlConditions.TabIndex = 164
 		Me.pnlConditions.Controls.Add(Me.lblProcessTemp)
 		Me.pnlConditions.Controls.Add(Me.txtProcessTemp)
 		Me.pnlConditions.Controls.Add(Me.lblProcessTempUnits)
@@ -1928,7 +1939,7 @@
 		Me.lblProcessTemp.Location = New System.Drawing.Point(5, 8)
 		Me.lblProcessTemp.Name = "lblProcessTemp"
 		Me.lblProcessTemp.Size = New System.Drawing.Size(150, 20)
-		Me.lblProcessTemp.TabIndex = 164
+		Me.lblProcessTemp.TabIndex = 165
 		Me.lblProcessTemp.Text = "Process Temp."
 		'
 		'txtProcessTemp
@@ -1936,14 +1947,14 @@
 		Me.txtProcessTemp.Location = New System.Drawing.Point(155, 5)
 		Me.txtProcessTemp.Name = "txtProcessTemp"
 		Me.txtProcessTemp.Size = New System.Drawing.Size(90, 22)
-		Me.txtProcessTemp.TabIndex = 165
+		Me.txtProcessTemp.TabIndex = 166
 		'
 		'lblProcessTempUnits
 		'
 		Me.lblProcessTempUnits.Location = New System.Drawing.Point(250, 8)
 		Me.lblProcessTempUnits.Name = "lblProcessTempUnits"
 		Me.lblProcessTempUnits.Size = New System.Drawing.Size(70, 20)
-		Me.lblProcessTempUnits.TabIndex = 166
+		Me.lblProcessTempUnits.TabIndex = 167
 		Me.lblProcessTempUnits.Text = "°F"
 		'
 		'lblAmbientTemp
@@ -1951,7 +1962,7 @@
 		Me.lblAmbientTemp.Location = New System.Drawing.Point(5, 34)
 		Me.lblAmbientTemp.Name = "lblAmbientTemp"
 		Me.lblAmbientTemp.Size = New System.Drawing.Size(150, 20)
-		Me.lblAmbientTemp.TabIndex = 167
+		Me.lblAmbientTemp.TabIndex = 168
 		Me.lblAmbientTemp.Text = "Ambient Temp."
 		'
 		'txtAmbientTemp
@@ -1959,14 +1970,14 @@
 		Me.txtAmbientTemp.Location = New System.Drawing.Point(155, 31)
 		Me.txtAmbientTemp.Name = "txtAmbientTemp"
 		Me.txtAmbientTemp.Size = New System.Drawing.Size(90, 22)
-		Me.txtAmbientTemp.TabIndex = 168
+		Me.txtAmbientTemp.TabIndex = 169
 		'
 		'lblAmbientTempUnits
 		'
 		Me.lblAmbientTempUnits.Location = New System.Drawing.Point(250, 34)
 		Me.lblAmbientTempUnits.Name = "lblAmbientTempUnits"
 		Me.lblAmbientTempUnits.Size = New System.Drawing.Size(70, 20)
-		Me.lblAmbientTempUnits.TabIndex = 169
+		Me.lblAmbientTempUnits.TabIndex = 170
 		Me.lblAmbientTempUnits.Text = "°F"
 		'
 		'lblWindSpeed
@@ -1974,7 +1985,7 @@
 		Me.lblWindSpeed.Location = New System.Drawing.Point(5, 60)
 		Me.lblWindSpeed.Name = "lblWindSpeed"
 		Me.lblWindSpeed.Size = New System.Drawing.Size(150, 20)
-		Me.lblWindSpeed.TabIndex = 170
+		Me.lblWindSpeed.TabIndex = 171
 		Me.lblWindSpeed.Text = "Wind Speed"
 		'
 		'txtWindSpeed
@@ -1982,14 +1993,14 @@
 		Me.txtWindSpeed.Location = New System.Drawing.Point(155, 57)
 		Me.txtWindSpeed.Name = "txtWindSpeed"
 		Me.txtWindSpeed.Size = New System.Drawing.Size(90, 22)
-		Me.txtWindSpeed.TabIndex = 171
+		Me.txtWindSpeed.TabIndex = 172
 		'
 		'lblWindSpeedUnits
 		'
 		Me.lblWindSpeedUnits.Location = New System.Drawing.Point(250, 60)
 		Me.lblWindSpeedUnits.Name = "lblWindSpeedUnits"
 		Me.lblWindSpeedUnits.Size = New System.Drawing.Size(70, 20)
-		Me.lblWindSpeedUnits.TabIndex = 172
+		Me.lblWindSpeedUnits.TabIndex = 173
 		Me.lblWindSpeedUnits.Text = "mph"
 		'
 		'lblHoursPerYear
@@ -1997,7 +2008,7 @@
 		Me.lblHoursPerYear.Location = New System.Drawing.Point(5, 86)
 		Me.lblHoursPerYear.Name = "lblHoursPerYear"
 		Me.lblHoursPerYear.Size = New System.Drawing.Size(150, 20)
-		Me.lblHoursPerYear.TabIndex = 173
+		Me.lblHoursPerYear.TabIndex = 174
 		Me.lblHoursPerYear.Text = "Hours per Year"
 		'
 		'txtHoursPerYear
@@ -2005,14 +2016,14 @@
 		Me.txtHoursPerYear.Location = New System.Drawing.Point(155, 83)
 		Me.txtHoursPerYear.Name = "txtHoursPerYear"
 		Me.txtHoursPerYear.Size = New System.Drawing.Size(90, 22)
-		Me.txtHoursPerYear.TabIndex = 174
+		Me.txtHoursPerYear.TabIndex = 175
 		'
 		'lblHoursPerYearUnits
 		'
 		Me.lblHoursPerYearUnits.Location = New System.Drawing.Point(250, 86)
 		Me.lblHoursPerYearUnits.Name = "lblHoursPerYearUnits"
 		Me.lblHoursPerYearUnits.Size = New System.Drawing.Size(70, 20)
-		Me.lblHoursPerYearUnits.TabIndex = 175
+		Me.lblHoursPerYearUnits.TabIndex = 176
 		Me.lblHoursPerYearUnits.Text = ""
 		'
 		'pnlLayers
@@ -2020,7 +2031,7 @@
 		Me.pnlLayers.Location = New System.Drawing.Point(560, 170)
 		Me.pnlLayers.Name = "pnlLayers"
 		Me.pnlLayers.Size = New System.Drawing.Size(430, 235)
-		Me.pnlLayers.TabIndex = 176
+		Me.pnlLayers.TabIndex = 177
 		Me.pnlLayers.Controls.Add(Me.flxInsulationLayers)
 		Me.pnlLayers.Controls.Add(Me.lblBaseMetals)
 		Me.pnlLayers.Controls.Add(Me.cboBaseMetals)
@@ -2036,7 +2047,7 @@
 		Me.flxInsulationLayers.Location = New System.Drawing.Point(5, 0)
 		Me.flxInsulationLayers.Name = "flxInsulationLayers"
 		Me.flxInsulationLayers.Size = New System.Drawing.Size(420, 125)
-		Me.flxInsulationLayers.TabIndex = 177
+		Me.flxInsulationLayers.TabIndex = 178
 		Me.flxInsulationLayers.AllowUserToAddRows = False
 		Me.flxInsulationLayers.AllowUserToDeleteRows = False
 		Me.flxInsulationLayers.RowHeadersVisible = False
@@ -2049,7 +2060,7 @@
 		Me.lblBaseMetals.Location = New System.Drawing.Point(5, 133)
 		Me.lblBaseMetals.Name = "lblBaseMetals"
 		Me.lblBaseMetals.Size = New System.Drawing.Size(100, 20)
-		Me.lblBaseMetals.TabIndex = 178
+		Me.lblBaseMetals.TabIndex = 179
 		Me.lblBaseMetals.Text = "Base Metal"
 		'
 		'cboBaseMetals
@@ -2057,7 +2068,7 @@
 		Me.cboBaseMetals.Location = New System.Drawing.Point(105, 130)
 		Me.cboBaseMetals.Name = "cboBaseMetals"
 		Me.cboBaseMetals.Size = New System.Drawing.Size(260, 22)
-		Me.cboBaseMetals.TabIndex = 179
+		Me.cboBaseMetals.TabIndex = 180
 		Me.cboBaseMetals.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
 		'
 		'lblJacketMaterials
@@ -2065,7 +2076,7 @@
 		Me.lblJacketMaterials.Location = New System.Drawing.Point(5, 159)
 		Me.lblJacketMaterials.Name = "lblJacketMaterials"
 		Me.lblJacketMaterials.Size = New System.Drawing.Size(100, 20)
-		Me.lblJacketMaterials.TabIndex = 180
+		Me.lblJacketMaterials.TabIndex = 181
 		Me.lblJacketMaterials.Text = "Jacket"
 		'
 		'cboJacketMaterials
@@ -2073,7 +2084,7 @@
 		Me.cboJacketMaterials.Location = New System.Drawing.Point(105, 156)
 		Me.cboJacketMaterials.Name = "cboJacketMaterials"
 		Me.cboJacketMaterials.Size = New System.Drawing.Size(260, 22)
-		Me.cboJacketMaterials.TabIndex = 181
+		Me.cboJacketMaterials.TabIndex = 182
 		Me.cboJacketMaterials.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
 		'
 		'lblInsulations
@@ -2081,7 +2092,7 @@
 		Me.lblInsulations.Location = New System.Drawing.Point(5, 185)
 		Me.lblInsulations.Name = "lblInsulations"
 		Me.lblInsulations.Size = New System.Drawing.Size(100, 20)
-		Me.lblInsulations.TabIndex = 182
+		Me.lblInsulations.TabIndex = 183
 		Me.lblInsulations.Text = "Insulation"
 		'
 		'cboInsulations
@@ -2089,7 +2100,7 @@
 		Me.cboInsulations.Location = New System.Drawing.Point(105, 182)
 		Me.cboInsulations.Name = "cboInsulations"
 		Me.cboInsulations.Size = New System.Drawing.Size(260, 22)
-		Me.cboInsulations.TabIndex = 183
+		Me.cboInsulations.TabIndex = 184
 		Me.cboInsulations.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
 		'
 		'cmdAddLayer
@@ -2097,7 +2108,7 @@
 		Me.cmdAddLayer.Location = New System.Drawing.Point(105, 207)
 		Me.cmdAddLayer.Name = "cmdAddLayer"
 		Me.cmdAddLayer.Size = New System.Drawing.Size(100, 25)
-		Me.cmdAddLayer.TabIndex = 184
+		Me.cmdAddLayer.TabIndex = 185
 		Me.cmdAddLayer.Text = "Add Layer"
 		'
 		'cmdRemoveLayer
@@ -2105,7 +2116,7 @@
 		Me.cmdRemoveLayer.Location = New System.Drawing.Point(210, 207)
 		Me.cmdRemoveLayer.Name = "cmdRemoveLayer"
 		Me.cmdRemoveLayer.Size = New System.Drawing.Size(110, 25)
-		Me.cmdRemoveLayer.TabIndex = 185
+		Me.cmdRemoveLayer.TabIndex = 186
 		Me.cmdRemoveLayer.Text = "Remove Layer"
 		'
 		'fraOutput
@@ -2113,7 +2124,7 @@
 		Me.fraOutput.Location = New System.Drawing.Point(560, 410)
 		Me.fraOutput.Name = "fraOutput"
 		Me.fraOutput.Size = New System.Drawing.Size(430, 245)
-		Me.fraOutput.TabIndex = 186
+		Me.fraOutput.TabIndex = 187
 		Me.fraOutput.Text = "Results"
 		Me.fraOutput.Controls.Add(Me.flxResults)
 		'
@@ -2122,7 +2133,7 @@
 		Me.flxResults.Location = New System.Drawing.Point(5, 18)
 		Me.flxResults.Name = "flxResults"
 		Me.flxResults.Size = New System.Drawing.Size(420, 220)
-		Me.flxResults.TabIndex = 187
+		Me.flxResults.TabIndex = 188
 		Me.flxResults.AllowUserToAddRows = False
 		Me.flxResults.AllowUserToDeleteRows = False
 		Me.flxResults.ReadOnly = True
@@ -2135,7 +2146,7 @@
 		Me.cmdCalculate.Location = New System.Drawing.Point(10, 660)
 		Me.cmdCalculate.Name = "cmdCalculate"
 		Me.cmdCalculate.Size = New System.Drawing.Size(120, 28)
-		Me.cmdCalculate.TabIndex = 188
+		Me.cmdCalculate.TabIndex = 189
 		Me.cmdCalculate.Text = "Calculate"
 		'
 		'dlgOpenJob

@@ -193,6 +193,7 @@ NoExcel:
 #Region "Calculations"
     Private Sub cmdCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCalculate.Click
         If mlCurrentCategory = 1 Then CalculateInsulationThickness()
+        If mlCurrentCategory = 2 Then CalculateEconomics()
     End Sub
 
     ''' <summary>
@@ -542,6 +543,125 @@ NoMoreThicknesses:
         If bNew Then colMaterials.Add(oMaterial)
         mcApplication.SaveConfigurationFile()
         FillMaterialList(cboList, colMaterials)
+    End Sub
+#End Region
+
+#Region "Economics"
+    Private Sub cboFuelType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboFuelType.SelectedIndexChanged
+        Dim cFuel As CFuel = MaterialOf(cboFuelType, mcApplication.Fuels)
+
+        'Price and heat content stay in the fuel's own units
+        txtHeatContent.Text = cFuel.BTU
+        txtFuelCost.Text = cFuel.Cost
+        txtConversionEfficiency.Text = cFuel.ConversionEfficiency
+        lblHeatContentUnits.Text = cFuel.BTUUnits
+        lblFuelCostUnits.Text = cFuel.CostUnits
+    End Sub
+
+    ''' <summary>
+    ''' The first surface chosen for the report (0 = surface 1).
+    ''' </summary>
+    Private Function SelectedSurface() As Integer
+        Dim lSurface As Integer
+
+        For lSurface = 0 To 28
+            If mcApplication.Report.GetSelectedSurfaces(lSurface) Then Return lSurface
+        Next lSurface
+        Return 0
+    End Function
+
+    Private Sub cmdSelectSurfaces_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSelectSurfaces.Click
+        frmSelectSurfaces.LoadSurfaces(mcApplication.Pipes, SelectedSurface(), mbShownSI)
+        frmSelectSurfaces.ShowDialog()
+        'Mono leaves the other forms disabled when a dialog ends by hiding itself
+        Me.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Fills mcApplication.Report from the screens in English units, builds the cost data when none
+    ''' is loaded and writes the report: the single-surface engineering report fills flxResults,
+    ''' every other report is shown in frmViewReport.
+    ''' </summary>
+    Private Sub CalculateEconomics()
+        Dim cCalculator As CHeatLossCalculator = mcApplication.HeatLossCalculator
+        Dim sField As String
+
+        sField = NotANumber(txtHeatContent, txtFuelCost, txtConversionEfficiency, txtAnnualInflationRate, txtShortInterestRate, txtShortTaxRate, txtPlantDepreciationPeriod, txtShortInsulationDepreciationPeriod, txtInvestmentRate, txtInsulationMaintenancePercent, txtFuelMaintenancePercent, txtPaybackReferenceThickness, txtPipeInsulationPrice, txtBoardInsulationPrice, txtLaborRate, txtLaborProductivityFactor, txtChillerCondensorFactor, txtChillerCoefficientOfPerformance, txtChillerRelativeHumidity, txtChillerMakeUpWaterCost, txtReportStartingTemperature, txtReportTemperatureIncrement)
+        If sField <> "" Then
+            MsgBox(sField & " is not a number.")
+            Exit Sub
+        End If
+        'Conditions, base metal, jacket and insulation layers as the calculation screen reads them
+        If FillHeatLossCalculator() < 0 Then Exit Sub
+
+        'The single-surface screen reports the chosen surface, surface 1 when none is chosen
+        If mlCurrentMenuItem = 1 Then
+            optReportSelectSurfaces.Checked = True
+            mcApplication.Report.SetSelectedSurfaces(SelectedSurface(), True)
+        End If
+
+        With mcApplication.Report
+            .mParent = mcApplication
+            .msCompanyName = txtCompanyName.Text
+            .msAddress = txtAddress.Text
+            .msCityStateZip = txtCityStateZip.Text
+            .msPhoneNumber = txtPhoneNumber.Text
+            .msItemID = txtItemID.Text
+            .msItemDescription = txtItemDescription.Text
+            .msDate = txtDate.Text
+            .msPath = txtPath.Text
+            If .msPath = "" Then .msPath = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\3EPlus\Report.htm"
+
+            .mbIsHotSurface = optHot.Checked
+            .mbIsNew = optNew.Checked
+            .mbIsEngineeringReport = optEngineeringReport.Checked
+            .mFuel = MaterialOf(cboFuelType, mcApplication.Fuels)
+            .msngFuelPrice = CSng(txtFuelCost.Text)
+            .msngFuelHeatingValue = CSng(txtHeatContent.Text)
+            .msngFuelEfficiency = CSng(txtConversionEfficiency.Text)
+            .msngChillerCondensorFactor = CSng(txtChillerCondensorFactor.Text)
+            .msngChillerCoefficientOfPerformance = CSng(txtChillerCoefficientOfPerformance.Text)
+            .msngChillerRelativeHumidity = CSng(txtChillerRelativeHumidity.Text)
+            .msngChillerMakeUpWaterCost = EnglishValue(txtChillerMakeUpWaterCost, Function(v) v * GallonsToLiters(1))
+            .msngAnnualInflation = CSng(txtAnnualInflationRate.Text)
+            .msngInterestRate = CSng(txtShortInterestRate.Text)
+            .msngTaxRate = CSng(txtShortTaxRate.Text)
+            .msngPlantDepreciationPeriod = CSng(txtPlantDepreciationPeriod.Text)
+            .msngInsulationDepreciationPeriod = CSng(txtShortInsulationDepreciationPeriod.Text)
+            .msngInvestmentRate = CSng(txtInvestmentRate.Text)
+            .msngInsulationMaintenancePercent = CSng(txtInsulationMaintenancePercent.Text)
+            .msngFuelMaintenancePercent = CSng(txtFuelMaintenancePercent.Text)
+            .msngReferenceThickness = EnglishValue(txtPaybackReferenceThickness, Function(v) MMToInches(v))
+            .msngStartingTemp = EnglishValue(txtReportStartingTemperature, Function(v) CToF(v))
+            .msngTempIncrement = EnglishValue(txtReportTemperatureIncrement, Function(v) v * 1.8)
+            .mlInstallationComplexity = cboReportInstallationComplexity.SelectedIndex + 1
+            .msngPipeInsulationCost = EnglishValue(txtPipeInsulationPrice, Function(v) v * FootToMeter(1))
+            .msngBoardInsulationCost = EnglishValue(txtBoardInsulationPrice, Function(v) v * SqftToSqm(1))
+            .msngLaborRate = CSng(txtLaborRate.Text)
+            .msngRegionalProductivityFactor = CSng(txtLaborProductivityFactor.Text)
+
+            .msngProcessTemperature = cCalculator.ProcessTemp
+            .msngAverageTemp = cCalculator.AmbientTemp
+            .msngAverageWindSpeed = cCalculator.WindSpeed
+            .msngOperatingHours = cCalculator.HoursPerYear
+            .mBaseMetal = cCalculator.BaseMetal
+            .mJacketMaterial = cCalculator.JacketMaterial
+            If .mbIsNew Then
+                .mInsulationMaterial = cCalculator.InsulationLayers.Item(1)
+            Else
+                'A retrofit keeps the first layer as it is and adds the second
+                .mExistingInsulationMaterial = cCalculator.InsulationLayers.Item(1)
+                .msngExistingInsulationThickness = .mExistingInsulationMaterial.Thickness
+                .mInsulationMaterial = cCalculator.InsulationLayers.Item(2)
+            End If
+
+            If Not .CostData.IsCostDataLoaded Then .GetFEA()
+            .CreateReport(Me)
+            If Not (.mbIsEngineeringReport And mlCurrentMenuItem = 1) Then
+                frmViewReport.Show()
+                frmViewReport.LoadReport(.msPath)
+            End If
+        End With
     End Sub
 #End Region
 

@@ -15,8 +15,16 @@ Module Program
         Dim frm As frmMain = Started()
         mcApplication.JobPath = Ralmetor.My.MyProject.Application.Info.DirectoryPath & "\Default.3e+"
         mcApplication.OpenJob()
+        Navigate(frm, frm.mlCurrentCategory, frm.mlCurrentMenuItem)
         Return frm
     End Function
+
+    ''' <summary>
+    ''' Chooses menu item Item of category Category's navigation menu, as a user would.
+    ''' </summary>
+    Public Sub Navigate(ByVal frm As frmMain, ByVal Category As Integer, ByVal Item As Integer)
+        CType(frm.MainMenu1.Items(Category + 1), ToolStripMenuItem).DropDownItems(Item - 1).PerformClick()
+    End Sub
 
     ''' <summary>
     ''' Column Column of flxResults, as numbers.

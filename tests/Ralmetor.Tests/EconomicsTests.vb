@@ -1,0 +1,121 @@
+Imports System.Text.RegularExpressions
+
+Public Class EconomicsTests
+    Private ReadOnly msReport As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".htm")
+
+    Private Function Calculate(ByVal frm As frmMain) As String
+        Return Messages(Sub() frm.cmdCalculate.PerformClick())
+    End Function
+
+    ''' <summary>
+    ''' The numbers of the economic page's row Heading, one a temperature column.
+    ''' </summary>
+    Private Function PageRow(ByVal sPage As String, ByVal Heading As String) As Double()
+        Dim mRow = Regex.Match(sPage, "<th align=""left"">" & Heading & "</th><td>[^<]*</td>((<td>[^<]*</td>){6})")
+        Return Regex.Matches(mRow.Groups(1).Value, "<td>([^<]*)</td>").Cast(Of Match)().Select(Function(m) CDbl(m.Groups(1).Value)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub SingleSurfaceTableHasABareRowAndInsulatedRows()
+        Dim frm As frmMain = DefaultJob()
+
+        Navigate(frm, 2, 1)
+        Assert.True(frm.pnlEconomics.Visible)
+        Assert.Equal("", Calculate(frm))
+        Assert.True(frm.fraOutput.Visible)
+        Assert.Equal("Bare", frm.flxResults.Item(0, 0).Value)
+        Assert.Equal("Heat Loss (kBTU/ft/yr)", frm.flxResults.Columns(5).HeaderText)
+        Dim sngBare = CDbl(frm.flxResults.Item(5, 0).Value)
+        For lRow = 1 To 6
+            Assert.Equal({1.0, 1.5, 2.0, 2.5, 3.0, 4.0}(lRow - 1), CDbl(frm.flxResults.Item(0, lRow).Value))
+            Assert.True(CDbl(frm.flxResults.Item(5, lRow).Value) < sngBare / 3)
+            Assert.InRange(CDbl(frm.flxResults.Item(4, lRow).Value), 0.1, 20)
+            If lRow > 1 Then
+                Assert.True(CDbl(frm.flxResults.Item(1, lRow).Value) > CDbl(frm.flxResults.Item(1, lRow - 1).Value))
+                Assert.True(CDbl(frm.flxResults.Item(5, lRow).Value) < CDbl(frm.flxResults.Item(5, lRow - 1).Value))
+            End If
+        Next
+        'Payback is installed cost over the yearly saving
+        Assert.Equal(CDbl(frm.flxResults.Item(1, 2).Value) / CDbl(frm.flxResults.Item(3, 2).Value), CDbl(frm.flxResults.Item(4, 2).Value), 1)
+        Assert.Equal("Double Layer", frm.flxResults.Item(0, 7).Value)
+    End Sub
+
+    <Fact>
+    Public Sub ReportHoldsEveryPageWithNoPlaceholderLeft()
+        Dim frm As frmMain = DefaultJob()
+
+        frm.txtPath.Text = msReport
+        frm.txtCompanyName.Text = "Acme Steam"
+        Navigate(frm, 2, 2)
+        Assert.True(frm.optReportAllSurfaces.Checked)
+        frm.optTablesReport.Checked = True
+        Assert.Equal("", Calculate(frm))
+        Dim sReport = IO.File.ReadAllText(msReport)
+        Assert.Empty(Regex.Matches(sReport, "<[A-Za-z0-9]+/>"))
+        Assert.Contains("Acme Steam", sReport)
+        Assert.Equal(29, Regex.Matches(sReport, "Economic Thickness, Surface \d+").Count)
+        Assert.True(Ralmetor.My.MyProject.Forms.frmViewReport.Visible)
+        Ralmetor.My.MyProject.Forms.frmViewReport.mnuFileClose.PerformClick()
+
+        'Each of the six columns solves at its own process temperature
+        Dim sPage = sReport.Substring(sReport.IndexOf("Economic Thickness, Surface 10"))
+        Dim sngTemperature = PageRow(sPage, "Process temperature")
+        Assert.Equal(Enumerable.Range(0, 6).Select(Function(n) CDbl(frm.txtReportStartingTemperature.Text) + n * CDbl(frm.txtReportTemperatureIncrement.Text)), sngTemperature)
+        Assert.True(PageRow(sPage, "Heat flow").Distinct().Count() > 1)
+        Assert.True(PageRow(sPage, "Surface temperature").Distinct().Count() > 1)
+        DefaultJob()
+    End Sub
+
+    <Fact>
+    Public Sub GetFEAPricesEachSurfaceFromItsLabourAndMaterialRatios()
+        Dim sLines = IO.File.ReadAllLines(IO.Path.Combine(Ralmetor.My.MyProject.Application.Info.DirectoryPath, "FEAratio.dta"))
+        Dim cReport As New CReport
+        cReport.mInsulationMaterial = New CInsulation With {.InsulationType = 2}
+        cReport.msngPipeInsulationCost = 5
+        cReport.msngBoardInsulationCost = 2
+
+        cReport.GetFEA()
+        Assert.True(cReport.CostData.IsCostDataLoaded)
+        'Zero labour rate and productivity take 38.35 $/hr and 100 %
+        Dim sngLabour As Single = 0.87 * 38.35 * 0.012
+        For Each lSurface In {1, 10, 27}
+            'Type 2 material ratios follow the labour lines and the type 1 block
+            Dim sngLabourRatio = CSng(sLines(lSurface).Split(","c)(2)), sngMaterialRatio = CSng(sLines(56 + lSurface).Split(","c)(2))
+            Dim sngExpected = If(lSurface = 27, sngMaterialRatio * 2 + sngLabourRatio * 0.92 * 38.35 * 0.012, sngMaterialRatio * 5 + sngLabourRatio * sngLabour)
+            Assert.Equal(2.0F, cReport.CostData.data(lSurface, 3).Thickness)
+            Assert.Equal(sngExpected, cReport.CostData.data(lSurface, 3).Cost, 3)
+        Next
+        Assert.Equal(cReport.CostData.data(27, 3).Cost, cReport.CostData.data(29, 3).Cost)
+        Assert.Equal(0, cReport.CostData.data(1, 13).Cost)
+    End Sub
+
+    <Fact>
+    Public Sub ColdSurfaceGainsHeat()
+        Dim frm As frmMain = DefaultJob()
+
+        Navigate(frm, 2, 1)
+        frm.optCold.Checked = True
+        frm.txtProcessTemp.Text = "40"
+        frm.txtAmbientTemp.Text = "80"
+        Assert.Equal("", Calculate(frm))
+        Assert.Equal("Heat Gain (kBTU/ft/yr)", frm.flxResults.Columns(5).HeaderText)
+        Assert.True(CDbl(frm.flxResults.Item(5, 0).Value) > CDbl(frm.flxResults.Item(5, 1).Value))
+        DefaultJob()
+    End Sub
+
+    <Fact>
+    Public Sub SIScreenGivesTheSameSurfaceInSIUnits()
+        Dim frm As frmMain = DefaultJob()
+
+        Navigate(frm, 2, 1)
+        Calculate(frm)
+        Dim sngCost = CDbl(frm.flxResults.Item(1, 1).Value), sngHeat = CDbl(frm.flxResults.Item(5, 1).Value)
+        frm.UnitsChange("SI")
+        Calculate(frm)
+        Assert.Equal("Insulation Thickness (mm)", frm.flxResults.Columns(0).HeaderText)
+        Assert.Equal(25, CDbl(frm.flxResults.Item(0, 1).Value))
+        Assert.InRange(CDbl(frm.flxResults.Item(1, 1).Value), sngCost / 0.3048 - 0.05, sngCost / 0.3048 + 0.05)
+        Assert.InRange(CDbl(frm.flxResults.Item(5, 1).Value), sngHeat * 0.9614 - 1, sngHeat * 0.9614 + 1)
+        DefaultJob()
+    End Sub
+End Class
