@@ -12,6 +12,58 @@ Friend Class frmCostData
 	Private mIsSI As Boolean
 	Private bLoadingData As Boolean
 	Private mComplexityFactor As Single
+	''' <summary>
+	''' Hands the form the cost data of surface SurfaceNumber (0 = surface 1), the unit system and
+	''' the surface's complexity factor, and fills the boxes.
+	''' </summary>
+	Public Sub LoadData(ByVal CostData As CCostData, ByVal SurfaceNumber As Integer, ByVal IsSI As Boolean, ByVal ComplexityFactor As Single)
+		mLocalCostData = CostData
+		mSurfaceNumber = SurfaceNumber
+		mIsSI = IsSI
+		mComplexityFactor = ComplexityFactor
+		If SurfaceNumber > 25 Then
+			lblPipe.Text = Choose(SurfaceNumber - 25, "Vertical Flat Surface", "Top of Tank or Duct", "Bottom of Tank or Duct")
+		ElseIf IsSI Then
+			lblPipe.Text = "Pipe Size: " & mcApplication.Pipes.Item(SurfaceNumber + 1).USMetric & " mm"
+		Else
+			lblPipe.Text = "Pipe Size: " & mcApplication.Pipes.Item(SurfaceNumber + 1).USNPS & " in"
+		End If
+		bLoadingData = True
+		chkUseFEA.Checked = Not CostData.data(SurfaceNumber + 1, 1).UserData
+		ShowCostData()
+	End Sub
+	
+	''' <summary>
+	''' Fills the boxes with the FEA estimate (Cost) or the user's costs (UserCost) times the
+	''' complexity factor, per foot or square foot, or per metre or square metre in SI.
+	''' </summary>
+	Private Sub ShowCostData()
+		Dim n As Integer
+		bLoadingData = True
+		For n = 0 To 17
+			data = mLocalCostData.data(mSurfaceNumber + 1, n + 1)
+			If mIsSI Then
+				txtThickness(n).Text = VB6.Format(modConversion.InchesToMM(data.Thickness), "0")
+				txtCost(n).Text = VB6.Format(IIf(chkUseFEA.Checked, data.Cost, data.UserCost) * mComplexityFactor / IIf(mSurfaceNumber > 25, modConversion.SqftToSqm(1), modConversion.FootToMeter(1)), "0.00")
+			Else
+				txtThickness(n).Text = CStr(data.Thickness)
+				txtCost(n).Text = VB6.Format(IIf(chkUseFEA.Checked, data.Cost, data.UserCost) * mComplexityFactor, "0.00")
+			End If
+		Next n
+		bLoadingData = False
+	End Sub
+	
+	''' <summary>
+	''' Checked shows the FEA estimate, built when none is loaded; unchecked the user's costs. An
+	''' edit in a box clears the check box and keeps what was typed.
+	''' </summary>
+	Private Sub chkUseFEA_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+		mcApplication.Report.mbFEAMethod = chkUseFEA.Checked
+		If bLoadingData Or ActiveControl IsNot chkUseFEA Then Exit Sub
+		If chkUseFEA.Checked And Not mLocalCostData.IsCostDataLoaded Then mcApplication.Report.GetFEA()
+		ShowCostData()
+	End Sub
+	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
 	End Sub
@@ -33,8 +85,8 @@ Friend Class frmCostData
 			If mIsSI Then
 				' Rows are one-based: boxes 0-5 are single layer, 6-11 double and 12-17 triple.
 				With mLocalCostData.data(mSurfaceNumber + 1, n + 1)
-					' Rounded to whole inches, so 1.97 is stored as 2.
-					.Thickness = VB6.Format(modConversion.MMToInches(txtThickness(n).Text), "0")
+					' Rounded to tenths of an inch, so 38 mm is stored as 1.5.
+					.Thickness = VB6.Format(modConversion.MMToInches(txtThickness(n).Text), "0.0")
 					If chkUseFEA.Checked Then
 						' Surfaces above 25 are costed per area, the rest per length.
 						If mSurfaceNumber > 25 Then

@@ -193,6 +193,7 @@
 	Public WithEvents txtReportTemperatureIncrement As System.Windows.Forms.TextBox
 	Public WithEvents lblReportTemperatureIncrementUnits As System.Windows.Forms.Label
 	Public WithEvents cmdSelectSurfaces As System.Windows.Forms.Button
+	Public WithEvents cmdEditCostData As System.Windows.Forms.Button
 	Public WithEvents pnlConditions As System.Windows.Forms.Panel
 	Public WithEvents lblProcessTemp As System.Windows.Forms.Label
 	Public WithEvents txtProcessTemp As System.Windows.Forms.TextBox
@@ -399,6 +400,7 @@
 		Me.txtReportTemperatureIncrement = New System.Windows.Forms.TextBox()
 		Me.lblReportTemperatureIncrementUnits = New System.Windows.Forms.Label()
 		Me.cmdSelectSurfaces = New System.Windows.Forms.Button()
+		Me.cmdEditCostData = New System.Windows.Forms.Button()
 		Me.pnlConditions = New System.Windows.Forms.Panel()
 		Me.lblProcessTemp = New System.Windows.Forms.Label()
 		Me.txtProcessTemp = New System.Windows.Forms.TextBox()
@@ -1218,6 +1220,7 @@
 		Me.pnlEconomics.Controls.Add(Me.txtReportTemperatureIncrement)
 		Me.pnlEconomics.Controls.Add(Me.lblReportTemperatureIncrementUnits)
 		Me.pnlEconomics.Controls.Add(Me.cmdSelectSurfaces)
+		Me.pnlEconomics.Controls.Add(Me.cmdEditCostData)
 		'
 		'fraHotCold
 		'
@@ -1915,12 +1918,20 @@
 		Me.cmdSelectSurfaces.TabIndex = 163
 		Me.cmdSelectSurfaces.Text = "Select Surfaces..."
 		'
+		'cmdEditCostData
+		'
+		Me.cmdEditCostData.Location = New System.Drawing.Point(140, 410)
+		Me.cmdEditCostData.Name = "cmdEditCostData"
+		Me.cmdEditCostData.Size = New System.Drawing.Size(130, 26)
+		Me.cmdEditCostData.TabIndex = 164
+		Me.cmdEditCostData.Text = "Edit Cost Data..."
+		'
 		'pnlConditions
 		'
 		Me.pnlConditions.Location = New System.Drawing.Point(560, 55)
 		Me.pnlConditions.Name = "pnlConditions"
 		Me.pnlConditions.Size = New System.Drawing.Size(430, 110)
-		Me.pnlConditions.TabIndex = 164
+		Me.pnlConditions.TabIndex = 165
 		Me.pnlConditions.Controls.Add(Me.lblProcessTemp)
 		Me.pnlConditions.Controls.Add(Me.txtProcessTemp)
 		Me.pnlConditions.Controls.Add(Me.lblProcessTempUnits)
@@ -1939,7 +1950,7 @@
 		Me.lblProcessTemp.Location = New System.Drawing.Point(5, 8)
 		Me.lblProcessTemp.Name = "lblProcessTemp"
 		Me.lblProcessTemp.Size = New System.Drawing.Size(150, 20)
-		Me.lblProcessTemp.TabIndex = 165
+		Me.lblProcessTemp.TabIndex = 166
 		Me.lblProcessTemp.Text = "Process Temp."
 		'
 		'txtProcessTemp
@@ -1947,14 +1958,14 @@
 		Me.txtProcessTemp.Location = New System.Drawing.Point(155, 5)
 		Me.txtProcessTemp.Name = "txtProcessTemp"
 		Me.txtProcessTemp.Size = New System.Drawing.Size(90, 22)
-		Me.txtProcessTemp.TabIndex = 166
+		Me.txtProcessTemp.TabIndex = 167
 		'
 		'lblProcessTempUnits
 		'
 		Me.lblProcessTempUnits.Location = New System.Drawing.Point(250, 8)
 		Me.lblProcessTempUnits.Name = "lblProcessTempUnits"
 		Me.lblProcessTempUnits.Size = New System.Drawing.Size(70, 20)
-		Me.lblProcessTempUnits.TabIndex = 167
+		Me.lblProcessTempUnits.TabIndex = 168
 		Me.lblProcessTempUnits.Text = "°F"
 		'
 		'lblAmbientTemp
@@ -1962,7 +1973,7 @@
 		Me.lblAmbientTemp.Location = New System.Drawing.Point(5, 34)
 		Me.lblAmbientTemp.Name = "lblAmbientTemp"
 		Me.lblAmbientTemp.Size = New System.Drawing.Size(150, 20)
-		Me.lblAmbientTemp.TabIndex = 168
+		Me.lblAmbientTemp.TabIndex = 169
 		Me.lblAmbientTemp.Text = "Ambient Temp."
 		'
 		'txtAmbientTemp
@@ -1970,14 +1981,14 @@
 		Me.txtAmbientTemp.Location = New System.Drawing.Point(155, 31)
 		Me.txtAmbientTemp.Name = "txtAmbientTemp"
 		Me.txtAmbientTemp.Size = New System.Drawing.Size(90, 22)
-		Me.txtAmbientTemp.TabIndex = 169
+		Me.txtAmbientTemp.TabIndex = 170
 		'
 		'lblAmbientTempUnits
 		'
 		Me.lblAmbientTempUnits.Location = New System.Drawing.Point(250, 34)
 		Me.lblAmbientTempUnits.Name = "lblAmbientTempUnits"
 		Me.lblAmbientTempUnits.Size = New System.Drawing.Size(70, 20)
-		Me.lblAmbientTempUnits.TabIndex = 170
+		Me.lblAmbientTempUnits.TabIndex = 171
 		Me.lblAmbientTempUnits.Text = "°F"
 		'
 		'lblWindSpeed
@@ -1985,7 +1996,7 @@
 		Me.lblWindSpeed.Location = New System.Drawing.Point(5, 60)
 		Me.lblWindSpeed.Name = "lblWindSpeed"
 		Me.lblWindSpeed.Size = New System.Drawing.Size(150, 20)
-		Me.lblWindSpeed.TabIndex = 171
+		Me.lblWindSpeed.TabIndex = 172
 		Me.lblWindSpeed.Text = "Wind Speed"
 		'
 		'txtWindSpeed
@@ -1993,14 +2004,14 @@
 		Me.txtWindSpeed.Location = New System.Drawing.Point(155, 57)
 		Me.txtWindSpeed.Name = "txtWindSpeed"
 		Me.txtWindSpeed.Size = New System.Drawing.Size(90, 22)
-		Me.txtWindSpeed.TabIndex = 172
+		Me.txtWindSpeed.TabIndex = 173
 		'
 		'lblWindSpeedUnits
 		'
 		Me.lblWindSpeedUnits.Location = New System.Drawing.Point(250, 60)
 		Me.lblWindSpeedUnits.Name = "lblWindSpeedUnits"
 		Me.lblWindSpeedUnits.Size = New System.Drawing.Size(70, 20)
-		Me.lblWindSpeedUnits.TabIndex = 173
+		Me.lblWindSpeedUnits.TabIndex = 174
 		Me.lblWindSpeedUnits.Text = "mph"
 		'
 		'lblHoursPerYear
@@ -2008,7 +2019,7 @@
 		Me.lblHoursPerYear.Location = New System.Drawing.Point(5, 86)
 		Me.lblHoursPerYear.Name = "lblHoursPerYear"
 		Me.lblHoursPerYear.Size = New System.Drawing.Size(150, 20)
-		Me.lblHoursPerYear.TabIndex = 174
+		Me.lblHoursPerYear.TabIndex = 175
 		Me.lblHoursPerYear.Text = "Hours per Year"
 		'
 		'txtHoursPerYear
@@ -2016,14 +2027,14 @@
 		Me.txtHoursPerYear.Location = New System.Drawing.Point(155, 83)
 		Me.txtHoursPerYear.Name = "txtHoursPerYear"
 		Me.txtHoursPerYear.Size = New System.Drawing.Size(90, 22)
-		Me.txtHoursPerYear.TabIndex = 175
+		Me.txtHoursPerYear.TabIndex = 176
 		'
 		'lblHoursPerYearUnits
 		'
 		Me.lblHoursPerYearUnits.Location = New System.Drawing.Point(250, 86)
 		Me.lblHoursPerYearUnits.Name = "lblHoursPerYearUnits"
 		Me.lblHoursPerYearUnits.Size = New System.Drawing.Size(70, 20)
-		Me.lblHoursPerYearUnits.TabIndex = 176
+		Me.lblHoursPerYearUnits.TabIndex = 177
 		Me.lblHoursPerYearUnits.Text = ""
 		'
 		'pnlLayers
@@ -2031,7 +2042,7 @@
 		Me.pnlLayers.Location = New System.Drawing.Point(560, 170)
 		Me.pnlLayers.Name = "pnlLayers"
 		Me.pnlLayers.Size = New System.Drawing.Size(430, 235)
-		Me.pnlLayers.TabIndex = 177
+		Me.pnlLayers.TabIndex = 178
 		Me.pnlLayers.Controls.Add(Me.flxInsulationLayers)
 		Me.pnlLayers.Controls.Add(Me.lblBaseMetals)
 		Me.pnlLayers.Controls.Add(Me.cboBaseMetals)
@@ -2047,7 +2058,7 @@
 		Me.flxInsulationLayers.Location = New System.Drawing.Point(5, 0)
 		Me.flxInsulationLayers.Name = "flxInsulationLayers"
 		Me.flxInsulationLayers.Size = New System.Drawing.Size(420, 125)
-		Me.flxInsulationLayers.TabIndex = 178
+		Me.flxInsulationLayers.TabIndex = 179
 		Me.flxInsulationLayers.AllowUserToAddRows = False
 		Me.flxInsulationLayers.AllowUserToDeleteRows = False
 		Me.flxInsulationLayers.RowHeadersVisible = False
@@ -2060,7 +2071,7 @@
 		Me.lblBaseMetals.Location = New System.Drawing.Point(5, 133)
 		Me.lblBaseMetals.Name = "lblBaseMetals"
 		Me.lblBaseMetals.Size = New System.Drawing.Size(100, 20)
-		Me.lblBaseMetals.TabIndex = 179
+		Me.lblBaseMetals.TabIndex = 180
 		Me.lblBaseMetals.Text = "Base Metal"
 		'
 		'cboBaseMetals
@@ -2068,7 +2079,7 @@
 		Me.cboBaseMetals.Location = New System.Drawing.Point(105, 130)
 		Me.cboBaseMetals.Name = "cboBaseMetals"
 		Me.cboBaseMetals.Size = New System.Drawing.Size(260, 22)
-		Me.cboBaseMetals.TabIndex = 180
+		Me.cboBaseMetals.TabIndex = 181
 		Me.cboBaseMetals.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
 		'
 		'lblJacketMaterials
@@ -2076,7 +2087,7 @@
 		Me.lblJacketMaterials.Location = New System.Drawing.Point(5, 159)
 		Me.lblJacketMaterials.Name = "lblJacketMaterials"
 		Me.lblJacketMaterials.Size = New System.Drawing.Size(100, 20)
-		Me.lblJacketMaterials.TabIndex = 181
+		Me.lblJacketMaterials.TabIndex = 182
 		Me.lblJacketMaterials.Text = "Jacket"
 		'
 		'cboJacketMaterials
@@ -2084,7 +2095,7 @@
 		Me.cboJacketMaterials.Location = New System.Drawing.Point(105, 156)
 		Me.cboJacketMaterials.Name = "cboJacketMaterials"
 		Me.cboJacketMaterials.Size = New System.Drawing.Size(260, 22)
-		Me.cboJacketMaterials.TabIndex = 182
+		Me.cboJacketMaterials.TabIndex = 183
 		Me.cboJacketMaterials.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
 		'
 		'lblInsulations
@@ -2092,7 +2103,7 @@
 		Me.lblInsulations.Location = New System.Drawing.Point(5, 185)
 		Me.lblInsulations.Name = "lblInsulations"
 		Me.lblInsulations.Size = New System.Drawing.Size(100, 20)
-		Me.lblInsulations.TabIndex = 183
+		Me.lblInsulations.TabIndex = 184
 		Me.lblInsulations.Text = "Insulation"
 		'
 		'cboInsulations
@@ -2100,7 +2111,7 @@
 		Me.cboInsulations.Location = New System.Drawing.Point(105, 182)
 		Me.cboInsulations.Name = "cboInsulations"
 		Me.cboInsulations.Size = New System.Drawing.Size(260, 22)
-		Me.cboInsulations.TabIndex = 184
+		Me.cboInsulations.TabIndex = 185
 		Me.cboInsulations.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
 		'
 		'cmdAddLayer
@@ -2108,7 +2119,7 @@
 		Me.cmdAddLayer.Location = New System.Drawing.Point(105, 207)
 		Me.cmdAddLayer.Name = "cmdAddLayer"
 		Me.cmdAddLayer.Size = New System.Drawing.Size(100, 25)
-		Me.cmdAddLayer.TabIndex = 185
+		Me.cmdAddLayer.TabIndex = 186
 		Me.cmdAddLayer.Text = "Add Layer"
 		'
 		'cmdRemoveLayer
@@ -2116,7 +2127,7 @@
 		Me.cmdRemoveLayer.Location = New System.Drawing.Point(210, 207)
 		Me.cmdRemoveLayer.Name = "cmdRemoveLayer"
 		Me.cmdRemoveLayer.Size = New System.Drawing.Size(110, 25)
-		Me.cmdRemoveLayer.TabIndex = 186
+		Me.cmdRemoveLayer.TabIndex = 187
 		Me.cmdRemoveLayer.Text = "Remove Layer"
 		'
 		'fraOutput
@@ -2124,7 +2135,7 @@
 		Me.fraOutput.Location = New System.Drawing.Point(560, 410)
 		Me.fraOutput.Name = "fraOutput"
 		Me.fraOutput.Size = New System.Drawing.Size(430, 245)
-		Me.fraOutput.TabIndex = 187
+		Me.fraOutput.TabIndex = 188
 		Me.fraOutput.Text = "Results"
 		Me.fraOutput.Controls.Add(Me.flxResults)
 		'
@@ -2133,7 +2144,7 @@
 		Me.flxResults.Location = New System.Drawing.Point(5, 18)
 		Me.flxResults.Name = "flxResults"
 		Me.flxResults.Size = New System.Drawing.Size(420, 220)
-		Me.flxResults.TabIndex = 188
+		Me.flxResults.TabIndex = 189
 		Me.flxResults.AllowUserToAddRows = False
 		Me.flxResults.AllowUserToDeleteRows = False
 		Me.flxResults.ReadOnly = True
@@ -2146,7 +2157,7 @@
 		Me.cmdCalculate.Location = New System.Drawing.Point(10, 660)
 		Me.cmdCalculate.Name = "cmdCalculate"
 		Me.cmdCalculate.Size = New System.Drawing.Size(120, 28)
-		Me.cmdCalculate.TabIndex = 189
+		Me.cmdCalculate.TabIndex = 190
 		Me.cmdCalculate.Text = "Calculate"
 		'
 		'dlgOpenJob

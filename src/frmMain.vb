@@ -578,27 +578,20 @@ NoMoreThicknesses:
     End Sub
 
     ''' <summary>
-    ''' Fills mcApplication.Report from the screens in English units, builds the cost data when none
-    ''' is loaded and writes the report: the single-surface engineering report fills flxResults,
-    ''' every other report is shown in frmViewReport.
+    ''' Fills mcApplication.Report from the screens in English units and builds the cost data when
+    ''' none is loaded. Returns False when a field is not a number.
     ''' </summary>
-    Private Sub CalculateEconomics()
+    Private Function FillReport() As Boolean
         Dim cCalculator As CHeatLossCalculator = mcApplication.HeatLossCalculator
         Dim sField As String
 
         sField = NotANumber(txtHeatContent, txtFuelCost, txtConversionEfficiency, txtAnnualInflationRate, txtShortInterestRate, txtShortTaxRate, txtPlantDepreciationPeriod, txtShortInsulationDepreciationPeriod, txtInvestmentRate, txtInsulationMaintenancePercent, txtFuelMaintenancePercent, txtPaybackReferenceThickness, txtPipeInsulationPrice, txtBoardInsulationPrice, txtLaborRate, txtLaborProductivityFactor, txtChillerCondensorFactor, txtChillerCoefficientOfPerformance, txtChillerRelativeHumidity, txtChillerMakeUpWaterCost, txtReportStartingTemperature, txtReportTemperatureIncrement)
         If sField <> "" Then
             MsgBox(sField & " is not a number.")
-            Exit Sub
+            Return False
         End If
         'Conditions, base metal, jacket and insulation layers as the calculation screen reads them
-        If FillHeatLossCalculator() < 0 Then Exit Sub
-
-        'The single-surface screen reports the chosen surface, surface 1 when none is chosen
-        If mlCurrentMenuItem = 1 Then
-            optReportSelectSurfaces.Checked = True
-            mcApplication.Report.SetSelectedSurfaces(SelectedSurface(), True)
-        End If
+        If FillHeatLossCalculator() < 0 Then Return False
 
         With mcApplication.Report
             .mParent = mcApplication
@@ -656,12 +649,44 @@ NoMoreThicknesses:
             End If
 
             If Not .CostData.IsCostDataLoaded Then .GetFEA()
+        End With
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Writes the report: the single-surface engineering report fills flxResults, every other
+    ''' report is shown in frmViewReport.
+    ''' </summary>
+    Private Sub CalculateEconomics()
+        'The single-surface screen reports the chosen surface, surface 1 when none is chosen
+        If mlCurrentMenuItem = 1 Then
+            optReportSelectSurfaces.Checked = True
+            mcApplication.Report.SetSelectedSurfaces(SelectedSurface(), True)
+        End If
+        If Not FillReport() Then Exit Sub
+
+        With mcApplication.Report
             .CreateReport(Me)
             If Not (.mbIsEngineeringReport And mlCurrentMenuItem = 1) Then
                 frmViewReport.Show()
                 frmViewReport.LoadReport(.msPath)
             End If
         End With
+    End Sub
+
+    ''' <summary>
+    ''' Opens frmCostData for the chosen surface with the report's cost data and that surface's
+    ''' complexity coefficient.
+    ''' </summary>
+    Private Sub cmdEditCostData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEditCostData.Click
+        Dim lSurface As Integer = SelectedSurface()
+
+        If Not FillReport() Then Exit Sub
+        With mcApplication.Report
+            .Complex(lSurface + 1)
+            frmCostData.LoadData(.CostData, lSurface, mbShownSI, .msngComplexityCoefficient(lSurface + 1))
+        End With
+        frmCostData.ShowDialog()
     End Sub
 #End Region
 

@@ -58,12 +58,19 @@ Module Program
     ''' </summary>
     Public Sub AnswerDialog(Of TForm As Form)(ByVal Answer As Action(Of TForm), ByVal Action As Action)
         Dim tmrAnswer As New Timer With {.Interval = 100}
+        Dim exFailed As Exception = Nothing
 
         AddHandler tmrAnswer.Tick, Sub()
                                        For Each frmOpen As Form In Application.OpenForms
                                            If TypeOf frmOpen Is TForm AndAlso frmOpen.Visible Then
                                                tmrAnswer.Stop()
-                                               Answer(frmOpen)
+                                               Try
+                                                   Answer(frmOpen)
+                                               Catch ex As Exception
+                                                   'A failed check closes the dialog and fails the test
+                                                   exFailed = ex
+                                                   frmOpen.Close()
+                                               End Try
                                                Exit For
                                            End If
                                        Next
@@ -71,6 +78,7 @@ Module Program
         tmrAnswer.Start()
         Action()
         tmrAnswer.Dispose()
+        If exFailed IsNot Nothing Then Throw exFailed
     End Sub
 
     ''' <summary>
