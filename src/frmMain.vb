@@ -779,10 +779,12 @@ NoMoreThicknesses:
         'Layer thicknesses
         For lRow = 1 To flxInsulationLayers.Rows.Count - 2
             If bConvert And IsNumeric(flxInsulationLayers.Item(4, lRow).Value) Then
-                flxInsulationLayers.Item(4, lRow).Value = ConvertValue(flxInsulationLayers.Item(4, lRow).Value, Function(v) InchesToMM(v), Function(v) MMToInches(v))
+                flxInsulationLayers.Item(4, lRow).Value = ConvertValue(flxInsulationLayers.Item(4, lRow), flxInsulationLayers.Item(4, lRow).Value, Function(v) InchesToMM(v), Function(v) MMToInches(v))
             End If
         Next lRow
         flxInsulationLayers.Columns(4).HeaderText = IIf(mbShownSI, "Thickness (mm)", "Thickness (in)")
+        'Mono repaints a changed header only when asked
+        flxInsulationLayers.Invalidate()
 
         FillPipeSizes()
     End Sub
@@ -795,15 +797,23 @@ NoMoreThicknesses:
         Dim lblUnits As Control = txtBox.Parent.Controls("lbl" & Mid(txtBox.Name, 4) & "Units")
 
         lblUnits.Text = IIf(mbShownSI, sSIUnits, sEnglishUnits)
-        If bConvert And IsNumeric(txtBox.Text) Then txtBox.Text = ConvertValue(txtBox.Text, ToSI, ToEnglish)
+        If bConvert And IsNumeric(txtBox.Text) Then txtBox.Text = ConvertValue(txtBox, txtBox.Text, ToSI, ToEnglish)
     End Sub
 
-    Private Function ConvertValue(ByVal Value As Single, ByVal ToSI As Func(Of Single, Single), ByVal ToEnglish As Func(Of Single, Single)) As String
-        If mbShownSI Then
+    ''' <summary>
+    ''' Value converted into the unit system now shown, rounded to three decimals. The holder's Tag
+    ''' keeps the text before and after, so that an unchanged value converted back shows its text
+    ''' as it was.
+    ''' </summary>
+    Private Function ConvertValue(ByVal oHolder As Object, ByVal Value As String, ByVal ToSI As Func(Of Single, Single), ByVal ToEnglish As Func(Of Single, Single)) As String
+        If oHolder.Tag IsNot Nothing AndAlso oHolder.Tag(1) = Value Then
+            ConvertValue = oHolder.Tag(0)
+        ElseIf mbShownSI Then
             ConvertValue = CStr(Math.Round(ToSI(Value), 3))
         Else
             ConvertValue = CStr(Math.Round(ToEnglish(Value), 3))
         End If
+        oHolder.Tag = New String() {Value, ConvertValue}
     End Function
 #End Region
 

@@ -90,6 +90,25 @@ Public Class EconomicsTests
     End Sub
 
     <Fact>
+    Public Sub ChosenSurfaceIsTheOneAnalysed()
+        Dim frm As frmMain = DefaultJob()
+
+        Navigate(frm, 2, 1)
+        Calculate(frm)
+        Dim sngHalfInch = CDbl(frm.flxResults.Item(5, 0).Value)
+        AnswerDialog(Of frmSelectSurfaces)(Sub(frmSelect)
+                                               Assert.True(frmSelect.RadioButton1.Checked)
+                                               frmSelect.RadioButton10.Checked = True
+                                               frmSelect.cmdClose.PerformClick()
+                                           End Sub, Sub() frm.cmdSelectSurfaces.PerformClick())
+        Assert.True(mcApplication.Report.GetSelectedSurfaces(9) And Not mcApplication.Report.GetSelectedSurfaces(0))
+        Calculate(frm)
+        Assert.True(CDbl(frm.flxResults.Item(5, 0).Value) > 3 * sngHalfInch)
+        mcApplication.Report.SetSelectedSurfaces(9, False)
+        DefaultJob()
+    End Sub
+
+    <Fact>
     Public Sub ColdSurfaceGainsHeat()
         Dim frm As frmMain = DefaultJob()
 

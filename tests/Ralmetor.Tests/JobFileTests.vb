@@ -1,5 +1,12 @@
 Public Class JobFileTests
-    Private ReadOnly msPath As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".3e+")
+    Implements IDisposable
+
+    'Each test's job file lies alone in a folder of its own, which goes when the test ends
+    Private ReadOnly msPath As String = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())).FullName, "Job.3e+")
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        IO.Directory.Delete(IO.Path.GetDirectoryName(msPath), True)
+    End Sub
 
     Private Sub SaveJob(ByVal frm As frmMain)
         AnswerFileDialog(frm.dlgSaveJob, msPath, Sub() frm.mnuFileSave.PerformClick())
