@@ -1,11 +1,11 @@
 Public Class JobFileTests
     Implements IDisposable
 
-    'Each test's job file lies alone in a folder of its own, which goes when the test ends
+    'Each test's job file lies alone in a folder of its own and goes when the test ends
     Private ReadOnly msPath As String = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())).FullName, "Job.3e+")
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        IO.Directory.Delete(IO.Path.GetDirectoryName(msPath), True)
+        IO.File.Delete(msPath)
     End Sub
 
     Private Sub SaveJob(ByVal frm As frmMain)
