@@ -54,8 +54,14 @@ Public Class EconomicsTests
         Assert.Empty(Regex.Matches(sReport, "<[A-Za-z0-9]+/>"))
         Assert.Contains("Acme Steam", sReport)
         Assert.Equal(29, Regex.Matches(sReport, "Economic Thickness, Surface \d+").Count)
-        Assert.True(Ralmetor.My.MyProject.Forms.frmViewReport.Visible)
-        Ralmetor.My.MyProject.Forms.frmViewReport.mnuFileClose.PerformClick()
+        Dim frmView = Ralmetor.My.MyProject.Forms.frmViewReport
+        Assert.True(frmView.Visible)
+        Dim sCopy = IO.Path.ChangeExtension(msReport, ".copy.htm")
+        AnswerFileDialog(frmView.SaveFileDialog1, sCopy, Sub() frmView.mnuFileSave.PerformClick())
+        Assert.Equal(sReport, IO.File.ReadAllText(sCopy))
+        Assert.Equal(sCopy, frm.txtPath.Text)
+        frmView.mnuFileClose.PerformClick()
+        Assert.False(frmView.Visible)
 
         'Each of the six columns solves at its own process temperature
         Dim sPage = sReport.Substring(sReport.IndexOf("Economic Thickness, Surface 10"))
