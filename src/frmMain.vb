@@ -548,8 +548,10 @@ NoMoreThicknesses:
 
 #Region "Economics"
     Private Sub cboFuelType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboFuelType.SelectedIndexChanged
-        Dim cFuel As CFuel = MaterialOf(cboFuelType, mcApplication.Fuels)
+        Dim cFuel As CFuel
 
+        If cboFuelType.SelectedIndex < 0 Then Exit Sub
+        cFuel = MaterialOf(cboFuelType, mcApplication.Fuels)
         'Price and heat content stay in the fuel's own units
         txtHeatContent.Text = cFuel.BTU
         txtFuelCost.Text = cFuel.Cost
@@ -736,6 +738,7 @@ NoMoreThicknesses:
         txtReportStartingTemperature.Visible = (mlCurrentMenuItem = 2)
         txtReportTemperatureIncrement.Visible = (mlCurrentMenuItem = 2)
         fraOutput.Visible = False
+        cmdCalculate.Visible = (mlCurrentCategory > 0)
     End Sub
 #End Region
 
