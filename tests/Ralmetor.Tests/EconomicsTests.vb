@@ -52,7 +52,9 @@ Public Class EconomicsTests
         Assert.Equal("", Calculate(frm))
         Dim sReport = IO.File.ReadAllText(msReport)
         Assert.Empty(Regex.Matches(sReport, "<[A-Za-z0-9]+/>"))
-        Assert.Contains("Acme Steam", sReport)
+        'The cover, then the general page, then the surfaces
+        Assert.InRange(sReport.IndexOf("Acme Steam"), 0, sReport.IndexOf("General and Economic Data"))
+        Assert.True(sReport.IndexOf("General and Economic Data") < sReport.IndexOf("Economic Thickness, Surface 1<"))
         Assert.Equal(29, Regex.Matches(sReport, "Economic Thickness, Surface \d+").Count)
         Dim frmView = Ralmetor.My.MyProject.Forms.frmViewReport
         Assert.True(frmView.Visible)
