@@ -1,7 +1,14 @@
 Imports System.Text.RegularExpressions
 
 Public Class EconomicsTests
+    Implements IDisposable
+
     Private ReadOnly msReport As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".htm")
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        IO.File.Delete(msReport)
+        IO.File.Delete(IO.Path.ChangeExtension(msReport, ".copy.htm"))
+    End Sub
 
     Private Function Calculate(ByVal frm As frmMain) As String
         Return Messages(Sub() frm.cmdCalculate.PerformClick())
@@ -71,6 +78,7 @@ Public Class EconomicsTests
         Assert.Equal(Enumerable.Range(0, 6).Select(Function(n) CDbl(frm.txtReportStartingTemperature.Text) + n * CDbl(frm.txtReportTemperatureIncrement.Text)), sngTemperature)
         Assert.True(PageRow(sPage, "Heat flow").Distinct().Count() > 1)
         Assert.True(PageRow(sPage, "Surface temperature").Distinct().Count() > 1)
+        frm.txtPath.Text = ""
         DefaultJob()
     End Sub
 
