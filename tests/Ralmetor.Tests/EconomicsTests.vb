@@ -84,7 +84,7 @@ Public Class EconomicsTests
 
     <Fact>
     Public Sub GetFEAPricesEachSurfaceFromItsLabourAndMaterialRatios()
-        Dim sLines = IO.File.ReadAllLines(IO.Path.Combine(Ralmetor.My.MyProject.Application.Info.DirectoryPath, "FEAratio.dta"))
+        Dim sLines = IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "FEAratio.dta"))
         Dim cReport As New CReport
         cReport.mInsulationMaterial = New CInsulation With {.InsulationType = 2}
         cReport.msngPipeInsulationCost = 5

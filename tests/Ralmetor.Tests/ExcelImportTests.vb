@@ -4,7 +4,7 @@ Public Class ExcelImportTests
     ''' </summary>
     Private Function Import(ByVal frm As frmMain, ByVal Item As Integer) As frmExcelControl
         Dim frmExcel As frmExcelControl = Ralmetor.My.MyProject.Forms.frmExcelControl
-        AnswerFileDialog(frmExcel.CommonDialog1Open, IO.Path.Combine(Ralmetor.My.MyProject.Application.Info.DirectoryPath, "Items.xlsx"), Sub() frm.mnuFileImport.PerformClick())
+        AnswerFileDialog(frmExcel.CommonDialog1Open, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Items.xlsx"), Sub() frm.mnuFileImport.PerformClick())
         frmExcel.lstItems.SelectedIndex = Item - 1
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frmExcel.lstItems, {EventArgs.Empty})
         Return frmExcel

@@ -53,7 +53,7 @@ Public Class JobFileTests
         Assert.True(frm.pnlEconomics.Visible)
 
         'A job with one layer after one with two leaves one layer
-        Assert.Equal("", OpenJob(frm, Ralmetor.My.MyProject.Application.Info.DirectoryPath & "/Default.3e+"))
+        Assert.Equal("", OpenJob(frm, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Default.3e+")))
         Assert.Equal(3, frm.flxInsulationLayers.Rows.Count)
         Assert.Equal("Jacket Material", frm.flxInsulationLayers.Item(1, 2).Value)
         DefaultJob()

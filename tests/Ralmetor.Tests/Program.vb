@@ -13,7 +13,7 @@ Module Program
     ''' </summary>
     Public Function DefaultJob() As frmMain
         Dim frm As frmMain = Started()
-        mcApplication.JobPath = Ralmetor.My.MyProject.Application.Info.DirectoryPath & "\Default.3e+"
+        mcApplication.JobPath = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Default.3e+")
         mcApplication.OpenJob()
         Navigate(frm, frm.mlCurrentCategory, frm.mlCurrentMenuItem)
         Return frm
