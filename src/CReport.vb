@@ -515,8 +515,8 @@ ErrorHandler:
                 Temp = Replace(Temp, "<ProductivityFactor/>", Me.msngRegionalProductivityFactor)
 
                 If mbIsSI Then
-                    Temp = Replace(Temp, "<PipeInstallationCost/>", Me.msngPipeInsulationCost & " $/m")
-                    Temp = Replace(Temp, "<BoardInstallationCost/>", Me.msngBoardInsulationCost & " $/sqm")
+                    Temp = Replace(Temp, "<PipeInstallationCost/>", VB6.Format(Me.msngPipeInsulationCost / FootToMeter(1), "0.00") & " $/m")
+                    Temp = Replace(Temp, "<BoardInstallationCost/>", VB6.Format(Me.msngBoardInsulationCost / SqftToSqm(1), "0.00") & " $/sqm")
                 Else
                     Temp = Replace(Temp, "<PipeInstallationCost/>", Me.msngPipeInsulationCost & " $/lnft")
                     Temp = Replace(Temp, "<BoardInstallationCost/>", Me.msngBoardInsulationCost & " $/sqft")
@@ -549,10 +549,10 @@ ErrorHandler:
                         TempVal = VB6.Format(EtiValue(Thickness, 4, Count), "#####0.0")
                         Temp = Replace(Temp, "<Payback" & Count & "/>", TempVal)
 
-                        TempVal = VB6.Format(EtiValue(Thickness, 5, Count), "####0.00")
+                        TempVal = VB6.Format(EtiValue(Thickness, 5, Count) / IIf(Thickness < 27, FootToMeter(1), SqftToSqm(1)), "####0.00")
                         Temp = Replace(Temp, "<AnnualCost" & Count & "/>", TempVal)
 
-                        TempVal = VB6.Format(EtiValue(Thickness, 7, Count), "####0.00")
+                        TempVal = VB6.Format(EtiValue(Thickness, 7, Count) / IIf(Thickness < 27, FootToMeter(1), SqftToSqm(1)), "####0.00")
                         Temp = Replace(Temp, "<TotalSavings" & Count & "/>", TempVal)
                     Else
                         TempVal = VB6.Format(Me.msngStartingTemp + ((Count - 1) * Me.msngTempIncrement), "0")
@@ -817,11 +817,11 @@ ErrorHandler:
                         End If
 
                         If mbIsSI Then
-                            HTML = VB6.Format(Me.Acst(ActualSurfaceCount, Count) / FootToMeter(1), "0.00")
+                            HTML = VB6.Format(Me.Acst(ActualSurfaceCount, Count) / IIf(Thickness < 27, FootToMeter(1), SqftToSqm(1)), "0.00")
                             SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
                             HTML = VB6.Format(Me.Pbpa(ActualSurfaceCount, Count), "0.00")
                             SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                            HTML = VB6.Format(BTUtoJ(Math.Abs(Me.Q(ActualSurfaceCount, Count))) / FootToMeter(1), "0")
+                            HTML = VB6.Format(BTUtoJ(Math.Abs(Me.Q(ActualSurfaceCount, Count))) / IIf(Thickness < 27, FootToMeter(1), 1000 * SqftToSqm(1)), "0")
                             SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
                             HTML = VB6.Format(FToC(Me.TS(ActualSurfaceCount, Count)), "0")
                             SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"

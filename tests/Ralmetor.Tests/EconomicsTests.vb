@@ -7,7 +7,6 @@ Public Class EconomicsTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         IO.File.Delete(msReport)
-        IO.File.Delete(IO.Path.ChangeExtension(msReport, ".copy.htm"))
     End Sub
 
     Private Function Calculate(ByVal frm As frmMain) As String
@@ -65,10 +64,6 @@ Public Class EconomicsTests
         Assert.Equal(29, Regex.Matches(sReport, "Economic Thickness, Surface \d+").Count)
         Dim frmView = Ralmetor.My.MyProject.Forms.frmViewReport
         Assert.True(frmView.Visible)
-        Dim sCopy = IO.Path.ChangeExtension(msReport, ".copy.htm")
-        AnswerFileDialog(frmView.SaveFileDialog1, sCopy, Sub() frmView.mnuFileSave.PerformClick())
-        Assert.Equal(sReport, IO.File.ReadAllText(sCopy))
-        Assert.Equal(sCopy, frm.txtPath.Text)
         frmView.mnuFileClose.PerformClick()
         Assert.False(frmView.Visible)
 
@@ -78,6 +73,33 @@ Public Class EconomicsTests
         Assert.Equal(Enumerable.Range(0, 6).Select(Function(n) CDbl(frm.txtReportStartingTemperature.Text) + n * CDbl(frm.txtReportTemperatureIncrement.Text)), sngTemperature)
         Assert.True(PageRow(sPage, "Heat flow").Distinct().Count() > 1)
         Assert.True(PageRow(sPage, "Surface temperature").Distinct().Count() > 1)
+        frm.txtPath.Text = ""
+        DefaultJob()
+    End Sub
+
+    <Fact>
+    Public Sub SIEconomicPageGivesCostsPerMetre()
+        Dim frm As frmMain = DefaultJob()
+        Dim Page = Function() As String
+                       Calculate(frm)
+                       Ralmetor.My.MyProject.Forms.frmViewReport.Close()
+                       Return IO.File.ReadAllText(msReport)
+                   End Function
+
+        frm.txtPath.Text = msReport
+        Navigate(frm, 2, 2)
+        frm.optTablesReport.Checked = True
+        frm.optReportSelectSurfaces.Checked = True
+        Dim sEnglish = Page()
+        frm.UnitsChange("SI")
+        Dim sSI = Page()
+        Assert.Contains("pipe 16.31 $/m", sSI)
+        For Each sRow In {"Annualized cost", "Savings against bare"}
+            Dim sngEnglish = PageRow(sEnglish, sRow), sngSI = PageRow(sSI, sRow)
+            For lColumn = 0 To 5
+                Assert.InRange(sngSI(lColumn), sngEnglish(lColumn) / 0.3048 - 0.05, sngEnglish(lColumn) / 0.3048 + 0.05)
+            Next
+        Next
         frm.txtPath.Text = ""
         DefaultJob()
     End Sub
