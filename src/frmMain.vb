@@ -156,15 +156,10 @@ NoExcel:
     End Sub
 
     Private Sub cboJacketMaterials_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboJacketMaterials.SelectedIndexChanged
-        Dim cJacketMaterial As CJacketMaterial
+        Dim cJacketMaterial As CJacketMaterial = MaterialOf(cboJacketMaterials, mcApplication.JacketMaterials)
 
-        For Each cJacketMaterial In mcApplication.JacketMaterials
-            If cJacketMaterial.ID = VB6.GetItemData(cboJacketMaterials, cboJacketMaterials.SelectedIndex) Then
-                'Emittance, a space and the name, as OpenJob and SaveJob match it
-                flxInsulationLayers.Item(2, flxInsulationLayers.Rows.Count - 1).Value = cJacketMaterial.Emittance & " " & cJacketMaterial.Name
-                Exit For
-            End If
-        Next cJacketMaterial
+        'Emittance, a space and the name, as OpenJob and SaveJob match it
+        flxInsulationLayers.Item(2, flxInsulationLayers.Rows.Count - 1).Value = cJacketMaterial.Emittance & " " & cJacketMaterial.Name
     End Sub
 
     ''' <summary>
