@@ -302,6 +302,7 @@ NoExcel:
         Dim sngIncrement As Single
         Dim sngSurfaceTemp As Single
         Dim sngHeatFlow As Single
+        Dim sngShownHeatFlow As Single
         Dim sngLimit As Single
         Dim sField As String = ""
         Dim bPerArea As Boolean
@@ -408,17 +409,17 @@ NoMoreThicknesses:
                 sngHeatFlow = .UnitHeatFlow
             End With
 
+            sngShownHeatFlow = sngHeatFlow
             If mbShownSI Then
+                sngShownHeatFlow = IIf(bPerArea, HeatFlowToSI(sngHeatFlow), HeatFlowToSILinear(sngHeatFlow))
                 flxResults.Item(0, lRow).Value = VB6.Format(InchesToMM(sngThickness), "0")
                 flxResults.Item(1, lRow).Value = VB6.Format(FToC(sngSurfaceTemp), "0.0")
-                flxResults.Item(2, lRow).Value = VB6.Format(IIf(bPerArea, HeatFlowToSI(sngHeatFlow), HeatFlowToSILinear(sngHeatFlow)), "0.0")
-                flxResults.Item(3, lRow).Value = VB6.Format(IIf(bPerArea, HeatFlowToSI(sngHeatFlow), HeatFlowToSILinear(sngHeatFlow)) * cCalculator.HoursPerYear / 1000, "0")
             Else
                 flxResults.Item(0, lRow).Value = VB6.Format(sngThickness, "0.0#")
                 flxResults.Item(1, lRow).Value = VB6.Format(sngSurfaceTemp, "0.0")
-                flxResults.Item(2, lRow).Value = VB6.Format(sngHeatFlow, "0.0")
-                flxResults.Item(3, lRow).Value = VB6.Format(sngHeatFlow * cCalculator.HoursPerYear / 1000, "0")
             End If
+            flxResults.Item(2, lRow).Value = VB6.Format(sngShownHeatFlow, "0.0")
+            flxResults.Item(3, lRow).Value = VB6.Format(sngShownHeatFlow * cCalculator.HoursPerYear / 1000, "0")
 
             'The thinnest row that meets the limit
             If lNumber < 0 Then
