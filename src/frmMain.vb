@@ -122,7 +122,8 @@ NoExcel:
                 End If
             Next cPipe
         End If
-        If lSelected < cboPipeSize.Items.Count Then cboPipeSize.SelectedIndex = lSelected
+        'The same size when the list has it, else its largest
+        cboPipeSize.SelectedIndex = Math.Min(Math.Max(lSelected, 0), cboPipeSize.Items.Count - 1)
     End Sub
 
     ''' <summary>
@@ -373,7 +374,7 @@ NoMoreThicknesses:
             On Error GoTo 0
         End If
 
-        bPerArea = (cCalculator.SurfaceGeometry.ID >= 5 And cCalculator.SurfaceGeometry.ID <= 7) Or (cCalculator.CalculationType = 3 And cCalculator.SurfaceGeometry.ID <= 4)
+        bPerArea = (cCalculator.SurfaceGeometry.ID >= 5 And cCalculator.SurfaceGeometry.ID <= 7) Or cCalculator.CalculationType = 3
         CreateOutputFrame(0)
         SetResultsColumns(4)
         SetResultsRows(colThicknesses.Count)
@@ -398,6 +399,8 @@ NoMoreThicknesses:
                     .InsulationLayers.Item(lVaryLayer).Thickness = mcApplication.GetInsulationThickness(.SurfaceGeometry.ID, .InsulationLayers.Item(lVaryLayer).Name, sngThickness, mcApplication.SystemUnits, .Pipe, .Tube)
                     'The table's outer diameter holds for a single layer only
                     If .InsulationLayers.Count = 1 Then .InsulationOD = mcApplication.GetInsulationOD(.SurfaceGeometry.ID, .InsulationLayers.Item(lVaryLayer).Name, sngThickness, .Pipe, .Tube)
+                    'SI rows name the metric table's thickness, US rows their nominal one
+                    If mcApplication.SystemUnits = 0 Then sngThickness = .InsulationLayers.Item(lVaryLayer).Thickness
                 End If
                 .Solve()
 
@@ -407,6 +410,8 @@ NoMoreThicknesses:
                     sngSurfaceTemp = .InsulationLayers.Item(.InsulationLayers.Count).OutsideTemp
                 End If
                 sngHeatFlow = .UnitHeatFlow
+                'A duct's heat flow is per foot of its length: the limit is per square foot of its perimeter
+                If bPerArea And .SurfaceGeometry.ID >= 8 Then sngHeatFlow = sngHeatFlow * 12 / (2 * .DuctWidth + 2 * .DuctDepth)
             End With
 
             sngShownHeatFlow = sngHeatFlow
@@ -508,10 +513,17 @@ NoMoreThicknesses:
     ''' </summary>
     Private Sub EditInsulation(ByVal cInsulation As CInsulation)
         Dim frmEdit As New frmAddEditInsulation
+        Dim sName As String
+        Dim lRow As Integer
 
         frmEdit.mTempInsulation = If(cInsulation, NewMaterial(New CInsulation, mcApplication.Insulations))
+        sName = frmEdit.mTempInsulation.Name
         frmEdit.LoadData()
         ShowMaterialDialog(frmEdit, frmEdit.mTempInsulation, cInsulation Is Nothing, mcApplication.Insulations, cboInsulations)
+        'The layer rows name their insulation: a renamed one keeps its rows
+        For lRow = 1 To flxInsulationLayers.Rows.Count - 2
+            If cInsulation IsNot Nothing AndAlso flxInsulationLayers.Item(2, lRow).Value = sName Then flxInsulationLayers.Item(2, lRow).Value = cInsulation.Name
+        Next lRow
     End Sub
 
     ''' <summary>
@@ -800,7 +812,7 @@ NoMoreThicknesses:
     End Sub
 
     ''' <summary>
-    ''' Value converted into the unit system now shown, rounded to three decimals. The holder's Tag
+    ''' Value converted into the unit system now shown, to six significant digits. The holder's Tag
     ''' keeps the text before and after, so that an unchanged value converted back shows its text
     ''' as it was.
     ''' </summary>
@@ -808,9 +820,9 @@ NoMoreThicknesses:
         If oHolder.Tag IsNot Nothing AndAlso oHolder.Tag(1) = Value Then
             ConvertValue = oHolder.Tag(0)
         ElseIf mbShownSI Then
-            ConvertValue = CStr(Math.Round(ToSI(Value), 3))
+            ConvertValue = ToSI(Value).ToString("G6")
         Else
-            ConvertValue = CStr(Math.Round(ToEnglish(Value), 3))
+            ConvertValue = ToEnglish(Value).ToString("G6")
         End If
         oHolder.Tag = New String() {Value, ConvertValue}
     End Function

@@ -160,4 +160,41 @@ Public Class CalculationTests
         Assert.Equal("Thickness of layer 1 is not a number." & vbLf, Calculate(frm))
         DefaultJob()
     End Sub
+
+    <Fact>
+    Public Sub TubeDuctAndSIThicknessRowsGiveTheirOwnResults()
+        Dim frm As frmMain = DefaultJob()
+
+        'A tube after a 4 in pipe takes the largest tube
+        frm.cboSurfaceGeometries.SelectedIndex = 3
+        Assert.Equal(5, frm.cboPipeSize.SelectedIndex)
+        Assert.Equal("", Calculate(frm))
+        Assert.True(frm.flxResults.RowCount > 1)
+        frm.cboSurfaceGeometries.SelectedIndex = 0
+        Assert.Equal(5, frm.cboPipeSize.SelectedIndex)
+
+        'A duct's heat flow limit is per square foot of its perimeter
+        frm.cboSurfaceGeometries.SelectedIndex = 7
+        frm.txtDuctWidth.Text = "24"
+        frm.txtDuctDepth.Text = "12"
+        frm.txtProcessTemp.Text = "400"
+        frm.cboInsulationThicknessCalculationType.SelectedIndex = 3
+        frm.txtHeatFlowLimit.Text = "25"
+        Assert.Equal("", Calculate(frm))
+        Assert.Equal("Heat Flow (Btu/hr/ft²)", frm.flxResults.Columns(2).HeaderText)
+        Dim sngHeatFlow = ResultColumn(frm, 2)
+        Dim lRow = SelectedRow(frm)
+        Assert.Equal(4, ResultColumn(frm, 0)(lRow))
+        Assert.True(sngHeatFlow(lRow) <= 25 And sngHeatFlow(lRow - 1) > 25)
+
+        'SI rows show the metric thicknesses that were computed
+        frm = DefaultJob()
+        frm.cboSystemUnits.SelectedIndex = 0
+        frm.UnitsChange("SI")
+        Calculate(frm)
+        Assert.Equal({13.0, 25, 40, 50, 60, 80}, ResultColumn(frm, 0).Take(6))
+        frm.UnitsChange("English")
+        frm.cboSystemUnits.SelectedIndex = 1
+        DefaultJob()
+    End Sub
 End Class

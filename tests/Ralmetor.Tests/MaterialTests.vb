@@ -61,4 +61,24 @@ Public Class MaterialTests
         Assert.Equal(9.99F, cSaved.Cost)
         Assert.True(frm.cmdCalculate.Enabled)
     End Sub
+
+    <Fact>
+    Public Sub RenamedInsulationKeepsItsLayer()
+        Dim frm As frmMain = DefaultJob()
+        Dim sName As String = frm.flxInsulationLayers.Item(2, 1).Value
+        Dim Rename = Sub(sNew As String) AnswerDialog(Of frmAddEditInsulation)(Sub(frmEdit)
+                                                                                   frmEdit.txtName.Text = sNew
+                                                                                   frmEdit.cmdApply.PerformClick()
+                                                                               End Sub, Sub() frm.mnuMaterialsEditInsulation.PerformClick())
+
+        frm.cboInsulations.SelectedIndex = frm.cboInsulations.FindStringExact(sName)
+        Rename("Renamed Wool")
+        Assert.Equal("Renamed Wool", frm.flxInsulationLayers.Item(2, 1).Value)
+        Assert.Equal("Renamed Wool", frm.cboInsulations.Text)
+        frm.flxInsulationLayers.Item(3, 1).Value = "Fix"
+        Messages(Sub() frm.cmdCalculate.PerformClick())
+        Assert.Equal("Renamed Wool", mcApplication.HeatLossCalculator.InsulationLayers.Item(1).Name)
+        Rename(sName)
+        DefaultJob()
+    End Sub
 End Class

@@ -36,4 +36,17 @@ Public Class StartTests
         Assert.Equal("1", frm.flxInsulationLayers.Item(4, 1).Value)
         Assert.Equal("4 in", frm.cboPipeSize.Text)
     End Sub
+
+    <Fact>
+    Public Sub ConvertedValuesKeepTheirSignificantDigits()
+        Dim frm As frmMain = DefaultJob()
+
+        frm.txtChillerMakeUpWaterCost.Text = "0.005"
+        frm.UnitsChange("SI")
+        Assert.Equal(0.0013209, CDbl(frm.txtChillerMakeUpWaterCost.Text), 7)
+        frm.txtChillerMakeUpWaterCost.Text = "0.00132"
+        frm.UnitsChange("English")
+        Assert.Equal(0.0049967, CDbl(frm.txtChillerMakeUpWaterCost.Text), 7)
+        DefaultJob()
+    End Sub
 End Class
