@@ -1118,7 +1118,7 @@ ErrorHandler:
             ' converted.
             Select Case Me.mFuel.ID
                 Case 1
-                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(CSng(Me.msngFuelPrice) / cufttom3(1), "0.00"))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(CSng(Me.msngFuelPrice) / 1000 / cufttom3(1), "0.00"))
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelCostUnits/>", "$/m^3")
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(CSng(msngFuelHeatingValue)) / (cufttom3(1))))
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTUUnits/>", "J/m^3")
@@ -1135,7 +1135,7 @@ ErrorHandler:
                 Case 4
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(CSng(Me.msngFuelPrice) / TonToTonne(1), "0.00"))
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelCostUnits/>", "$/tonne")
-                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(CSng(msngFuelHeatingValue)) / (TonToTonne(1))))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(CSng(msngFuelHeatingValue)) * 2000 / (TonToTonne(1))))
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTUUnits/>", "J/tonne")
                 Case 5
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(CSng(Me.msngFuelPrice), "0.00"))
@@ -1400,24 +1400,25 @@ ErrorHandler:
         Dim tempCoefficient3 As Single
         If mbIsSI Then
             ' Flat surfaces 27 to 29 are tested first because mcolPipes is read only for surfaces
-            ' 1 to 26. They share the largest-pipe band.
+            ' 1 to 26. They share the largest-pipe band. A pipe takes the band of its nominal
+            ' inches, as in English units.
             If Index >= 27 Then
                 tempCoefficient = 1.3
                 tempCoefficient2 = 1.2
                 tempCoefficient3 = 1.15
-            ElseIf MMToInches(CStr(Me.mcolPipes.Item(Index).USMetric)) >= 12 Then
+            ElseIf Me.mcolPipes.Item(Index).USNPS >= 12 Then
                 tempCoefficient = 1.3
                 tempCoefficient2 = 1.2
                 tempCoefficient3 = 1.15
-            ElseIf MMToInches(CStr(Me.mcolPipes.Item(Index).USMetric)) >= 8 Then
+            ElseIf Me.mcolPipes.Item(Index).USNPS >= 8 Then
                 tempCoefficient = 1.28
                 tempCoefficient2 = 1.15
                 tempCoefficient3 = 1.12
-            ElseIf MMToInches(CStr(Me.mcolPipes.Item(Index).USMetric)) >= 4 Then
+            ElseIf Me.mcolPipes.Item(Index).USNPS >= 4 Then
                 tempCoefficient = 1.25
                 tempCoefficient2 = 1.15
                 tempCoefficient3 = 1.1
-            ElseIf MMToInches(CStr(Me.mcolPipes.Item(Index).USMetric)) >= 2 Then
+            ElseIf Me.mcolPipes.Item(Index).USNPS >= 2 Then
                 tempCoefficient = 1.35
                 tempCoefficient2 = 1.2
                 tempCoefficient3 = 1.15
@@ -1635,7 +1636,8 @@ ErrorHandler:
                             ' An insulated row on an existing system stacks the existing material
                             ' and thickness under the new material; a new system gets the new
                             ' material alone. Row 0 adds no layers in either case. Thickness and
-                            ' outer diameter come from the catalog thickness through mParent.
+                            ' outer diameter come from the catalog thickness through mParent; the
+                            ' catalog diameter holds for a single layer only.
                             If Not Me.mbIsNew Then
                                 If Count <> 0 Then
                                     With mHeatLossCalculator
@@ -1643,7 +1645,6 @@ ErrorHandler:
                                         .InsulationLayers.Item(1).Thickness = Me.msngExistingInsulationThickness
                                         .InsulationLayers.Add(Me.mInsulationMaterial)
                                         .InsulationLayers.Item(2).Thickness = Me.mParent.GetInsulationThickness(.SurfaceGeometry.ID, .InsulationLayers.Item(2).Name, CostData.data(Count2, Count).Thickness, modApplication.mcApplication.SystemUnits, .Pipe, Nothing)
-                                        .InsulationOD = Me.mParent.GetInsulationOD(.SurfaceGeometry.ID, .InsulationLayers.Item(2).Name, CostData.data(Count2, Count).Thickness, .Pipe, Nothing)
                                     End With
                                 End If
                             Else
@@ -2250,7 +2251,7 @@ ErrorHandler:
     End Sub
 
     ''' <summary>
-    ''' Defaults for a new report: no surface selected, report saved, hot surface, new installation.
+    ''' Defaults for a new report: no surface selected, report saved, FEA costs, hot surface, new installation.
     ''' </summary>
     Private Sub Class_Initialize_Renamed()
         Dim Count As Short
@@ -2260,6 +2261,7 @@ ErrorHandler:
         Next
 
         mbSaveReport = True
+        mbFEAMethod = True
         mbIsHotSurface = True
         mbIsNew = True
     End Sub

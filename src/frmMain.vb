@@ -588,8 +588,9 @@ NoMoreThicknesses:
     End Sub
 
     ''' <summary>
-    ''' Fills mcApplication.Report from the screens in English units and builds the cost data when
-    ''' none is loaded. Returns False when a field is not a number.
+    ''' Fills mcApplication.Report from the screens in English units and builds the cost data while
+    ''' the FEA method is in force or none is loaded. Returns False when a field is not a number or
+    ''' a retrofit has fewer than two layers.
     ''' </summary>
     Private Function FillReport() As Boolean
         Dim cCalculator As CHeatLossCalculator = mcApplication.HeatLossCalculator
@@ -602,6 +603,10 @@ NoMoreThicknesses:
         End If
         'Conditions, base metal, jacket and insulation layers as the calculation screen reads them
         If FillHeatLossCalculator() < 0 Then Return False
+        If optRetrofit.Checked And cCalculator.InsulationLayers.Count < 2 Then
+            MsgBox("A retrofit needs the existing and the new insulation as two layers.")
+            Return False
+        End If
 
         With mcApplication.Report
             .mParent = mcApplication
@@ -658,7 +663,8 @@ NoMoreThicknesses:
                 .mInsulationMaterial = cCalculator.InsulationLayers.Item(2)
             End If
 
-            If Not .CostData.IsCostDataLoaded Then .GetFEA()
+            'The FEA method prices each run from the screen
+            If .mbFEAMethod Or Not .CostData.IsCostDataLoaded Then .GetFEA()
         End With
         Return True
     End Function
@@ -668,20 +674,24 @@ NoMoreThicknesses:
     ''' report is shown in frmViewReport.
     ''' </summary>
     Private Sub CalculateEconomics()
-        'The single-surface screen reports the chosen surface, surface 1 when none is chosen
+        Dim bAllSurfaces As Boolean = optReportAllSurfaces.Checked
+
+        'The single-surface screen reports the chosen surface, surface 1 when none is chosen; the
+        'report screen's choice is given back afterwards
         If mlCurrentMenuItem = 1 Then
             optReportSelectSurfaces.Checked = True
             mcApplication.Report.SetSelectedSurfaces(SelectedSurface(), True)
         End If
-        If Not FillReport() Then Exit Sub
-
-        With mcApplication.Report
-            .CreateReport(Me)
-            If Not (.mbIsEngineeringReport And mlCurrentMenuItem = 1) Then
-                frmViewReport.Show()
-                frmViewReport.LoadReport(.msPath)
-            End If
-        End With
+        If FillReport() Then
+            With mcApplication.Report
+                .CreateReport(Me)
+                If Not (.mbIsEngineeringReport And mlCurrentMenuItem = 1) Then
+                    frmViewReport.Show()
+                    frmViewReport.LoadReport(.msPath)
+                End If
+            End With
+        End If
+        optReportAllSurfaces.Checked = bAllSurfaces
     End Sub
 
     ''' <summary>
@@ -741,10 +751,8 @@ NoMoreThicknesses:
         pnlEconomics.Visible = (mlCurrentCategory = 2)
         pnlConditions.Visible = (mlCurrentCategory > 0)
         pnlLayers.Visible = (mlCurrentCategory > 0)
-        'Only the report screen chooses its surfaces and temperature columns
+        'Only the report screen chooses its surfaces
         fraReportNumberOfSurfaces.Visible = (mlCurrentMenuItem = 2)
-        txtReportStartingTemperature.Visible = (mlCurrentMenuItem = 2)
-        txtReportTemperatureIncrement.Visible = (mlCurrentMenuItem = 2)
         fraOutput.Visible = False
         cmdCalculate.Visible = (mlCurrentCategory > 0)
     End Sub

@@ -175,4 +175,75 @@ Public Class EconomicsTests
         Assert.InRange(CDbl(frm.flxResults.Item(5, 1).Value), sngHeat * 0.9614 - 1, sngHeat * 0.9614 + 1)
         DefaultJob()
     End Sub
+
+    <Fact>
+    Public Sub SingleSurfaceKeepsItsColumnsAndTheReportChoiceAndRefusesAOneLayerRetrofit()
+        Dim frm As frmMain = DefaultJob()
+
+        Navigate(frm, 2, 1)
+        Assert.True(frm.txtReportStartingTemperature.Visible And frm.txtReportTemperatureIncrement.Visible)
+        Assert.False(frm.fraReportNumberOfSurfaces.Visible)
+        Assert.Equal("", Calculate(frm))
+        Assert.True(frm.optReportAllSurfaces.Checked)
+
+        frm.optRetrofit.Checked = True
+        Assert.Equal("A retrofit needs the existing and the new insulation as two layers." & vbLf, Calculate(frm))
+        Assert.True(frm.Visible)
+        DefaultJob()
+    End Sub
+
+    <Fact>
+    Public Sub RetrofitHeatFlowFallsAndFEACostsFollowThePrices()
+        Dim frm As frmMain = DefaultJob()
+
+        Navigate(frm, 2, 1)
+        Calculate(frm)
+        Dim sngCost = CDbl(frm.flxResults.Item(1, 1).Value)
+        frm.txtPipeInsulationPrice.Text = CStr(2 * CDbl(frm.txtPipeInsulationPrice.Text))
+        frm.txtLaborRate.Text = CStr(2 * CDbl(frm.txtLaborRate.Text))
+        Calculate(frm)
+        Assert.InRange(CDbl(frm.flxResults.Item(1, 1).Value), 2 * sngCost - 0.02, 2 * sngCost + 0.02)
+
+        frm = DefaultJob()
+        frm.cboInsulations.SelectedIndex = 0
+        frm.cmdAddLayer.PerformClick()
+        Navigate(frm, 2, 1)
+        frm.optRetrofit.Checked = True
+        Assert.Equal("", Calculate(frm))
+        For lRow = 2 To 6
+            Assert.True(CDbl(frm.flxResults.Item(5, lRow).Value) < CDbl(frm.flxResults.Item(5, lRow - 1).Value))
+        Next
+        DefaultJob()
+    End Sub
+
+    <Fact>
+    Public Sub SIGeneralPageAndComplexityMatchTheEnglishRun()
+        Dim frm As frmMain = DefaultJob()
+        Dim Page = Function() As String
+                       Calculate(frm)
+                       Ralmetor.My.MyProject.Forms.frmViewReport.Close()
+                       Return IO.File.ReadAllText(msReport)
+                   End Function
+        Dim Figure = Function(sPage As String, sRow As String) CDbl(Regex.Match(sPage, sRow & "</td><td>([^ <]+) ").Groups(1).Value)
+
+        frm.txtPath.Text = msReport
+        Navigate(frm, 2, 2)
+        frm.optTablesReport.Checked = True
+        Page()
+        Dim sngEnglish = mcApplication.Report.msngComplexityCoefficient.Take(27).ToArray()
+        frm.UnitsChange("SI")
+        Dim sSI = Page()
+        Assert.Equal(sngEnglish, mcApplication.Report.msngComplexityCoefficient.Take(27))
+        Assert.Equal(0.28, Figure(sSI, "Fuel price"), 2)
+        Assert.Contains("$/m^3", sSI)
+
+        frm.optReportSelectSurfaces.Checked = True
+        frm.cboFuelType.SelectedIndex = frm.cboFuelType.FindStringExact("Coal")
+        Dim sngHeatContent = CDbl(frm.txtHeatContent.Text)
+        sSI = Page()
+        Assert.Contains("J/tonne", sSI)
+        Assert.InRange(Figure(sSI, "Heating value") / (sngHeatContent * 1055.87 * 2000 / 0.90718), 0.999, 1.001)
+        frm.txtPath.Text = ""
+        DefaultJob()
+    End Sub
 End Class
