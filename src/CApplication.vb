@@ -644,12 +644,12 @@ ExitSub:
                         For Each cInsulation In mcolInsulations
                             If cInsulation.ID = cElement.FirstChild.Value Then
                                 ' Layer is compared as a number. A layer above Rows.Count - 2 adds
-                                ' a row and numbers the new last row; the columns below are still
-                                ' written at row lngRow.
+                                ' a row at the end, which the Jacket element fills; the layer takes
+                                ' row lngRow, the jacket's row until then.
                                 If cAttribute.Value > .flxInsulationLayers.Rows.Count - 2 Then
                                     .flxInsulationLayers.Rows.Add()
                                     Debug.Print(.flxInsulationLayers.Rows.Count)
-                                    .flxInsulationLayers.Item(0, .flxInsulationLayers.Rows.Count - 1).Value = cAttribute.Value
+                                    .flxInsulationLayers.Item(0, lngRow).Value = cAttribute.Value
                                 Else
                                     .flxInsulationLayers.Item(0, lngRow).Value = cAttribute.Value
                                 End If

@@ -1092,6 +1092,8 @@ Partial Class frmAddEditInsulation
 		Me.BackColor = System.Drawing.Color.White
 		Me.CancelButton = Me.cmdCancel
 		Me.ClientSize = New System.Drawing.Size(441, 463)
+		'Mono sizes a form without a control box as if it had no title bar, which then hides the bottom: grow to fit the controls
+		Me.AutoSize = True
 		Me.ControlBox = False
 		Me.Controls.Add(Me.fraGeneral)
 		Me.Controls.Add(Me.fraConductivityDataType)

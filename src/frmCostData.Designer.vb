@@ -997,6 +997,8 @@
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(509, 272)
+        'Mono sizes a form without a control box as if it had no title bar, which then hides the bottom: grow to fit the controls
+        Me.AutoSize = True
         Me.ControlBox = False
         Me.Controls.Add(Me.chkUseFEA)
         Me.Controls.Add(Me.cmdSave)

@@ -13,10 +13,14 @@ Namespace Excel
         End Sub
 
         ''' <summary>The cell at 1-based <paramref name="RowIndex"/> and
-        ''' <paramref name="ColumnIndex"/>. A cell outside the data read is empty.</summary>
+        ''' <paramref name="ColumnIndex"/>. A cell outside the data read is empty; one outside the
+        ''' sheet's 1,048,576 rows and 16,384 columns raises an error, as Excel does.</summary>
         Public ReadOnly Property Cells(RowIndex As Integer, ColumnIndex As Integer) As Range
             Get
                 Dim text As String = ""
+                If RowIndex < 1 OrElse RowIndex > 1048576 OrElse ColumnIndex < 1 OrElse ColumnIndex > 16384 Then
+                    Throw New System.Runtime.InteropServices.COMException("Cell (" & RowIndex & ", " & ColumnIndex & ") lies outside the worksheet.")
+                End If
                 If RowIndex >= 1 AndAlso RowIndex <= mRows.Count Then
                     Dim row As String() = mRows(RowIndex - 1)
                     If ColumnIndex >= 1 AndAlso ColumnIndex <= row.Length Then

@@ -37,4 +37,19 @@ Public Class ExcelImportTests
         Assert.Equal("600", frm.txtProcessTemp.Text)
         frmExcel.Close()
     End Sub
+
+    <Fact>
+    Public Sub AWorkbookWithNoNumericKeyEndsWithAnError()
+        Dim frm As frmMain = DefaultJob()
+        Dim frmExcel As frmExcelControl = Ralmetor.My.MyProject.Forms.frmExcelControl
+        Dim sMessages As String = ""
+        Dim dtStart = Now
+
+        AnswerFileDialog(frmExcel.CommonDialog1Open, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "NoKeys.xlsx"), Sub() sMessages = Messages(Sub() frm.mnuFileImport.PerformClick()))
+        Assert.Equal("An error has occured that does not allow the use of this feature." & vbLf, sMessages)
+        Assert.InRange((Now - dtStart).TotalSeconds, 0, 120)
+        Assert.Empty(frmExcel.lstItems.Items)
+        Assert.False(frmExcel.Visible)
+        Assert.True(frm.Visible)
+    End Sub
 End Class

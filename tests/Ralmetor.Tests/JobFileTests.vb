@@ -1,3 +1,5 @@
+Imports System.Text.RegularExpressions
+
 Public Class JobFileTests
     Implements IDisposable
 
@@ -51,6 +53,18 @@ Public Class JobFileTests
         Assert.Equal("2", frm.flxInsulationLayers.Item(4, 2).Value)
         Assert.Equal(CStr(Today), frm.txtDate.Text)
         Assert.True(frm.pnlEconomics.Visible)
+        Assert.Equal({"1", "2", ""}, {1, 2, 3}.Select(Function(r) frm.flxInsulationLayers.Item(0, r).Value & ""))
+        Assert.Equal("Jacket Material", frm.flxInsulationLayers.Item(1, 3).Value)
+
+        'Saved and opened again, the job gives the same grid and the same file
+        Dim Grid = Function() String.Join("|", frm.flxInsulationLayers.Rows.Cast(Of DataGridViewRow)().SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value))))
+        Dim WithoutDate = Function() Regex.Replace(IO.File.ReadAllText(msPath), "<Date>[^<]*</Date>", "")
+        Dim sGrid = Grid(), sFile = WithoutDate()
+        IO.File.Delete(msPath)
+        SaveJob(frm)
+        Assert.Equal(sFile, WithoutDate())
+        Assert.Equal("", OpenJob(frm, msPath))
+        Assert.Equal(sGrid, Grid())
 
         'A job with one layer after one with two leaves one layer
         Assert.Equal("", OpenJob(frm, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Default.3e+")))
