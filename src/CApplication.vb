@@ -649,10 +649,8 @@ ExitSub:
                                 If cAttribute.Value > .flxInsulationLayers.Rows.Count - 2 Then
                                     .flxInsulationLayers.Rows.Add()
                                     Debug.Print(.flxInsulationLayers.Rows.Count)
-                                    .flxInsulationLayers.Item(0, lngRow).Value = cAttribute.Value
-                                Else
-                                    .flxInsulationLayers.Item(0, lngRow).Value = cAttribute.Value
                                 End If
+                                .flxInsulationLayers.Item(0, lngRow).Value = cAttribute.Value
                                 .flxInsulationLayers.Item(1, lngRow).Value = "Insulation"
                                 .flxInsulationLayers.Item(2, lngRow).Value = cInsulation.Name
                                 ' cAttribute is reused from here on, so Layer has to be read

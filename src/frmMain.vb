@@ -122,7 +122,7 @@ NoExcel:
                 End If
             Next cPipe
         End If
-        'The same size when the list has it, else its largest
+        'The same size when the list has it, else its largest; the first when none was chosen
         cboPipeSize.SelectedIndex = Math.Min(Math.Max(lSelected, 0), cboPipeSize.Items.Count - 1)
     End Sub
 

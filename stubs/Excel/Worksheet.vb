@@ -21,9 +21,9 @@ Namespace Excel
                 If RowIndex < 1 OrElse RowIndex > 1048576 OrElse ColumnIndex < 1 OrElse ColumnIndex > 16384 Then
                     Throw New System.Runtime.InteropServices.COMException("Cell (" & RowIndex & ", " & ColumnIndex & ") lies outside the worksheet.")
                 End If
-                If RowIndex >= 1 AndAlso RowIndex <= mRows.Count Then
+                If RowIndex <= mRows.Count Then
                     Dim row As String() = mRows(RowIndex - 1)
-                    If ColumnIndex >= 1 AndAlso ColumnIndex <= row.Length Then
+                    If ColumnIndex <= row.Length Then
                         text = row(ColumnIndex - 1)
                     End If
                 End If
