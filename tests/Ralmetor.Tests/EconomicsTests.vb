@@ -14,6 +14,15 @@ Public Class EconomicsTests
     End Function
 
     ''' <summary>
+    ''' Runs the report screen's report into msReport, closes the report window and returns the report.
+    ''' </summary>
+    Private Function Page(ByVal frm As frmMain) As String
+        Calculate(frm)
+        Ralmetor.My.MyProject.Forms.frmViewReport.Close()
+        Return IO.File.ReadAllText(msReport)
+    End Function
+
+    ''' <summary>
     ''' The numbers of the economic page's row Heading, one a temperature column.
     ''' </summary>
     Private Function PageRow(ByVal sPage As String, ByVal Heading As String) As Double()
@@ -80,19 +89,14 @@ Public Class EconomicsTests
     <Fact>
     Public Sub SIEconomicPageGivesCostsPerMetre()
         Dim frm As frmMain = DefaultJob()
-        Dim Page = Function() As String
-                       Calculate(frm)
-                       Ralmetor.My.MyProject.Forms.frmViewReport.Close()
-                       Return IO.File.ReadAllText(msReport)
-                   End Function
 
         frm.txtPath.Text = msReport
         Navigate(frm, 2, 2)
         frm.optTablesReport.Checked = True
         frm.optReportSelectSurfaces.Checked = True
-        Dim sEnglish = Page()
+        Dim sEnglish = Page(frm)
         frm.UnitsChange("SI")
-        Dim sSI = Page()
+        Dim sSI = Page(frm)
         Assert.Contains("pipe 16.31 $/m", sSI)
         For Each sRow In {"Annualized cost", "Savings against bare"}
             Dim sngEnglish = PageRow(sEnglish, sRow), sngSI = PageRow(sSI, sRow)
@@ -219,20 +223,15 @@ Public Class EconomicsTests
     <Fact>
     Public Sub SIGeneralPageAndComplexityMatchTheEnglishRun()
         Dim frm As frmMain = DefaultJob()
-        Dim Page = Function() As String
-                       Calculate(frm)
-                       Ralmetor.My.MyProject.Forms.frmViewReport.Close()
-                       Return IO.File.ReadAllText(msReport)
-                   End Function
         Dim Figure = Function(sPage As String, sRow As String) CDbl(Regex.Match(sPage, sRow & "</td><td>([^ <]+) ").Groups(1).Value)
 
         frm.txtPath.Text = msReport
         Navigate(frm, 2, 2)
         frm.optTablesReport.Checked = True
-        Page()
+        Page(frm)
         Dim sngEnglish = mcApplication.Report.msngComplexityCoefficient.Take(27).ToArray()
         frm.UnitsChange("SI")
-        Dim sSI = Page()
+        Dim sSI = Page(frm)
         Assert.Equal(sngEnglish, mcApplication.Report.msngComplexityCoefficient.Take(27))
         Assert.Equal(0.28, Figure(sSI, "Fuel price"), 2)
         Assert.Contains("$/m^3", sSI)
@@ -240,7 +239,7 @@ Public Class EconomicsTests
         frm.optReportSelectSurfaces.Checked = True
         frm.cboFuelType.SelectedIndex = frm.cboFuelType.FindStringExact("Coal")
         Dim sngHeatContent = CDbl(frm.txtHeatContent.Text)
-        sSI = Page()
+        sSI = Page(frm)
         Assert.Contains("J/tonne", sSI)
         Assert.InRange(Figure(sSI, "Heating value") / (sngHeatContent * 1055.87 * 2000 / 0.90718), 0.999, 1.001)
         frm.txtPath.Text = ""
