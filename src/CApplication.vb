@@ -932,14 +932,9 @@ Err:
         Dim cDoc As New XmlDocument
 
         ' Errors show a message and stop. Because Save is the last step, no partial document is
-        ' written.
+        ' written, and a job file already at msJobPath is kept when building the document fails.
         On Error GoTo Err
 
-        'If the file exists, delete it
-        If FileIO.FileSystem.FileExists(msJobPath) Then FileIO.FileSystem.DeleteFile(msJobPath)
-
-        ' Any file already at msJobPath has been deleted before this point. If building or saving
-        ' fails, the path is left with no job file.
         Dim cJob As XmlNode = cDoc.CreateElement("Job")
         cDoc.AppendChild(cJob)
 
@@ -1336,6 +1331,9 @@ Err:
 
         End With
 
+        'If the file exists, delete it
+        If FileIO.FileSystem.FileExists(msJobPath) Then FileIO.FileSystem.DeleteFile(msJobPath)
+
         cDoc.Save(msJobPath)
         Exit Sub
 Err:
@@ -1358,8 +1356,8 @@ Err:
 
         Dim cDoc As New XmlDocument
 
-        ' Every error, including a missing file, ends the method without a message. Because Save
-        ' is the last step, the file on disk is left unchanged in that case.
+        ' Every error, including a missing file, ends the method with a message. Because Save is
+        ' the last step, the file on disk is left unchanged in that case.
         On Error GoTo ExitProc
 
         If sPath = "" Then
@@ -1376,7 +1374,7 @@ Err:
         Dim cConfiguration As XmlNode = cDoc.FirstChild
 
         ' Each root child is cast to XmlElement, so a comment node among them ends the method
-        ' through the silent handler.
+        ' through the handler.
         For Each cNodeItem In cConfiguration.ChildNodes
             If cNodeItem.Name = "Insulations" Then
                 'First clear the system defined insulation configuration
@@ -1617,6 +1615,7 @@ Err:
         Exit Sub
 
 ExitProc:
+        MsgBox("An error has occured while saving material data.  " & Err.Number & ": " & Err.Description)
     End Sub
 
 

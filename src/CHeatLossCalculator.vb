@@ -287,7 +287,7 @@ Friend Class CHeatLossCalculator
 			Del = Logp(Xx) - LogpDew
 			Slope = Dedx(Xx)
 			dXx = Xx - Del / Slope
-			Err = (dXx - Xx) / dXx
+			Err = Math.Abs((dXx - Xx) / dXx)
 			Xx = dXx
 			If Iter > 11 Then GoTo Ge_Iter
 		End While

@@ -45,7 +45,9 @@ Friend Class CInsulation
 			.ID = mlID
 			.InsulationType = mlInsulationType
 			.MaxTemp = msngMaxTemp
+			.MinTemp = msngMinTemp
 			.Name = msName
+			.NominalThicknessID = mlNominalThicknessID
 			.OutsideTemp = msngOutsideTemp
 			Dim uTP As CTemperaturePoint
 			For Each uTP In mcolTemperaturePoints
@@ -236,16 +238,17 @@ Friend Class CInsulation
 		usngUpperTemp = 0
 		
 		uMidTemp = MaxTemp
-		usngLowerTemp = -1000
-		usngUpperTemp = 4000
+		usngLowerTemp = 4000
+		usngUpperTemp = -1000
 		
 		Dim i As Short
-		' With no points, LowerTemp stays -1000 and UpperTemp stays 4000.
+		' LowerTemp takes the lowest point temperature and UpperTemp the highest. With no points,
+		' LowerTemp stays 4000 and UpperTemp stays -1000.
 		For i = 1 To mcolTemperaturePoints.Count
-			If usngLowerTemp < mcolTemperaturePoints.Item(i).Temperature Then
+			If usngLowerTemp > mcolTemperaturePoints.Item(i).Temperature Then
 				usngLowerTemp = mcolTemperaturePoints.Item(i).Temperature
 			End If
-			If usngUpperTemp > mcolTemperaturePoints.Item(i).Temperature Then
+			If usngUpperTemp < mcolTemperaturePoints.Item(i).Temperature Then
 				usngUpperTemp = mcolTemperaturePoints.Item(i).Temperature
 			End If
 		Next 

@@ -452,6 +452,7 @@ ErrorHandler:
                 ' unfilled copy.
                 ReportText = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\EconomicTemplate.htm")
                 Temp = Temp & ReportText.ReadToEnd()
+                ReportText.Close()
 
                 tmpReportTemplate = Me.TempReport
                 tmpSearchString = "<CompanyName/>"
@@ -664,6 +665,7 @@ ErrorHandler:
                 Dim Temp As String
                 Dim ReportText As System.IO.StreamReader = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\EconomicEngineerTemplate.htm")
                 Temp = ReportText.ReadToEnd()
+                ReportText.Close()
 
                 Dim SearchString As String
                 Dim HTML As String
@@ -769,12 +771,13 @@ ErrorHandler:
                 SearchString = HTML
 
                 For Count = 0 To 18
-                    If CostData.GetCostData(Thickness, Count).Thickness > 0 And CostData.GetCostData(Thickness, Count).Cost > 0 Then
+                    ' Same row filter as Analyze: row 0 always, and rows with a catalog or user cost.
+                    If Count = 0 Or ((CostData.GetCostData(Thickness, Count).Thickness > 0) And ((CostData.GetCostData(Thickness, Count).Cost > 0) Or (CostData.GetCostData(Thickness, Count).UserCost > 0))) Then
                         If Count = 0 Then
                             If Me.mbIsNew Then
-                                HTML = "<tr><td align=""center""><font size=2>Bare</font></td>"
+                                HTML = "<tr><td align=""center""><font size=2>Bare</font></td><td></td>"
                             Else
-                                HTML = "<tr><td align=""center""><font size=2>Do Nothing</font></td>"
+                                HTML = "<tr><td align=""center""><font size=2>Do Nothing</font></td><td></td>"
                             End If
                             SearchString = SearchString & HTML
                         Else
@@ -1092,6 +1095,7 @@ ErrorHandler:
 
         Dim ReportText As System.IO.StreamReader = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\GeneralEconomicTemplate.htm")
         GeneralEconomicReport = ReportText.ReadToEnd()
+        ReportText.Close()
 
         Dim SearchString As String
 
@@ -1220,6 +1224,7 @@ ErrorHandler:
 
         Dim ReportText As System.IO.StreamReader = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\CoverTemplate.htm")
         Dim HTML As String = ReportText.ReadToEnd()
+        ReportText.Close()
 
         Dim SearchData As String
         Dim TempC As String = Me.TempReport
@@ -1264,6 +1269,7 @@ ErrorHandler:
 
         Dim ReportText As System.IO.StreamReader = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\DisclaimerTemplate.htm")
         FinalReport = FinalReport & ReportText.ReadToEnd()
+        ReportText.Close()
 
         Exit Sub
 
@@ -1340,7 +1346,7 @@ ErrorHandler:
             Ftdb = Logp(Theta) - Temp2
             PDP = Dedx(Theta)
             NewTheta = Theta - (Ftdb / PDP)
-            DeltaTheta = (NewTheta - Theta) / NewTheta
+            DeltaTheta = Math.Abs((NewTheta - Theta) / NewTheta)
             Theta = NewTheta
         Loop
 
@@ -1509,6 +1515,7 @@ ErrorHandler:
         Irf = Me.msngInterestRate / 100
         Afir = Me.msngAnnualInflation
         Afirf = Afir / 100
+        Awirf = Me.msngChillerMakeUpWaterInflationRate / 100
         Aimf = Me.msngInsulationMaintenancePercent / 100
         Ppmf = Me.msngFuelMaintenancePercent / 100
         Eitrf = Me.msngTaxRate / 100
@@ -1713,7 +1720,7 @@ ErrorHandler:
                             ' thicker rows.
                             If Count > 0 And CostData.data(Count2, Count).Thickness > Me.msngReferenceThickness Then
                                 Me.GetDpp(RefQ, PB, AnnCst, Acst3, Dpp, NonCnv)
-                                U = Spd + Ufc * Me.msngOperatingHours / Me.msngFuelEfficiency * TermB * TermC * Ppmf * (1 - Eitrf) - Eitrf + 1
+                                U = Spd + Ufc * Me.msngOperatingHours / (Me.msngFuelEfficiency / 100) * TermB * TermC * (Ppmf * (1 - Eitrf) - Eitrf + 1)
                                 Me.Pvhs(Count2, Count) = Math.Abs(U * (RefQ - Acst3))
                             End If
 
@@ -1875,6 +1882,8 @@ ErrorHandler:
 
             If Me.mbIsHotSurface Then
                 P4 = 0
+            ElseIf Irf = Awirf Then
+                P4 = X1
             Else
                 P4 = Me.FnPoao(Irf, X1, Awirf)
             End If
@@ -1895,6 +1904,8 @@ ErrorHandler:
 
             If Me.mbIsHotSurface Then
                 P4 = 0
+            ElseIf Irf = Awirf Then
+                P4 = X2
             Else
                 P4 = Me.FnPoao(Irf, X2, Awirf)
             End If
@@ -1929,6 +1940,8 @@ ErrorHandler:
 
                 If Me.mbIsHotSurface Then
                     P4 = 0
+                ElseIf Irf = Awirf Then
+                    P4 = XMid
                 Else
                     P4 = Me.FnPoao(Irf, XMid, Awirf)
                 End If
@@ -2222,6 +2235,7 @@ ErrorHandler:
                 Next
             End If
         Next
+        FEAData.Close()
 
         CostData.ClearCostData()
 
@@ -2247,6 +2261,7 @@ ErrorHandler:
         CostData.IsCostDataLoaded = True
         Exit Sub
 ErrorHandler:
+        If FEAData IsNot Nothing Then FEAData.Close()
 
     End Sub
 

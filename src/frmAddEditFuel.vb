@@ -62,13 +62,13 @@ F_Err:
                 .Active = False
             End If
 
-            ' A non-numeric entry keeps the previous cost or BTU.
+            ' A non-numeric entry keeps the previous cost, BTU, unit cost factor or efficiency.
             If IsNumeric(txtCost.Text) Then .Cost = txtCost.Text
             .CostUnits = txtCostUnits.Text
             If IsNumeric(txtBTU.Text) Then .BTU = txtBTU.Text
             .BTUUnits = txtBTUUnits.Text
-            .UnitCostFactor = txtUnitCostFactor.Text
-            .ConversionEfficiency = txtEfficiency.Text
+            If IsNumeric(txtUnitCostFactor.Text) Then .UnitCostFactor = txtUnitCostFactor.Text
+            If IsNumeric(txtEfficiency.Text) Then .ConversionEfficiency = txtEfficiency.Text
 
             'Apply information to the pollutant data
             Dim i As Integer
@@ -97,6 +97,7 @@ F_Err:
         Me.Hide()
         Exit Sub
 F_Err:
+        MsgBox("An error has occured while applying the fuel data.  " & Err.Number & ": " & Err.Description)
     End Sub
 
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click

@@ -111,7 +111,7 @@ Err_Renamed:
 		Me.Hide()
 		Exit Sub
 Err_Renamed: 
-		
+		MsgBox("An error has occured while applying the insulation data.  " & Err.Number & ": " & Err.Description)
 	End Sub
 	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click

@@ -69,14 +69,14 @@ Friend Class frmCostData
 	End Sub
 	
 	Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSave.Click
-        SaveCostData()
-        Me.Close()
+        If SaveCostData() Then Me.Close()
 	End Sub
 	
-	Private Sub SaveCostData()
+	Private Function SaveCostData() As Boolean
 		Dim n As Integer
 		' A failed conversion, such as an empty box, jumps to bail and stops the loop, so earlier
-		' rows stay written and later rows keep their old values.
+		' rows stay written and later rows keep their old values. It returns False then, and the
+		' form stays open with what was typed.
 		On Error GoTo bail
 		' Collect up the cost data from user and then either put it in the
 		' cost database as is or convert it from SI to English.
@@ -118,10 +118,11 @@ Friend Class frmCostData
 					mLocalCostData.data(mSurfaceNumber + 1, n + 1).UserData = True
 				End If
 		Next n
-		Exit Sub
+		SaveCostData = True
+		Exit Function
 bail:
         MsgBox("An error has occured storing the cost data.")
-	End Sub
+	End Function
 	
 	Private Sub txtCost_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCost.TextChanged
 		' bLoadingData keeps filling the boxes from code from clearing the box; any user edit

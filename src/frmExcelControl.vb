@@ -200,6 +200,6 @@ HandleErrors:
         Exit Sub
 
 HandleErrors:
-
+        MsgBox("An error has occured while copying the item to the main window.  " & Err.Number & ": " & Err.Description)
     End Sub
 End Class

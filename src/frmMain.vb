@@ -596,7 +596,7 @@ NoMoreThicknesses:
         Dim cCalculator As CHeatLossCalculator = mcApplication.HeatLossCalculator
         Dim sField As String
 
-        sField = NotANumber(txtHeatContent, txtFuelCost, txtConversionEfficiency, txtAnnualInflationRate, txtShortInterestRate, txtShortTaxRate, txtPlantDepreciationPeriod, txtShortInsulationDepreciationPeriod, txtInvestmentRate, txtInsulationMaintenancePercent, txtFuelMaintenancePercent, txtPaybackReferenceThickness, txtPipeInsulationPrice, txtBoardInsulationPrice, txtLaborRate, txtLaborProductivityFactor, txtChillerCondensorFactor, txtChillerCoefficientOfPerformance, txtChillerRelativeHumidity, txtChillerMakeUpWaterCost, txtReportStartingTemperature, txtReportTemperatureIncrement)
+        sField = NotANumber(txtHeatContent, txtFuelCost, txtConversionEfficiency, txtAnnualInflationRate, txtShortInterestRate, txtShortTaxRate, txtPlantDepreciationPeriod, txtShortInsulationDepreciationPeriod, txtInvestmentRate, txtInsulationMaintenancePercent, txtFuelMaintenancePercent, txtPaybackReferenceThickness, txtPipeInsulationPrice, txtBoardInsulationPrice, txtLaborRate, txtLaborProductivityFactor, txtChillerCondensorFactor, txtChillerCoefficientOfPerformance, txtChillerRelativeHumidity, txtChillerMakeUpWaterCost, txtChillerMakeUpWaterInflationRate, txtReportStartingTemperature, txtReportTemperatureIncrement)
         If sField <> "" Then
             MsgBox(sField & " is not a number.")
             Return False
@@ -631,6 +631,7 @@ NoMoreThicknesses:
             .msngChillerCoefficientOfPerformance = CSng(txtChillerCoefficientOfPerformance.Text)
             .msngChillerRelativeHumidity = CSng(txtChillerRelativeHumidity.Text)
             .msngChillerMakeUpWaterCost = EnglishValue(txtChillerMakeUpWaterCost, Function(v) v * GallonsToLiters(1))
+            .msngChillerMakeUpWaterInflationRate = CSng(txtChillerMakeUpWaterInflationRate.Text)
             .msngAnnualInflation = CSng(txtAnnualInflationRate.Text)
             .msngInterestRate = CSng(txtShortInterestRate.Text)
             .msngTaxRate = CSng(txtShortTaxRate.Text)

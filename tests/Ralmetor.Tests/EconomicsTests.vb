@@ -165,6 +165,41 @@ Public Class EconomicsTests
     End Sub
 
     <Fact>
+    Public Sub ColdSurfaceCostsFollowTheMakeUpWaterInflation()
+        Dim frm As frmMain = DefaultJob()
+
+        frm.txtPath.Text = msReport
+        Navigate(frm, 2, 2)
+        frm.optTablesReport.Checked = True
+        frm.optReportSelectSurfaces.Checked = True
+        frm.optCold.Checked = True
+        frm.txtProcessTemp.Text = "40"
+        frm.txtAmbientTemp.Text = "80"
+        frm.txtChillerMakeUpWaterCost.Text = "1"
+        frm.txtChillerMakeUpWaterInflationRate.Text = "0"
+        Dim sngLevel = PageRow(Page(frm), "Annualized cost")
+        frm.txtChillerMakeUpWaterInflationRate.Text = "20"
+        Dim sngRising = PageRow(Page(frm), "Annualized cost")
+        Assert.Equal(6, sngRising.Length)
+        Assert.True(sngRising(0) > sngLevel(0))
+        frm.txtPath.Text = ""
+        DefaultJob()
+    End Sub
+
+    <Fact>
+    Public Sub EngineeringReportListsTheBareRow()
+        Dim frm As frmMain = DefaultJob()
+
+        frm.txtPath.Text = msReport
+        Navigate(frm, 2, 2)
+        frm.optEngineeringReport.Checked = True
+        frm.optReportSelectSurfaces.Checked = True
+        Assert.Contains("<tr><td align=""center""><font size=2>Bare</font></td><td></td><td align=""center"">", Page(frm))
+        frm.txtPath.Text = ""
+        DefaultJob()
+    End Sub
+
+    <Fact>
     Public Sub SIScreenGivesTheSameSurfaceInSIUnits()
         Dim frm As frmMain = DefaultJob()
 

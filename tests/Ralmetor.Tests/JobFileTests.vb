@@ -74,6 +74,18 @@ Public Class JobFileTests
     End Sub
 
     <Fact>
+    Public Sub JobThatCannotBeBuiltLeavesTheSavedFile()
+        Dim frm As frmMain = DefaultJob()
+
+        SaveJob(frm)
+        Dim sSaved = IO.File.ReadAllText(msPath)
+        frm.cboFuelType.SelectedIndex = -1
+        Assert.StartsWith("An error has occured while saving job information.", Messages(Sub() mcApplication.SaveJob()))
+        Assert.Equal(sSaved, IO.File.ReadAllText(msPath))
+        DefaultJob()
+    End Sub
+
+    <Fact>
     Public Sub SIJobOpensInSI()
         Dim frm As frmMain = DefaultJob()
 

@@ -63,6 +63,36 @@ Public Class MaterialTests
     End Sub
 
     <Fact>
+    Public Sub FuelWithATextEfficiencyKeepsItAndAFailedSaveSaysSo()
+        Dim frm As frmMain = DefaultJob()
+        Dim cFuel As CFuel = mcApplication.Fuels.Item(1)
+        Dim sngEfficiency As Single = cFuel.ConversionEfficiency
+        Dim sConfig As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "3EPlus", "RalmetorConfig.xml")
+        Dim Apply = Sub(sCost As String) AnswerDialog(Of frmAddEditFuel)(Sub(frmEdit)
+                                                                             frmEdit.txtCost.Text = sCost
+                                                                             frmEdit.txtEfficiency.Text = "eighty"
+                                                                             frmEdit.cmdApply.PerformClick()
+                                                                             Assert.False(frmEdit.Visible)
+                                                                         End Sub, Sub() frm.mnuMaterialsEditFuel.PerformClick())
+
+        frm.cboFuelType.SelectedIndex = frm.cboFuelType.FindStringExact(cFuel.Name)
+        Dim sngCost As Single = cFuel.Cost
+        Assert.Equal("", Messages(Sub() Apply("7.5")))
+        Assert.Equal(7.5F, cFuel.Cost)
+        Assert.Equal(sngEfficiency, cFuel.ConversionEfficiency)
+
+        'A configuration that cannot be saved is reported
+        IO.File.Move(sConfig, sConfig & ".away")
+        Try
+            Assert.StartsWith("An error has occured while saving material data.", Messages(Sub() Apply(CStr(sngCost))))
+        Finally
+            IO.File.Move(sConfig & ".away", sConfig)
+        End Try
+        mcApplication.SaveConfigurationFile()
+        DefaultJob()
+    End Sub
+
+    <Fact>
     Public Sub RenamedInsulationKeepsItsLayer()
         Dim frm As frmMain = DefaultJob()
         Dim sName As String = frm.flxInsulationLayers.Item(2, 1).Value
