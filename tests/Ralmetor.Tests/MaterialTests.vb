@@ -88,7 +88,6 @@ Public Class MaterialTests
         Finally
             IO.File.Move(sConfig & ".away", sConfig)
         End Try
-        mcApplication.SaveConfigurationFile()
         DefaultJob()
     End Sub
 
