@@ -311,7 +311,7 @@ Ge_Iter:
 		MaxTempFlag = False
 		MaxMeanFlag = False
 		MinMeanFlag = False
-		pi = CBool(msngProcessTemp > msngAmbientTemp)
+		pi = msngProcessTemp > msngAmbientTemp
 		If pi Then ruFittingRun = True Else ruFittingRun = False
 
         If mcSurfaceGeometry.ID < 3 Then
@@ -703,7 +703,6 @@ Ge_Iter:
 	End Sub
 	'--- Non-Insulated Horizontal Pipe/Flat Plate.
     Public Sub Hpipe(ByRef TS As Single, ByRef Ta As Single, ByRef Al As Single, ByRef V As Single, ByRef Emitt As Single, ByRef Htot As Single)
-        Debug.Assert(True, "")
         Dim H8, Re As Single
         Dim Row As Single
         Dim Hnfhc, Hnflc As Single
@@ -783,7 +782,6 @@ Ge_Iter:
 
 	'--- Flat Plate
     Public Sub Flat(ByRef TS As Single, ByRef Ta As Single, ByRef Phi As Single, ByRef Al As Single, ByRef Iflag As Short, ByRef V As Single, ByRef Emiss As Single, ByRef Htot As Single)
-        Debug.Assert(True, "")
         Dim TSS, TAA, Dt, VSS, PHI1 As Single
         Dim H8, Hnfhc, FB, Yo, Yhp, RR, Hr, TS1, T11 As Single
         Dim CK, CM, PR, BTTA, RA, CN, CL, Vl, C, E, SC As Single
@@ -868,7 +866,6 @@ Ge_Iter:
 
 	'---
 	Public Sub AirProp(ByRef K As Single, ByRef Mu As Single, ByRef Pr As Single, ByRef Beta As Single, ByRef Dt As Single, ByRef Rho As Single, ByRef Nu As Single, ByRef Cp As Single, ByRef Tk As Single, ByRef Tf1 As Single, ByRef Ra As Single, ByRef Al As Single)
-        Debug.Assert(True, "")
 		' Tk is the film temperature in kelvin and Tf1 the same film temperature in °F for the Pr
 		' and Cp fits. Example: 100°F gives Tk ≈ 310.9.
 		K = 0.000006325 * Math.Sqrt(Tk) / (1.0# + 245.4 * 10 ^ (-12 / Tk) / Tk) * 241.77
@@ -898,9 +895,7 @@ Ge_Iter:
         Log10 = Math.Log(Xx) / Math.Log(10.0#)
     End Function
     Private Function Dedx(ByRef Xx As Single) As Single
-        Dim X As Single
-        X = Xx
         ' Slope for the Newton step in Dp, which divides by it.
-        Dedx = -10.79586 + 2.1836188058 / X + 0.0012484375524 * 10 ^ (-8.29692 * (1.0# / X - 1.0#)) / X ^ 2 - 0.0020448491715 * 10 ^ (4.76955 * (1.0# - X))
+        Dedx = -10.79586 + 2.1836188058 / Xx + 0.0012484375524 * 10 ^ (-8.29692 * (1.0# / Xx - 1.0#)) / Xx ^ 2 - 0.0020448491715 * 10 ^ (4.76955 * (1.0# - Xx))
     End Function
 End Class
