@@ -301,13 +301,9 @@ Ge_Iter:
 
 	'--- Perform heat loss calculations
 	Private Sub HeatLoss()
-        Dim s As String
-        Dim Layers As Integer = mcolInsulationLayers.Count - 1
         Dim k As Short
-		Dim iFlag, kk As Short
 		Dim ruFittingRun, pi As Boolean
 		Dim isize As Integer
-		Dim ZeroMat As Single
 		MaxTempFlag = False
 		MaxMeanFlag = False
 		MinMeanFlag = False
@@ -350,7 +346,7 @@ Ge_Iter:
         Dim Tip(11), Rx(11) As Single
         Dim RSum, SQ, DQDT As Single
         Dim QH(3) As Single
-        Dim T1, SumR, TS, TA, V1, ZWz, YR, DT1 As Single
+        Dim T1, SumR, TS, TA, V1, YR, DT1 As Single
         Dim V2 As Single
         Eror = False
 
@@ -366,7 +362,6 @@ Ge_Iter:
                 ' For flat surfaces Rx holds each layer's own thickness rather than a radius, and
                 ' the wall counts as 0.25.
                 Rx(1) = 0.25
-                ZWz = 0.25
                 R(1) = 0.25
                 For L = 2 To Nlayer
                     Rx(L) = LayerThick(L)
@@ -560,12 +555,8 @@ Ge_Iter:
     '--- Perform K calculations
     Private Sub Kval()
         Dim TBAR, DX, E, B As Single
-        Dim I2, J, LL As Short
-        Dim C(15) As Single
-        Dim K As Single
-        Dim Quad As Boolean
+        Dim J As Short
         Dim L As Short
-        Quad = False
         For L = 1 To mcolInsulationLayers.Count + 1 Step 1
             If L = 1 Then
                 'Calc the conductivity of the base metal
@@ -643,7 +634,6 @@ Ge_Iter:
         ' 7, each giving a per-area Q; the ID is set back to 8 at the end.
         If mcSurfaceGeometry.ID = 8 And Me.CalculationType <> 3 Then
             'Uninsulated rectangular duct
-            Dim OldSurface As Integer = mcSurfaceGeometry.ID
             Dim TempOutsideTemp As Single
             'Calc bottom
             mcSurfaceGeometry.ID = 5
@@ -703,13 +693,11 @@ Ge_Iter:
 	End Sub
 	'--- Non-Insulated Horizontal Pipe/Flat Plate.
     Public Sub Hpipe(ByRef TS As Single, ByRef Ta As Single, ByRef Al As Single, ByRef V As Single, ByRef Emitt As Single, ByRef Htot As Single)
-        Dim H8, Re As Single
-        Dim Row As Single
+        Dim H8 As Single
         Dim Hnfhc, Hnflc As Single
         Dim TSS, TAA, dt As Single
-        Dim CK, CM, PR, BTTA, RR, CN, CL, RA, gnfhc, RAHP, FB, Hr As Single
+        Dim CK, CM, PR, BTTA, RR, CN, CL, RA, gnfhc, RAHP, Hr As Single
         Dim TS1, T11 As Single
-        Dim LNFHC As Boolean
         dt = TS - Ta
         TSS = (TS + Ta) / 2
         TAA = TSS
@@ -746,13 +734,11 @@ Ge_Iter:
 
 	'--- Uninsulated Verticle Pipe/Flat Plate.
     Public Sub Vpipe(ByRef TS As Single, ByRef Ta As Single, ByRef Al As Single, ByRef V As Single, ByRef Emitt As Single, ByRef Htot As Single, ByRef Diameter As Single)
-        Dim H8, Re As Single
-        Dim Row As Single
+        Dim H8 As Single
         Dim Hnfhc, Hnflc As Single
         Dim TSS, TAA, dt As Single
-        Dim CK, CM, PR, BTTA, RR, CN, CL, RA, gnfhc, RAHP, FB, Hr As Single
+        Dim CK, CM, PR, BTTA, RR, CN, CL, RA, gnfhc, RAHP, Hr As Single
         Dim TS1, T11 As Single
-        Dim LNFHC As Boolean
         dt = TS - Ta
         TSS = (TS + Ta) / 2
         TAA = TSS
@@ -782,12 +768,9 @@ Ge_Iter:
 
 	'--- Flat Plate
     Public Sub Flat(ByRef TS As Single, ByRef Ta As Single, ByRef Phi As Single, ByRef Al As Single, ByRef Iflag As Short, ByRef V As Single, ByRef Emiss As Single, ByRef Htot As Single)
-        Dim TSS, TAA, Dt, VSS, PHI1 As Single
-        Dim H8, Hnfhc, FB, Yo, Yhp, RR, Hr, TS1, T11 As Single
-        Dim CK, CM, PR, BTTA, RA, CN, CL, Vl, C, E, SC As Single
-		Dim VW As Single
-		Dim ell As Boolean
-		Dim II2, II3, II4, II5 As Short
+        Dim TSS, TAA, Dt As Single
+        Dim H8, Hnfhc, Yhp, RR, Hr, TS1, T11 As Single
+        Dim CK, CM, PR, BTTA, RA, CN, CL, Vl, C, E As Single
 		Dt = TS - Ta
 		TSS = (TS + Ta) / 2
 		TAA = TSS
