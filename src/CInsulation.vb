@@ -219,25 +219,12 @@ Friend Class CInsulation
 		Dim usngCoeff(,) As Single
 		ReDim usngCoeff(10, 10)
 		ReDim u(10)
-		Dim uX0, ux1, ux2, ux3, ux4, ux5, ux6, ux8, uX9 As Single
 		Dim usngLowerTemp As Single
 		Dim usngUpperTemp As Single
-		Dim uMidTemp As Single
 		
-		uX0 = 0
-		ux1 = 0
-		ux2 = 0
-		ux3 = 0
-		ux4 = 0
-		ux5 = 0
-		ux6 = 0
-		uMidTemp = 0
-		ux8 = 0
-		uX9 = 0
 		usngLowerTemp = 0
 		usngUpperTemp = 0
 		
-		uMidTemp = MaxTemp
 		usngLowerTemp = 4000
 		usngUpperTemp = -1000
 		
@@ -264,13 +251,11 @@ Friend Class CInsulation
 		Dim uLoop3 As Short
 		Dim uLoop4 As Short
 		Dim uLoop5 As Short
-		Dim uLoop6 As Short
 		Dim uCount As Short
 
         uLoop3 = 5
         uLoop4 = 4
         uLoop5 = 3
-        uLoop6 = 2
         ' The count is a Short, so more than 32767 points raises an overflow.
         uCount = mcolTemperaturePoints.Count
 
