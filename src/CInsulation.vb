@@ -293,7 +293,7 @@ Friend Class CInsulation
         ' matrix.
         For j = 1 To uLoop5
             For k = 1 To uLoop5
-                uLoop2 = CType(k + j, Short)
+                uLoop2 = k + j
                 usngCoeff(k, j) = uTH(uLoop2 - 1)
             Next
         Next
