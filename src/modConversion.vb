@@ -15,33 +15,33 @@ Module modConversion
     ''' overwritten with the result.
     ''' </summary>
     Public Function Round2(ByRef Value As Single) As Single
-        Dim dblStep As Single
+        Dim sngStep As Single
 
         ' Zero, negatives and anything below 1 skip rounding and come back unchanged.
         If Value < 1 Then GoTo cleanup
 
         Select Case Value
             Case Is < 10
-                dblStep = 0.001
+                sngStep = 0.001
             Case Is < 100
-                dblStep = 0.01
+                sngStep = 0.01
             Case Is < 1000
-                dblStep = 0.1
+                sngStep = 0.1
             Case Is < 10000
-                dblStep = 1
+                sngStep = 1
             Case Is < 100000
-                dblStep = 10
+                sngStep = 10
             Case Is < 1000000
-                dblStep = 100
+                sngStep = 100
             ' Values from 1000000 up all use a step of 10000, e.g. 1234567 gives 1230000.
             Case Is < 100000000
-                dblStep = 10000
+                sngStep = 10000
             Case Else
-                dblStep = 10000
+                sngStep = 10000
         End Select
 
         ' Int(x + 0.5) rounds halves up, e.g. 1234.5 with step 1 gives Int(1235.0) = 1235.
-        Value = Sign(Value) * Int(Abs(Value) / dblStep + 0.5) * dblStep
+        Value = Sign(Value) * Int(Abs(Value) / sngStep + 0.5) * sngStep
 
 cleanup:
         Round2 = Value
