@@ -35,7 +35,7 @@ Friend Class CCostData
 			For j = 0 To 20
 				' Entries are zeroed in place rather than replaced with new ones.
 				data(i, j).Thickness = 0
-				data(i, j).cost = 0
+				data(i, j).Cost = 0
 			Next j
 		Next i
 		
