@@ -7,91 +7,85 @@ Friend Class frmAddEditInsulation
 	Public Edit As Boolean
 	
 	Sub LoadData()
-		On Error GoTo Err_Renamed
+		On Error GoTo ErrorHandler
 		
-		Dim tempInsulation As CInsulation
 		Dim TemperaturePoint As CTemperaturePoint
 		
-		tempInsulation = mTempInsulation
+		txtName.Text = mTempInsulation.Name
+		txtMaxTemp.Text = CStr(mTempInsulation.MaxTemp)
+		txtMinTemp.Text = CStr(mTempInsulation.MinTemp)
 		
-		txtName.Text = tempInsulation.Name
-		txtMaxTemp.Text = CStr(tempInsulation.MaxTemp)
-		txtMinTemp.Text = CStr(tempInsulation.MinTemp)
-		
-		If tempInsulation.Active = True Then
+		If mTempInsulation.Active = True Then
 			cboActive.SelectedIndex = 0
 		Else
 			cboActive.SelectedIndex = 1
 		End If
 		' InsulationType is 1-based and the combo index is 0-based, so type 3 shows item 2,
 		' "Calcium Silicate or Perlite". The item order must follow the type numbers.
-		cboGenericMaterial.SelectedIndex = CInt(tempInsulation.InsulationType) - 1
+		cboGenericMaterial.SelectedIndex = mTempInsulation.InsulationType - 1
 		
 		' Any nonzero constant selects polynomial mode. Apply zeroes all three when saving paired
 		' data, which keeps the two modes apart.
-		If tempInsulation.A <> 0 Or tempInsulation.B <> 0 Or tempInsulation.C <> 0 Then
+		If mTempInsulation.A <> 0 Or mTempInsulation.B <> 0 Or mTempInsulation.C <> 0 Then
 			optPolynomial.Checked = True
-			txtA.Text = CStr(tempInsulation.A)
-			txtB.Text = CStr(tempInsulation.B)
-			txtC.Text = CStr(tempInsulation.C)
+			txtA.Text = CStr(mTempInsulation.A)
+			txtB.Text = CStr(mTempInsulation.B)
+			txtC.Text = CStr(mTempInsulation.C)
 		Else
-			For	Each TemperaturePoint In tempInsulation.TemperaturePoints
+			For	Each TemperaturePoint In mTempInsulation.TemperaturePoints
 				txtTemp(CShort(TemperaturePoint.Row)).Text = CStr(TemperaturePoint.Temperature)
 				txtConductivity(CShort(TemperaturePoint.Row)).Text = CStr(TemperaturePoint.Conductivity)
 			Next TemperaturePoint
 		End If
 		
-		tempInsulation = Nothing
 		Exit Sub
-Err_Renamed: 
+ErrorHandler:
 		
 	End Sub
 	
 	Private Sub cmdApply_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApply.Click
-		On Error GoTo Err_Renamed
+		On Error GoTo ErrorHandler
 		
-		Dim tempInsulation As CInsulation
 		Dim TemperaturePoint As CTemperaturePoint
 		Dim i As Integer
 		
 		Cancel = False
-		tempInsulation = mTempInsulation
 		
-		tempInsulation.Name = txtName.Text
+		mTempInsulation.Name = txtName.Text
 		
 		' Non-numeric text leaves the stored value unchanged.
 		If IsNumeric(txtMaxTemp.Text) Then
-			tempInsulation.MaxTemp = CSng(txtMaxTemp.Text)
+			mTempInsulation.MaxTemp = CSng(txtMaxTemp.Text)
 		End If
 		If IsNumeric(txtMinTemp.Text) Then
-			tempInsulation.MinTemp = CSng(txtMinTemp.Text)
+			mTempInsulation.MinTemp = CSng(txtMinTemp.Text)
 		End If
 		
 		If cboActive.SelectedIndex = 0 Then
-			tempInsulation.Active = True
+			mTempInsulation.Active = True
 		Else
-			tempInsulation.Active = False
+			mTempInsulation.Active = False
 		End If
-		tempInsulation.InsulationType = cboGenericMaterial.SelectedIndex + 1
+		mTempInsulation.InsulationType = cboGenericMaterial.SelectedIndex + 1
 		
 		'if polynomial constants
 		If optPairedData.Checked = False Then
-			If IsNumeric(txtA.Text) Then tempInsulation.A = CSng(txtA.Text)
-			If IsNumeric(txtB.Text) Then tempInsulation.B = CSng(txtB.Text)
-			If IsNumeric(txtC.Text) Then tempInsulation.C = CSng(txtC.Text)
-			For i = 1 To tempInsulation.TemperaturePoints.Count
+			If IsNumeric(txtA.Text) Then mTempInsulation.A = CSng(txtA.Text)
+			If IsNumeric(txtB.Text) Then mTempInsulation.B = CSng(txtB.Text)
+			If IsNumeric(txtC.Text) Then mTempInsulation.C = CSng(txtC.Text)
+			For i = 1 To mTempInsulation.TemperaturePoints.Count
 				' Always removing item 1 empties the collection, because later items shift down
 				' and the loop count is fixed at the start.
-				tempInsulation.TemperaturePoints.Remove(1)
+				mTempInsulation.TemperaturePoints.Remove(1)
 			Next i
 			
 		Else
 			'Paired data
-			tempInsulation.A = 0
-			tempInsulation.B = 0
-			tempInsulation.C = 0
-			For i = 1 To tempInsulation.TemperaturePoints.Count
-				tempInsulation.TemperaturePoints.Remove(1)
+			mTempInsulation.A = 0
+			mTempInsulation.B = 0
+			mTempInsulation.C = 0
+			For i = 1 To mTempInsulation.TemperaturePoints.Count
+				mTempInsulation.TemperaturePoints.Remove(1)
 			Next i
 			For i = 1 To 10
 				' A row is saved only when both boxes have text. Row keeps the box number, so gaps
@@ -101,16 +95,15 @@ Err_Renamed:
 					TemperaturePoint.Row = i
 					If IsNumeric(txtTemp(CShort(i)).Text) Then TemperaturePoint.Temperature = CSng(txtTemp(CShort(i)).Text)
 					If IsNumeric(txtConductivity(CShort(i)).Text) Then TemperaturePoint.Conductivity = CSng(txtConductivity(CShort(i)).Text)
-					tempInsulation.TemperaturePoints.Add(TemperaturePoint)
+					mTempInsulation.TemperaturePoints.Add(TemperaturePoint)
 				End If
 			Next i
 			
 		End If
 		
-		tempInsulation = Nothing
 		Me.Hide()
 		Exit Sub
-Err_Renamed: 
+ErrorHandler:
 		MsgBox("An error has occured while applying the insulation data.  " & Err.Number & ": " & Err.Description)
 	End Sub
 	
