@@ -318,7 +318,7 @@ ExitSub:
         End Get
         Set(ByVal value As Object)
             ' Held as Object and called late bound, which Option Strict Off allows.
-            ' Class_Terminate_Renamed calls Quit on whatever object is stored here.
+            ' Class_Terminate calls Quit on whatever object is stored here.
             mxlApp = value
         End Set
     End Property
@@ -2040,7 +2040,7 @@ Err:
 Err:
     End Sub
 
-    Private Sub Class_Terminate_Renamed()
+    Private Sub Class_Terminate()
 
         ' Any error from the late-bound Quit is ignored. mxlApp is cleared only when Quit
         ' succeeds, so after an error it still holds the object.
