@@ -46,11 +46,9 @@ Error_Handler:
         'Variable Declaration
         Dim nControlOrder As Short
         Dim strControlName As String
-        Dim booArray As Boolean
 
         ' A Nothing control raises an error here, which jumps to Error_Handler and returns 0.
         strControlName = ctrlControl.Name
-        booArray = IsArray(ctrlControl)
 
         ' The match is on the exact Name string, so renaming a control on a form drops it to 0
         ' unless this list is updated too.
