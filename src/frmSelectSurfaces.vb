@@ -6,8 +6,6 @@ Friend Class frmSelectSurfaces
 
 
 	Private Sub chkSurface_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkSurface.CheckStateChanged
-		Dim Index As Short = chkSurface.GetIndex(eventSender)
-
         ' Every index from 0 to 28 must exist in chkSurface.
         For SIndex As Integer = 0 To 28
             If chkSurface(SIndex).CheckState = System.Windows.Forms.CheckState.Checked Then
