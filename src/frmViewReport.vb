@@ -8,7 +8,6 @@ Friend Class frmViewReport
 	Inherits System.Windows.Forms.Form
 
     Private msPath As String
-	Private mbSave As Boolean
     Dim bWebPageLoaded As Boolean
 	
 #Region "OK/Cancel Buttons"
@@ -66,15 +65,11 @@ LoadReport_Error:
 
     End Sub
 	Private Sub frmViewReport_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Resize
-		Dim lTemp As Integer
-		
 		If Me.WindowState <> System.Windows.Forms.FormWindowState.Minimized Then
 			' Converts through twips to trim a fixed margin. At 96 DPI (15 twips per pixel), 210
 			' twips is 14 pixels and 900 twips is 60 pixels.
-			lTemp = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Me.Width) - 210)
-            WebBrowser1.Width = lTemp
-			lTemp = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Me.Height) - 900)
-            WebBrowser1.Height = lTemp
+			WebBrowser1.Width = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Me.Width) - 210)
+			WebBrowser1.Height = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Me.Height) - 900)
 		End If
 		
 	End Sub
