@@ -246,15 +246,14 @@ ErrorHandler:
     ''' rows already written.
     ''' </summary>
     Private Sub CreateOutputTable(ByRef MainForm As Ralmetor.frmMain)
-        Dim Counter As Integer
+        Dim ActualSurfaceCount As Integer
         On Error GoTo ErrorHandler
-        Dim Thickness As Integer
+        Dim Surface As Integer
         Dim RowCount As Integer
-        Dim Count As Integer
-        Dim Temp As String
+        Dim OptionRow As Integer
+        Dim HeatFlowLabel As String
 
-        Dim ResultsForm As Ralmetor.frmMain = MainForm
-        ResultsForm.CreateOutputFrame(0)
+        MainForm.CreateOutputFrame(0)
 
         With MainForm.flxResults
             MainForm.SetResultsColumns(6)
@@ -265,9 +264,9 @@ ErrorHandler:
             MainForm.flxResults.Item(5, 0).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
 
             If msngProcessTemperature > msngAverageTemp Then
-                Temp = "Heat Loss"
+                HeatFlowLabel = "Heat Loss"
             Else
-                Temp = "Heat Gain"
+                HeatFlowLabel = "Heat Gain"
             End If
 
             If mbIsSI Then
@@ -278,12 +277,12 @@ ErrorHandler:
                     MainForm.flxResults.Columns.Item(1).HeaderText = "Insulation Cost ($/m^2)"
                     MainForm.flxResults.Columns.Item(2).HeaderText = "Fuel Cost ($/m^2/yr)"
                     MainForm.flxResults.Columns.Item(3).HeaderText = "Fuel Savings ($/m^2/yr)"
-                    MainForm.flxResults.Columns.Item(5).HeaderText = Temp & " (kWh/m^2/yr)"
+                    MainForm.flxResults.Columns.Item(5).HeaderText = HeatFlowLabel & " (kWh/m^2/yr)"
                 Else
                     MainForm.flxResults.Columns.Item(1).HeaderText = "Insulation Cost ($/m)"
                     MainForm.flxResults.Columns.Item(2).HeaderText = "Fuel Cost ($/m/yr)"
                     MainForm.flxResults.Columns.Item(3).HeaderText = "Fuel Savings ($/m/yr)"
-                    MainForm.flxResults.Columns.Item(5).HeaderText = Temp & " (kWh/m/yr)"
+                    MainForm.flxResults.Columns.Item(5).HeaderText = HeatFlowLabel & " (kWh/m/yr)"
                 End If
                 MainForm.flxResults.Columns.Item(4).HeaderText = "Payback Period (yrs)"
             Else
@@ -292,31 +291,31 @@ ErrorHandler:
                     MainForm.flxResults.Columns.Item(1).HeaderText = "Insulation Cost ($/ft^2)"
                     MainForm.flxResults.Columns.Item(2).HeaderText = "Fuel Cost ($/ft^2/yr)"
                     MainForm.flxResults.Columns.Item(3).HeaderText = "Fuel Savings ($/ft^2/yr)"
-                    MainForm.flxResults.Columns.Item(5).HeaderText = Temp & " (kBTU/ft^2/yr)"
+                    MainForm.flxResults.Columns.Item(5).HeaderText = HeatFlowLabel & " (kBTU/ft^2/yr)"
                 Else
                     MainForm.flxResults.Columns.Item(1).HeaderText = "Insulation Cost ($/ft)"
                     MainForm.flxResults.Columns.Item(2).HeaderText = "Fuel Cost ($/ft/yr)"
                     MainForm.flxResults.Columns.Item(3).HeaderText = "Fuel Savings ($/ft/yr)"
-                    MainForm.flxResults.Columns.Item(5).HeaderText = Temp & " (kBTU/ft/yr)"
+                    MainForm.flxResults.Columns.Item(5).HeaderText = HeatFlowLabel & " (kBTU/ft/yr)"
                 End If
                 MainForm.flxResults.Columns.Item(4).HeaderText = "Payback Period (yrs)"
             End If
 
             MainForm.SetResultsRows(RowCount + 1)
 
-            ' Counter starts at 0 and is raised before the selection test, so it always equals
-            ' Thickness, the surface number used to index Q.
-            For Thickness = 1 To 29
-                Counter += 1
-                If mSelectedSurfaces(Thickness - 1) Or frmMain.optReportAllSurfaces.Checked Then
-                    For Count = 0 To 18
+            ' ActualSurfaceCount starts at 0 and is raised before the selection test, so it always
+            ' equals Surface, the surface number used to index Q.
+            For Surface = 1 To 29
+                ActualSurfaceCount += 1
+                If mSelectedSurfaces(Surface - 1) Or frmMain.optReportAllSurfaces.Checked Then
+                    For OptionRow = 0 To 18
                         ' Same row filter as Analyze, so only solved rows are shown; row 0 always
                         ' appears.
-                        If Count = 0 Or ((CostData.data(Thickness, Count).Thickness > 0) And ((CostData.data(Thickness, Count).Cost > 0) Or _
-                           (CostData.data(Thickness, Count).UserCost > 0))) Then
+                        If OptionRow = 0 Or ((CostData.data(Surface, OptionRow).Thickness > 0) And ((CostData.data(Surface, OptionRow).Cost > 0) Or _
+                           (CostData.data(Surface, OptionRow).UserCost > 0))) Then
                             .Rows.Add()
 
-                            If Count = 0 Then
+                            If OptionRow = 0 Then
                                 If Me.mbIsNew Then
                                     .Item(0, RowCount).Value = "Bare"
                                 Else
@@ -328,81 +327,81 @@ ErrorHandler:
                                 ' Rows 7 and 13 start the double and triple layer groups. The row
                                 ' just added receives the label, and a further row is added for
                                 ' the data.
-                                If Count = 7 Then
+                                If OptionRow = 7 Then
                                     .Item(0, RowCount).Value = "Double Layer"
                                     RowCount = RowCount + 1
                                     .Rows.Add()
                                 End If
 
-                                If Count = 13 Then
+                                If OptionRow = 13 Then
                                     .Item(0, RowCount).Value = "Triple Layer"
                                     RowCount = RowCount + 1
                                     .Rows.Add()
                                 End If
 
                                 If mbIsSI Then
-                                    .Item(0, RowCount).Value = VB6.Format(InchesToMM(CostData.data(Thickness, Count).Thickness), "0")
-                                    If Not CostData.data(Thickness, Count).UserData Then
+                                    .Item(0, RowCount).Value = VB6.Format(InchesToMM(CostData.data(Surface, OptionRow).Thickness), "0")
+                                    If Not CostData.data(Surface, OptionRow).UserData Then
                                         If mSelectedSurfaces(26) Or mSelectedSurfaces(27) Or mSelectedSurfaces(28) Then
                                             ' Catalog or user cost per foot or square foot times
                                             ' the complexity coefficient, divided by one foot or
                                             ' square foot in metres. Example: 10 $/ft with
                                             ' coefficient 1.25 is 12.50 $/ft. If FootToMeter(1) is
                                             ' 0.3048, that is about 41.01 $/m.
-                                            .Item(1, RowCount).Value = RoundDollars((CostData.data(Thickness, Count).Cost * Me.msngComplexityCoefficient(Thickness)) / SqftToSqm(1))
+                                            .Item(1, RowCount).Value = RoundDollars((CostData.data(Surface, OptionRow).Cost * Me.msngComplexityCoefficient(Surface)) / SqftToSqm(1))
                                         Else
-                                            .Item(1, RowCount).Value = RoundDollars((CostData.data(Thickness, Count).Cost * Me.msngComplexityCoefficient(Thickness)) / FootToMeter(1))
+                                            .Item(1, RowCount).Value = RoundDollars((CostData.data(Surface, OptionRow).Cost * Me.msngComplexityCoefficient(Surface)) / FootToMeter(1))
                                         End If
                                     Else
                                         If mSelectedSurfaces(26) Or mSelectedSurfaces(27) Or mSelectedSurfaces(28) Then
-                                            .Item(1, RowCount).Value = RoundDollars((CostData.data(Thickness, Count).UserCost * Me.msngComplexityCoefficient(Thickness)) / SqftToSqm(1))
+                                            .Item(1, RowCount).Value = RoundDollars((CostData.data(Surface, OptionRow).UserCost * Me.msngComplexityCoefficient(Surface)) / SqftToSqm(1))
                                         Else
-                                            .Item(1, RowCount).Value = RoundDollars((CostData.data(Thickness, Count).UserCost * Me.msngComplexityCoefficient(Thickness)) / FootToMeter(1))
+                                            .Item(1, RowCount).Value = RoundDollars((CostData.data(Surface, OptionRow).UserCost * Me.msngComplexityCoefficient(Surface)) / FootToMeter(1))
                                         End If
                                     End If
                                 Else
-                                    .Item(0, RowCount).Value = VB6.Format(CostData.data(Thickness, Count).Thickness, "0.0")
-                                    If Not CostData.data(Thickness, Count).UserData Then
-                                        .Item(1, RowCount).Value = RoundDollars((CostData.data(Thickness, Count).Cost * Me.msngComplexityCoefficient(Thickness)))
+                                    .Item(0, RowCount).Value = VB6.Format(CostData.data(Surface, OptionRow).Thickness, "0.0")
+                                    If Not CostData.data(Surface, OptionRow).UserData Then
+                                        .Item(1, RowCount).Value = RoundDollars((CostData.data(Surface, OptionRow).Cost * Me.msngComplexityCoefficient(Surface)))
                                     Else
-                                        .Item(1, RowCount).Value = RoundDollars((CostData.data(Thickness, Count).UserCost * Me.msngComplexityCoefficient(Thickness)))
+                                        .Item(1, RowCount).Value = RoundDollars((CostData.data(Surface, OptionRow).UserCost * Me.msngComplexityCoefficient(Surface)))
                                     End If
                                 End If
                             End If
 
                             If mbIsSI Then
                                 If mSelectedSurfaces(26) Or mSelectedSurfaces(27) Or mSelectedSurfaces(28) Then
-                                    .Item(2, RowCount).Value = RoundDollars(Math.Abs((((Q(Counter, Count) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / SqftToSqm(1))))
-                                    If Count > 0 Then
-                                        .Item(3, RowCount).Value = RoundDollars(Math.Abs(((((Q(Counter, Count) - Q(Counter, 0)) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / SqftToSqm(1))))
+                                    .Item(2, RowCount).Value = RoundDollars(Math.Abs((((Q(ActualSurfaceCount, OptionRow) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / SqftToSqm(1))))
+                                    If OptionRow > 0 Then
+                                        .Item(3, RowCount).Value = RoundDollars(Math.Abs(((((Q(ActualSurfaceCount, OptionRow) - Q(ActualSurfaceCount, 0)) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / SqftToSqm(1))))
                                         .Item(4, RowCount).Value = Format((.Item(1, RowCount).Value / .Item(3, RowCount).Value), "0.0")
                                     End If
-                                    .Item(5, RowCount).Value = Format(((HeatFlowToSI(Math.Abs(Q(Counter, Count))) * Me.msngOperatingHours) / 1000), "0")
+                                    .Item(5, RowCount).Value = Format(((HeatFlowToSI(Math.Abs(Q(ActualSurfaceCount, OptionRow))) * Me.msngOperatingHours) / 1000), "0")
                                 Else
-                                    .Item(2, RowCount).Value = RoundDollars(Math.Abs((((Q(Counter, Count) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / FootToMeter(1))))
-                                    If Count > 0 Then
-                                        .Item(3, RowCount).Value = RoundDollars(Math.Abs(((((Q(Counter, Count) - Q(Counter, 0)) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / FootToMeter(1))))
+                                    .Item(2, RowCount).Value = RoundDollars(Math.Abs((((Q(ActualSurfaceCount, OptionRow) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / FootToMeter(1))))
+                                    If OptionRow > 0 Then
+                                        .Item(3, RowCount).Value = RoundDollars(Math.Abs(((((Q(ActualSurfaceCount, OptionRow) - Q(ActualSurfaceCount, 0)) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / FootToMeter(1))))
                                         .Item(4, RowCount).Value = Format((.Item(1, RowCount).Value / .Item(3, RowCount).Value), "0.0")
                                     End If
-                                    .Item(5, RowCount).Value = Format(((HeatFlowToSILinear(Math.Abs(Q(Counter, Count))) * Me.msngOperatingHours) / 1000), "0")
+                                    .Item(5, RowCount).Value = Format(((HeatFlowToSILinear(Math.Abs(Q(ActualSurfaceCount, OptionRow))) * Me.msngOperatingHours) / 1000), "0")
                                 End If
                             Else
                                 ' Yearly fuel cost: |Q| × hours ÷ (heating value × efficiency
                                 ' fraction) × price × the fuel's UnitCostFactor. Example: 100
                                 ' Btu/hr/ft, 8760 h, heating value 1000, 80 % efficiency, price
                                 ' 0.01 and factor 1 give 10.95 $/ft/yr.
-                                .Item(2, RowCount).Value = RoundDollars(Math.Abs((Q(Counter, Count) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100) * msngFuelPrice * Me.mFuel.UnitCostFactor)))
-                                If Count > 0 Then
+                                .Item(2, RowCount).Value = RoundDollars(Math.Abs((Q(ActualSurfaceCount, OptionRow) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100) * msngFuelPrice * Me.mFuel.UnitCostFactor)))
+                                If OptionRow > 0 Then
                                     ' The saving uses the difference from row 0, so it is the
                                     ' yearly fuel cost that row avoids.
-                                    .Item(3, RowCount).Value = RoundDollars(Math.Abs(((Q(Counter, Count) - Q(Counter, 0)) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100) * msngFuelPrice * Me.mFuel.UnitCostFactor)))
+                                    .Item(3, RowCount).Value = RoundDollars(Math.Abs(((Q(ActualSurfaceCount, OptionRow) - Q(ActualSurfaceCount, 0)) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100) * msngFuelPrice * Me.mFuel.UnitCostFactor)))
                                     ' Payback in years is installed cost over yearly saving; e.g.
                                     ' 12.50 over 2.50 gives 5.0.
                                     .Item(4, RowCount).Value = Format((CSng(.Item(1, RowCount).Value) / CSng(.Item(3, RowCount).Value)), "0.0")
                                 End If
                                 ' Yearly heat flow in thousands; e.g. 100 Btu/hr/ft over 8760 h is
                                 ' 876 kBtu/ft/yr.
-                                .Item(5, RowCount).Value = Format(Math.Abs((Q(Counter, Count) * Me.msngOperatingHours) / 1000), "0")
+                                .Item(5, RowCount).Value = Format(Math.Abs((Q(ActualSurfaceCount, OptionRow) * Me.msngOperatingHours) / 1000), "0")
                             End If
 
                             RowCount = RowCount + 1
@@ -432,9 +431,9 @@ ErrorHandler:
     ''' </summary>
     Private Sub PrintEconomic()
         On Error GoTo ErrorHandler
-        Dim Count As Integer
+        Dim Pass As Integer
         Dim PageCount As Integer = 3
-        Dim Thickness As Integer
+        Dim Surface As Integer
         Dim Temp As String
         Dim TempVal As String
         Dim ReportText As System.IO.StreamReader
@@ -442,8 +441,8 @@ ErrorHandler:
         Dim tmpSearchString As String
         Dim tmpCompanyName As String
 
-        For Thickness = 1 To 29
-            If mSelectedSurfaces(Thickness - 1) Or Me.mMainForm.optReportAllSurfaces.Checked Then
+        For Surface = 1 To 29
+            If mSelectedSurfaces(Surface - 1) Or Me.mMainForm.optReportAllSurfaces.Checked Then
                 Temp = ""
                 frmProgress.ProgressBar1.Value = frmProgress.ProgressBar1.Value + 1
                 System.Windows.Forms.Application.DoEvents()
@@ -471,19 +470,19 @@ ErrorHandler:
                 tmpCompanyName = Me.msPhoneNumber
                 Temp = Replace(Temp, tmpSearchString, tmpCompanyName)
 
-                Temp = Replace(Temp, "<SurfaceNumber/>", Thickness)
+                Temp = Replace(Temp, "<SurfaceNumber/>", Surface)
 
                 ' Surface numbers map to geometry: 1 to 26 pipes, 27 vertical flat, 28 top and 29
                 ' bottom of a tank or duct.
-                Select Case Thickness
+                Select Case Surface
                     Case Is < 27
                         Temp = Replace(Temp, "<SurfaceGeometry/>", "Horizontal Cylinder")
                         If mbIsSI Then
                             ' msngPipeSize always holds inches, so SI output converts it back to
                             ' millimetres.
-                            Temp = Replace(Temp, "<PipeSize/>", "Pipe Size = " & VB6.Format(InchesToMM(Me.msngPipeSize(Thickness)), "0") & " mm")
+                            Temp = Replace(Temp, "<PipeSize/>", "Pipe Size = " & VB6.Format(InchesToMM(Me.msngPipeSize(Surface)), "0") & " mm")
                         Else
-                            Temp = Replace(Temp, "<PipeSize/>", "Pipe Size = " & Me.msngPipeSize(Thickness) & " inches")
+                            Temp = Replace(Temp, "<PipeSize/>", "Pipe Size = " & Me.msngPipeSize(Surface) & " inches")
                         End If
                     Case 27
                         Temp = Replace(Temp, "<SurfaceGeometry/>", "Vertical Flat Surface")
@@ -511,7 +510,7 @@ ErrorHandler:
                         Temp = Replace(Temp, "<InstallationComplexity/>", "Very Simple")
                 End Select
 
-                Temp = Replace(Temp, "<ComplexityFactor/>", Me.msngComplexityCoefficient(Thickness))
+                Temp = Replace(Temp, "<ComplexityFactor/>", Me.msngComplexityCoefficient(Surface))
                 Temp = Replace(Temp, "<LaborRate/>", Me.msngLaborRate)
                 Temp = Replace(Temp, "<ProductivityFactor/>", Me.msngRegionalProductivityFactor)
 
@@ -525,57 +524,57 @@ ErrorHandler:
 
                 ' Six columns, one per EtiValue pass. The label temperature for column n is start
                 ' + (n − 1) × increment; e.g. start 200 and increment 50 give 200, 250, …, 450.
-                For Count = 1 To 6
+                For Pass = 1 To 6
                     If mbIsSI Then
                         ' Values are stored in imperial units, and SI output converts each one
                         ' only for display.
-                        TempVal = VB6.Format(FToC(Me.msngStartingTemp + ((Count - 1) * Me.msngTempIncrement)), "0")
-                        Temp = Replace(Temp, "<Temperature" & Count & "/>", TempVal)
+                        TempVal = VB6.Format(FToC(Me.msngStartingTemp + ((Pass - 1) * Me.msngTempIncrement)), "0")
+                        Temp = Replace(Temp, "<Temperature" & Pass & "/>", TempVal)
 
-                        TempVal = VB6.Format(InchesToMM(EtiValue(Thickness, 1, Count)), "#####0")
-                        Temp = Replace(Temp, "<Thickness" & Count & "/>", TempVal)
+                        TempVal = VB6.Format(InchesToMM(EtiValue(Surface, 1, Pass)), "#####0")
+                        Temp = Replace(Temp, "<Thickness" & Pass & "/>", TempVal)
 
                         ' Pipes use the per-length heat flow conversion and flat surfaces the
                         ' per-area one.
-                        If Thickness < 27 Then
-                            TempVal = VB6.Format(HeatFlowToSILinear(EtiValue(Thickness, 2, Count)), "#######0")
+                        If Surface < 27 Then
+                            TempVal = VB6.Format(HeatFlowToSILinear(EtiValue(Surface, 2, Pass)), "#######0")
                         Else
-                            TempVal = VB6.Format(HeatFlowToSI(EtiValue(Thickness, 2, Count)), "#######0")
+                            TempVal = VB6.Format(HeatFlowToSI(EtiValue(Surface, 2, Pass)), "#######0")
                         End If
-                        Temp = Replace(Temp, "<HeatLoss" & Count & "/>", TempVal)
+                        Temp = Replace(Temp, "<HeatLoss" & Pass & "/>", TempVal)
 
-                        TempVal = VB6.Format(FToC(EtiValue(Thickness, 3, Count)), "#######0")
-                        Temp = Replace(Temp, "<SurfaceTemp" & Count & "/>", TempVal)
+                        TempVal = VB6.Format(FToC(EtiValue(Surface, 3, Pass)), "#######0")
+                        Temp = Replace(Temp, "<SurfaceTemp" & Pass & "/>", TempVal)
 
-                        TempVal = VB6.Format(EtiValue(Thickness, 4, Count), "#####0.0")
-                        Temp = Replace(Temp, "<Payback" & Count & "/>", TempVal)
+                        TempVal = VB6.Format(EtiValue(Surface, 4, Pass), "#####0.0")
+                        Temp = Replace(Temp, "<Payback" & Pass & "/>", TempVal)
 
-                        TempVal = VB6.Format(EtiValue(Thickness, 5, Count) / IIf(Thickness < 27, FootToMeter(1), SqftToSqm(1)), "####0.00")
-                        Temp = Replace(Temp, "<AnnualCost" & Count & "/>", TempVal)
+                        TempVal = VB6.Format(EtiValue(Surface, 5, Pass) / IIf(Surface < 27, FootToMeter(1), SqftToSqm(1)), "####0.00")
+                        Temp = Replace(Temp, "<AnnualCost" & Pass & "/>", TempVal)
 
-                        TempVal = VB6.Format(EtiValue(Thickness, 7, Count) / IIf(Thickness < 27, FootToMeter(1), SqftToSqm(1)), "####0.00")
-                        Temp = Replace(Temp, "<TotalSavings" & Count & "/>", TempVal)
+                        TempVal = VB6.Format(EtiValue(Surface, 7, Pass) / IIf(Surface < 27, FootToMeter(1), SqftToSqm(1)), "####0.00")
+                        Temp = Replace(Temp, "<TotalSavings" & Pass & "/>", TempVal)
                     Else
-                        TempVal = VB6.Format(Me.msngStartingTemp + ((Count - 1) * Me.msngTempIncrement), "0")
-                        Temp = Replace(Temp, "<Temperature" & Count & "/>", TempVal)
+                        TempVal = VB6.Format(Me.msngStartingTemp + ((Pass - 1) * Me.msngTempIncrement), "0")
+                        Temp = Replace(Temp, "<Temperature" & Pass & "/>", TempVal)
 
-                        TempVal = VB6.Format(EtiValue(Thickness, 1, Count), "#####0.0")
-                        Temp = Replace(Temp, "<Thickness" & Count & "/>", TempVal)
+                        TempVal = VB6.Format(EtiValue(Surface, 1, Pass), "#####0.0")
+                        Temp = Replace(Temp, "<Thickness" & Pass & "/>", TempVal)
 
-                        TempVal = VB6.Format(EtiValue(Thickness, 2, Count), "#######0")
-                        Temp = Replace(Temp, "<HeatLoss" & Count & "/>", TempVal)
+                        TempVal = VB6.Format(EtiValue(Surface, 2, Pass), "#######0")
+                        Temp = Replace(Temp, "<HeatLoss" & Pass & "/>", TempVal)
 
-                        TempVal = VB6.Format(EtiValue(Thickness, 3, Count), "#######0")
-                        Temp = Replace(Temp, "<SurfaceTemp" & Count & "/>", TempVal)
+                        TempVal = VB6.Format(EtiValue(Surface, 3, Pass), "#######0")
+                        Temp = Replace(Temp, "<SurfaceTemp" & Pass & "/>", TempVal)
 
-                        TempVal = VB6.Format(EtiValue(Thickness, 4, Count), "#####0.0")
-                        Temp = Replace(Temp, "<Payback" & Count & "/>", TempVal)
+                        TempVal = VB6.Format(EtiValue(Surface, 4, Pass), "#####0.0")
+                        Temp = Replace(Temp, "<Payback" & Pass & "/>", TempVal)
 
-                        TempVal = VB6.Format(EtiValue(Thickness, 5, Count), "####0.00")
-                        Temp = Replace(Temp, "<AnnualCost" & Count & "/>", TempVal)
+                        TempVal = VB6.Format(EtiValue(Surface, 5, Pass), "####0.00")
+                        Temp = Replace(Temp, "<AnnualCost" & Pass & "/>", TempVal)
 
-                        TempVal = VB6.Format(EtiValue(Thickness, 7, Count), "####0.00")
-                        Temp = Replace(Temp, "<TotalSavings" & Count & "/>", TempVal)
+                        TempVal = VB6.Format(EtiValue(Surface, 7, Pass), "####0.00")
+                        Temp = Replace(Temp, "<TotalSavings" & Pass & "/>", TempVal)
                     End If
                 Next
 
@@ -583,7 +582,7 @@ ErrorHandler:
                     Temp = Replace(Temp, "<TemperatureUnits/>", " °C")
                     Temp = Replace(Temp, "<ThicknessUnits/>", " mm")
 
-                    If Thickness < 27 Then
+                    If Surface < 27 Then
                         Temp = Replace(Temp, "<HeatLossUnits/>", " W/m")
                     Else
                         Temp = Replace(Temp, "<HeatLossUnits/>", " W/m^2")
@@ -592,13 +591,13 @@ ErrorHandler:
                     Temp = Replace(Temp, "<SurfaceTempUnits/>", " °C")
                     Temp = Replace(Temp, "<PaybackUnits/>", " yr")
 
-                    If Thickness < 27 Then
+                    If Surface < 27 Then
                         Temp = Replace(Temp, "<AnnualCostUnits/>", " $/m/yr")
                     Else
                         Temp = Replace(Temp, "<AnnualCostUnits/>", " $/m^2/yr")
                     End If
 
-                    If Thickness < 27 Then
+                    If Surface < 27 Then
                         Temp = Replace(Temp, "<TotalSavingsUnits/>", " $/m/yr")
                     Else
                         Temp = Replace(Temp, "<TotalSavingsUnits/>", " $/m^2/yr")
@@ -607,7 +606,7 @@ ErrorHandler:
                     Temp = Replace(Temp, "<TemperatureUnits/>", " °F")
                     Temp = Replace(Temp, "<ThicknessUnits/>", " in")
 
-                    If Thickness < 27 Then
+                    If Surface < 27 Then
                         Temp = Replace(Temp, "<HeatLossUnits/>", " Btu/ft/hr")
                     Else
                         Temp = Replace(Temp, "<HeatLossUnits/>", " Btu/hr/ft^2")
@@ -616,13 +615,13 @@ ErrorHandler:
                     Temp = Replace(Temp, "<SurfaceTempUnits/>", " °F")
                     Temp = Replace(Temp, "<PaybackUnits/>", " yr")
 
-                    If Thickness < 27 Then
+                    If Surface < 27 Then
                         Temp = Replace(Temp, "<AnnualCostUnits/>", " $/ft/yr")
                     Else
                         Temp = Replace(Temp, "<AnnualCostUnits/>", " $/ft^2/yr")
                     End If
 
-                    If Thickness < 27 Then
+                    If Surface < 27 Then
                         Temp = Replace(Temp, "<TotalSavingsUnits/>", " $/ft/yr")
                     Else
                         Temp = Replace(Temp, "<TotalSavingsUnits/>", " $/ft^2/yr")
@@ -647,18 +646,18 @@ ErrorHandler:
     ''' <summary>
     ''' Appends one engineering page per included surface from EconomicEngineerTemplate.htm, with an
     ''' HTML table of the solved rows and the economic thickness. ActualSurfaceCount is raised
-    ''' before the selection test, so it equals Thickness.
+    ''' before the selection test, so it equals Surface.
     ''' </summary>
     Private Sub PrintEngineeringEconomic()
-        Dim Counter As Integer
+        Dim LowestCostRow As Integer
         On Error GoTo ErrorHandler
         Dim PageCount As Integer = 3
-        Dim Thickness As Integer
+        Dim Surface As Integer
         Dim ActualSurfaceCount As Integer = 0
 
-        For Thickness = 1 To 29
+        For Surface = 1 To 29
             ActualSurfaceCount = ActualSurfaceCount + 1
-            If mSelectedSurfaces(Thickness - 1) Or frmMain.optReportAllSurfaces.Checked Then
+            If mSelectedSurfaces(Surface - 1) Or frmMain.optReportAllSurfaces.Checked Then
                 frmProgress.ProgressBar1.Value = frmProgress.ProgressBar1.Value + 1
                 System.Windows.Forms.Application.DoEvents()
 
@@ -667,7 +666,7 @@ ErrorHandler:
                 Temp = ReportText.ReadToEnd()
                 ReportText.Close()
 
-                Dim SearchString As String
+                Dim ResultsTable As String
                 Dim HTML As String
                 Dim CompanyName As String
 
@@ -683,15 +682,15 @@ ErrorHandler:
                 CompanyName = Me.msPhoneNumber
                 Temp = Replace(Temp, "<PhoneNumber/>", CompanyName)
 
-                Temp = Replace(Temp, "<SurfaceNumber/>", Thickness)
+                Temp = Replace(Temp, "<SurfaceNumber/>", Surface)
 
-                Select Case Thickness
+                Select Case Surface
                     Case Is < 27
                         Temp = Replace(Temp, "<SurfaceGeometry/>", "Horizontal Cylinder")
                         If mbIsSI Then
-                            Temp = Replace(Temp, "<PipeSize/>", VB6.Format(InchesToMM(Me.msngPipeSize(Thickness)), "0") & " mm")
+                            Temp = Replace(Temp, "<PipeSize/>", VB6.Format(InchesToMM(Me.msngPipeSize(Surface)), "0") & " mm")
                         Else
-                            Temp = Replace(Temp, "<PipeSize/>", Me.msngPipeSize(Thickness) & " inches")
+                            Temp = Replace(Temp, "<PipeSize/>", Me.msngPipeSize(Surface) & " inches")
                         End If
                     Case 27
                         Temp = Replace(Temp, "<SurfaceGeometry/>", "Vertical Flat Surface")
@@ -709,7 +708,7 @@ ErrorHandler:
 
                 Temp = Replace(Temp, "<LaborRate/>", Me.msngLaborRate)
                 Temp = Replace(Temp, "<ProductivityFactor/>", Me.msngRegionalProductivityFactor)
-                Temp = Replace(Temp, "<ComplexityFactor/>", Me.msngComplexityCoefficient(Thickness))
+                Temp = Replace(Temp, "<ComplexityFactor/>", Me.msngComplexityCoefficient(Surface))
 
                 Temp = Replace(Temp, "<InsulationName/>", Me.mInsulationMaterial.Name)
 
@@ -731,7 +730,7 @@ ErrorHandler:
                     HTML = "<table border><tr><td align=""center""><font size=2>Insulation Thickness</font></td><td align=""center""><font size=2>Insulation Cost</font></td><td align=""center""><font size=2>Annualized Cost</font></td><td align=""center""><font size=2>Payback Period</font></td><td align=""center""><font size=2>Heat Loss</font></td><td align=""center""><font size=2>Surface Temp</font></td></tr>"
                     HTML = HTML & "<tr><td align=""center""><font size=2>mm</font></td>"
 
-                    If Thickness < 27 Then
+                    If Surface < 27 Then
                         HTML = HTML & "<td align=""center""><font size=2>$/m</font></td>"
                         HTML = HTML & "<td align=""center""><font size=2>$/m</font></td>"
                         HTML = HTML & "<td align=""center""><font size=2>Years</font></td>"
@@ -753,7 +752,7 @@ ErrorHandler:
                     HTML = "<table border><tr><td align=""center""><font size=2>Insulation Thickness</font></td><td align=""center""><font size=2>Insulation Cost</font></td><td align=""center""><font size=2>Annualized Cost</font></td><td align=""center""><font size=2>Payback Period</font></td><td align=""center""><font size=2>Heat Loss</font></td><td align=""center""><font size=2>Surface Temp</font></td></tr>"
                     HTML = HTML & "<tr><td align=""center""><font size=2>Inches</font></td>"
 
-                    If Thickness < 27 Then
+                    If Surface < 27 Then
                         HTML = HTML & "<td align=""center""><font size=2>$/ft</font></td>"
                         HTML = HTML & "<td align=""center""><font size=2>$/ft</font></td>"
                         HTML = HTML & "<td align=""center""><font size=2>Years</font></td>"
@@ -768,117 +767,117 @@ ErrorHandler:
                     HTML = HTML & "<td align=""center""><font size=2>°F</font></td></tr>"
                 End If
 
-                SearchString = HTML
+                ResultsTable = HTML
 
-                For Count = 0 To 18
+                For OptionRow = 0 To 18
                     ' Same row filter as Analyze: row 0 always, and rows with a catalog or user cost.
-                    If Count = 0 Or ((CostData.GetCostData(Thickness, Count).Thickness > 0) And ((CostData.GetCostData(Thickness, Count).Cost > 0) Or (CostData.GetCostData(Thickness, Count).UserCost > 0))) Then
-                        If Count = 0 Then
+                    If OptionRow = 0 Or ((CostData.GetCostData(Surface, OptionRow).Thickness > 0) And ((CostData.GetCostData(Surface, OptionRow).Cost > 0) Or (CostData.GetCostData(Surface, OptionRow).UserCost > 0))) Then
+                        If OptionRow = 0 Then
                             If Me.mbIsNew Then
                                 HTML = "<tr><td align=""center""><font size=2>Bare</font></td><td></td>"
                             Else
                                 HTML = "<tr><td align=""center""><font size=2>Do Nothing</font></td><td></td>"
                             End If
-                            SearchString = SearchString & HTML
+                            ResultsTable = ResultsTable & HTML
                         Else
                             ' Group labels span all six columns and sit before rows 7 and 13.
-                            If Count = 7 Then
-                                SearchString = SearchString & "<tr><td align=""center"" colspan=6><font size=2>Double Layer</font></td></tr>"
+                            If OptionRow = 7 Then
+                                ResultsTable = ResultsTable & "<tr><td align=""center"" colspan=6><font size=2>Double Layer</font></td></tr>"
                             End If
 
-                            If Count = 13 Then
-                                SearchString = SearchString & "<tr><td align=""center"" colspan=6><font size=2>Triple Layer</font></td></tr>"
+                            If OptionRow = 13 Then
+                                ResultsTable = ResultsTable & "<tr><td align=""center"" colspan=6><font size=2>Triple Layer</font></td></tr>"
                             End If
 
                             If mbIsSI Then
-                                HTML = VB6.Format(InchesToMM(CostData.data(Thickness, Count).Thickness), "0")
-                                SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                                If Thickness < 27 Then
-                                    If Not CostData.data(Thickness, Count).UserData Then
-                                        HTML = VB6.Format((CostData.GetCostData(Thickness, Count).Cost * Me.msngComplexityCoefficient(Thickness)) / FootToMeter(1), "0.00")
+                                HTML = VB6.Format(InchesToMM(CostData.data(Surface, OptionRow).Thickness), "0")
+                                ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                                If Surface < 27 Then
+                                    If Not CostData.data(Surface, OptionRow).UserData Then
+                                        HTML = VB6.Format((CostData.GetCostData(Surface, OptionRow).Cost * Me.msngComplexityCoefficient(Surface)) / FootToMeter(1), "0.00")
                                     Else
-                                        HTML = VB6.Format((CostData.GetCostData(Thickness, Count).UserCost * Me.msngComplexityCoefficient(Thickness)) / FootToMeter(1), "0.00")
+                                        HTML = VB6.Format((CostData.GetCostData(Surface, OptionRow).UserCost * Me.msngComplexityCoefficient(Surface)) / FootToMeter(1), "0.00")
                                     End If
                                 Else
-                                    If Not CostData.data(Thickness, Count).UserData Then
-                                        HTML = VB6.Format((CostData.GetCostData(Thickness, Count).Cost * Me.msngComplexityCoefficient(Thickness)) / SqftToSqm(1), "0.00")
+                                    If Not CostData.data(Surface, OptionRow).UserData Then
+                                        HTML = VB6.Format((CostData.GetCostData(Surface, OptionRow).Cost * Me.msngComplexityCoefficient(Surface)) / SqftToSqm(1), "0.00")
                                     Else
-                                        HTML = VB6.Format((CostData.GetCostData(Thickness, Count).UserCost * Me.msngComplexityCoefficient(Thickness)) / SqftToSqm(1), "0.00")
+                                        HTML = VB6.Format((CostData.GetCostData(Surface, OptionRow).UserCost * Me.msngComplexityCoefficient(Surface)) / SqftToSqm(1), "0.00")
                                     End If
                                 End If
-                                SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                                ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
                             Else
-                                HTML = VB6.Format(CostData.GetCostData(Thickness, Count).Thickness, "0.0")
-                                SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                                If Not CostData.data(Thickness, Count).UserData Then
-                                    HTML = VB6.Format(CostData.GetCostData(Thickness, Count).Cost * Me.msngComplexityCoefficient(Thickness), "0.00")
+                                HTML = VB6.Format(CostData.GetCostData(Surface, OptionRow).Thickness, "0.0")
+                                ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                                If Not CostData.data(Surface, OptionRow).UserData Then
+                                    HTML = VB6.Format(CostData.GetCostData(Surface, OptionRow).Cost * Me.msngComplexityCoefficient(Surface), "0.00")
                                 Else
-                                    HTML = VB6.Format(CostData.GetCostData(Thickness, Count).UserCost * Me.msngComplexityCoefficient(Thickness), "0.00")
+                                    HTML = VB6.Format(CostData.GetCostData(Surface, OptionRow).UserCost * Me.msngComplexityCoefficient(Surface), "0.00")
                                 End If
-                                SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                                ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
                             End If
                         End If
 
                         If mbIsSI Then
-                            HTML = VB6.Format(Me.Acst(ActualSurfaceCount, Count) / IIf(Thickness < 27, FootToMeter(1), SqftToSqm(1)), "0.00")
-                            SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                            HTML = VB6.Format(Me.Pbpa(ActualSurfaceCount, Count), "0.00")
-                            SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                            HTML = VB6.Format(BTUtoJ(Math.Abs(Me.Q(ActualSurfaceCount, Count))) / IIf(Thickness < 27, FootToMeter(1), 1000 * SqftToSqm(1)), "0")
-                            SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                            HTML = VB6.Format(FToC(Me.TS(ActualSurfaceCount, Count)), "0")
-                            SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                            SearchString = SearchString & "</tr>"
+                            HTML = VB6.Format(Me.Acst(ActualSurfaceCount, OptionRow) / IIf(Surface < 27, FootToMeter(1), SqftToSqm(1)), "0.00")
+                            ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            HTML = VB6.Format(Me.Pbpa(ActualSurfaceCount, OptionRow), "0.00")
+                            ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            HTML = VB6.Format(BTUtoJ(Math.Abs(Me.Q(ActualSurfaceCount, OptionRow))) / IIf(Surface < 27, FootToMeter(1), 1000 * SqftToSqm(1)), "0")
+                            ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            HTML = VB6.Format(FToC(Me.TS(ActualSurfaceCount, OptionRow)), "0")
+                            ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            ResultsTable = ResultsTable & "</tr>"
                         Else
-                            HTML = VB6.Format(Me.Acst(ActualSurfaceCount, Count), "0.00")
-                            SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                            HTML = VB6.Format(Me.Pbpa(ActualSurfaceCount, Count), "0.00")
-                            SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                            HTML = VB6.Format(Math.Abs(Me.Q(ActualSurfaceCount, Count)), "0")
-                            SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                            HTML = VB6.Format(Me.TS(ActualSurfaceCount, Count), "0")
-                            SearchString = SearchString & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                            SearchString = SearchString & "</tr>"
+                            HTML = VB6.Format(Me.Acst(ActualSurfaceCount, OptionRow), "0.00")
+                            ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            HTML = VB6.Format(Me.Pbpa(ActualSurfaceCount, OptionRow), "0.00")
+                            ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            HTML = VB6.Format(Math.Abs(Me.Q(ActualSurfaceCount, OptionRow)), "0")
+                            ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            HTML = VB6.Format(Me.TS(ActualSurfaceCount, OptionRow), "0")
+                            ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
+                            ResultsTable = ResultsTable & "</tr>"
                         End If
                     End If
                 Next
 
-                SearchString = SearchString & "</table>"
+                ResultsTable = ResultsTable & "</table>"
 
-                Temp = Replace(Temp, "<ResultsTable/>", SearchString & vbCr)
+                Temp = Replace(Temp, "<ResultsTable/>", ResultsTable & vbCr)
 
-                ' Counter receives the lowest-cost row. Rows under 7 are single layer, 7 to 12
+                ' LowestCostRow receives the lowest-cost row. Rows under 7 are single layer, 7 to 12
                 ' double and 13 up triple, matching the table's group labels. The thickness shown
                 ' is EtiValue pass 1, which Analyze took from the same choice.
-                Call Me.Etival(ActualSurfaceCount, Counter)
+                Call Me.Etival(ActualSurfaceCount, LowestCostRow)
                 If mbIsSI Then
-                    If Counter < 7 Then
-                        HTML = "single layer " & VB6.Format(InchesToMM(Me.EtiValue(Thickness, 1, 1)), "0") & " mm"
-                    ElseIf Counter < 13 Then
-                        HTML = "double layer " & VB6.Format(InchesToMM(Me.EtiValue(Thickness, 1, 1)), "0") & " mm"
+                    If LowestCostRow < 7 Then
+                        HTML = "single layer " & VB6.Format(InchesToMM(Me.EtiValue(Surface, 1, 1)), "0") & " mm"
+                    ElseIf LowestCostRow < 13 Then
+                        HTML = "double layer " & VB6.Format(InchesToMM(Me.EtiValue(Surface, 1, 1)), "0") & " mm"
                     Else
-                        HTML = "triple layer " & VB6.Format(InchesToMM(Me.EtiValue(Thickness, 1, 1)), "0") & " mm"
+                        HTML = "triple layer " & VB6.Format(InchesToMM(Me.EtiValue(Surface, 1, 1)), "0") & " mm"
                     End If
 
-                    If Thickness < 27 Then
+                    If Surface < 27 Then
                         ' Savings come from EtiValue field 7, pass 1.
-                        Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Thickness, 7, 1) / FootToMeter(1), "0.00") & " $/m/yr")
+                        Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Surface, 7, 1) / FootToMeter(1), "0.00") & " $/m/yr")
                     Else
-                        Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Thickness, 7, 1) / SqftToSqm(1), "0.00") & " $/sqm/yr")
+                        Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Surface, 7, 1) / SqftToSqm(1), "0.00") & " $/sqm/yr")
                     End If
                 Else
-                    If Counter < 7 Then
-                        HTML = "single layer " & VB6.Format(Me.EtiValue(Thickness, 1, 1), "0.00") & " inches"
-                    ElseIf Counter < 13 Then
-                        HTML = "double layer " & VB6.Format(Me.EtiValue(Thickness, 1, 1), "0.0") & " inches"
+                    If LowestCostRow < 7 Then
+                        HTML = "single layer " & VB6.Format(Me.EtiValue(Surface, 1, 1), "0.00") & " inches"
+                    ElseIf LowestCostRow < 13 Then
+                        HTML = "double layer " & VB6.Format(Me.EtiValue(Surface, 1, 1), "0.0") & " inches"
                     Else
-                        HTML = "triple layer " & VB6.Format(Me.EtiValue(Thickness, 1, 1), "0.0") & " inches"
+                        HTML = "triple layer " & VB6.Format(Me.EtiValue(Surface, 1, 1), "0.0") & " inches"
                     End If
 
-                    If Thickness < 27 Then
-                        Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Thickness, 7, 1), "0.00") & " $/lnft/yr")
+                    If Surface < 27 Then
+                        Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Surface, 7, 1), "0.00") & " $/lnft/yr")
                     Else
-                        Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Thickness, 7, 1), "0.00") & " $/sqft/yr")
+                        Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Surface, 7, 1), "0.00") & " $/sqft/yr")
                     End If
                 End If
 
