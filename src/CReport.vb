@@ -129,7 +129,6 @@ Friend Class CReport
     ''' heat flow reduction. Pass runs 1 to 6 for non-engineering reports and is 1 otherwise.
     ''' </summary>
     Private EtiValue(30, 10, 7) As Single
-    Private TempReport As String
     Private FinalReport As String
     Private mMainForm As Ralmetor.frmMain
     Private mlTotalSurfaceCount As Integer
@@ -437,9 +436,6 @@ ErrorHandler:
         Dim Temp As String
         Dim TempVal As String
         Dim ReportText As System.IO.StreamReader
-        Dim tmpReportTemplate As String
-        Dim tmpSearchString As String
-        Dim tmpCompanyName As String
 
         For Surface = 1 To 29
             If mSelectedSurfaces(Surface - 1) Or Me.mMainForm.optReportAllSurfaces.Checked Then
@@ -453,22 +449,10 @@ ErrorHandler:
                 Temp = Temp & ReportText.ReadToEnd()
                 ReportText.Close()
 
-                tmpReportTemplate = Me.TempReport
-                tmpSearchString = "<CompanyName/>"
-                tmpCompanyName = Me.msCompanyName
-                Temp = Replace(Temp, tmpSearchString, tmpCompanyName)
-
-                tmpSearchString = "<Address/>"
-                tmpCompanyName = Me.msAddress
-                Temp = Replace(Temp, tmpSearchString, tmpCompanyName)
-
-                tmpSearchString = "<CityStateZip/>"
-                tmpCompanyName = Me.msCityStateZip
-                Temp = Replace(Temp, tmpSearchString, tmpCompanyName)
-
-                tmpSearchString = "<PhoneNumber/>"
-                tmpCompanyName = Me.msPhoneNumber
-                Temp = Replace(Temp, tmpSearchString, tmpCompanyName)
+                Temp = Replace(Temp, "<CompanyName/>", Me.msCompanyName)
+                Temp = Replace(Temp, "<Address/>", Me.msAddress)
+                Temp = Replace(Temp, "<CityStateZip/>", Me.msCityStateZip)
+                Temp = Replace(Temp, "<PhoneNumber/>", Me.msPhoneNumber)
 
                 Temp = Replace(Temp, "<SurfaceNumber/>", Surface)
 
@@ -629,7 +613,6 @@ ErrorHandler:
                 End If
 
                 Temp = Replace(Temp, "<PageNumber/>", PageCount)
-                tmpReportTemplate = Nothing
                 PageCount = PageCount + 1
 
                 FinalReport = FinalReport & Temp
@@ -668,19 +651,11 @@ ErrorHandler:
 
                 Dim ResultsTable As String
                 Dim HTML As String
-                Dim CompanyName As String
 
-                CompanyName = Me.msCompanyName
-                Temp = Replace(Temp, "<CompanyName/>", CompanyName)
-
-                CompanyName = Me.msAddress
-                Temp = Replace(Temp, "<Address/>", CompanyName)
-
-                CompanyName = Me.msCityStateZip
-                Temp = Replace(Temp, "<CityStateZip/>", CompanyName)
-
-                CompanyName = Me.msPhoneNumber
-                Temp = Replace(Temp, "<PhoneNumber/>", CompanyName)
+                Temp = Replace(Temp, "<CompanyName/>", Me.msCompanyName)
+                Temp = Replace(Temp, "<Address/>", Me.msAddress)
+                Temp = Replace(Temp, "<CityStateZip/>", Me.msCityStateZip)
+                Temp = Replace(Temp, "<PhoneNumber/>", Me.msPhoneNumber)
 
                 Temp = Replace(Temp, "<SurfaceNumber/>", Surface)
 
@@ -913,7 +888,6 @@ ErrorHandler:
         Dim HTML As String
         Dim CompanyName As String
         Dim tempPollutant As CPollutant
-        Dim TempC As String
 
         For Thickness = 1 To 29
             If mSelectedSurfaces(Thickness - 1) Or frmMain.optReportAllSurfaces.Checked Then
@@ -922,8 +896,6 @@ ErrorHandler:
 
                 ReportText = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\EnvironmentalEngineerTemplate.htm")
                 Temp = ReportText.ReadToEnd()
-
-                TempC = Me.TempReport
 
                 CompanyName = Me.msCompanyName
                 ' Centres text within 80 characters using (80 − length) / 2 spaces, rounded to
@@ -1069,7 +1041,6 @@ ErrorHandler:
 
                 Temp = Replace(Temp, "<PollutionData/>", EnvironmentalStr & vbCr)
                 Temp = Replace(Temp, "<PageNumber/>", PageCount)
-                TempC = Nothing
                 PageCount = PageCount + 1
 
                 FinalReport = FinalReport & Temp
@@ -1096,21 +1067,10 @@ ErrorHandler:
         GeneralEconomicReport = ReportText.ReadToEnd()
         ReportText.Close()
 
-        Dim SearchString As String
-
-        Dim TempC As String = Me.TempReport
-
-        SearchString = Me.msCompanyName
-        GeneralEconomicReport = Replace(GeneralEconomicReport, "<CompanyName/>", SearchString)
-
-        SearchString = Me.msAddress
-        GeneralEconomicReport = Replace(GeneralEconomicReport, "<Address/>", SearchString)
-
-        SearchString = Me.msCityStateZip
-        GeneralEconomicReport = Replace(GeneralEconomicReport, "<CityStateZip/>", SearchString)
-
-        SearchString = Me.msPhoneNumber
-        GeneralEconomicReport = Replace(GeneralEconomicReport, "<PhoneNumber/>", SearchString)
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<CompanyName/>", Me.msCompanyName)
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<Address/>", Me.msAddress)
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<CityStateZip/>", Me.msCityStateZip)
+        GeneralEconomicReport = Replace(GeneralEconomicReport, "<PhoneNumber/>", Me.msPhoneNumber)
 
 
         GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelName/>", Me.mFuel.Name)
@@ -1205,8 +1165,6 @@ ErrorHandler:
         ' The report date is today's date, while <Date/> takes msDate as entered.
         GeneralEconomicReport = Replace(GeneralEconomicReport, "<ReportDate/>", VB6.Format(Now(), "mm/dd/yyyy"))
 
-        TempC = Nothing
-
         FinalReport = FinalReport + GeneralEconomicReport
 
         Exit Sub
@@ -1225,32 +1183,23 @@ ErrorHandler:
         Dim HTML As String = ReportText.ReadToEnd()
         ReportText.Close()
 
-        Dim SearchData As String
-        Dim TempC As String = Me.TempReport
-
         'OUTPUT COMPANY
-        SearchData = Me.msCompanyName
-        HTML = Replace(HTML, "<CompanyName/>", SearchData)
+        HTML = Replace(HTML, "<CompanyName/>", Me.msCompanyName)
 
         'OUTPUT ADDRESS
-        SearchData = Me.msAddress
-        HTML = Replace(HTML, "<Address/>", SearchData)
+        HTML = Replace(HTML, "<Address/>", Me.msAddress)
 
         'OUTPUT CITYSTATEZIP
-        SearchData = Me.msCityStateZip
-        HTML = Replace(HTML, "<CityStateZip/>", SearchData)
+        HTML = Replace(HTML, "<CityStateZip/>", Me.msCityStateZip)
 
         'OUTPUT PHONE NUMBER
-        SearchData = Me.msPhoneNumber
-        HTML = Replace(HTML, "<PhoneNumber/>", SearchData)
+        HTML = Replace(HTML, "<PhoneNumber/>", Me.msPhoneNumber)
 
         'OUTPUT ITEM ID
         HTML = Replace(HTML, "<ItemID/>", Me.msItemID)
 
         'OUTPUT ITEM DESCRIPTION
         HTML = Replace(HTML, "<ItemDescription/>", Me.msItemDescription)
-
-        TempC = Nothing
 
         Me.FinalReport = HTML
 
