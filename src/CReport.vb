@@ -1081,29 +1081,29 @@ ErrorHandler:
             ' converted.
             Select Case Me.mFuel.ID
                 Case 1
-                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(CSng(Me.msngFuelPrice) / 1000 / cufttom3(1), "0.00"))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(Me.msngFuelPrice / 1000 / cufttom3(1), "0.00"))
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelCostUnits/>", "$/m^3")
-                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(CSng(msngFuelHeatingValue)) / (cufttom3(1))))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(msngFuelHeatingValue) / (cufttom3(1))))
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTUUnits/>", "J/m^3")
                 Case 2
-                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(CSng(Me.msngFuelPrice) / GallonsToLiters(1), "0.00"))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(Me.msngFuelPrice / GallonsToLiters(1), "0.00"))
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelCostUnits/>", "$/l")
-                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(CSng(msngFuelHeatingValue)) / GallonsToLiters(1)))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(msngFuelHeatingValue) / GallonsToLiters(1)))
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTUUnits/>", "J/l")
                 Case 3
-                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(CSng(Me.msngFuelPrice) / GallonsToLiters(1), "0.00"))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(Me.msngFuelPrice / GallonsToLiters(1), "0.00"))
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelCostUnits/>", "$/l")
-                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(CSng(msngFuelHeatingValue)) / GallonsToLiters(1)))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(msngFuelHeatingValue) / GallonsToLiters(1)))
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTUUnits/>", "J/l")
                 Case 4
-                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(CSng(Me.msngFuelPrice) / TonToTonne(1), "0.00"))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(Me.msngFuelPrice / TonToTonne(1), "0.00"))
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelCostUnits/>", "$/tonne")
-                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(CSng(msngFuelHeatingValue)) * 2000 / (TonToTonne(1))))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(msngFuelHeatingValue) * 2000 / (TonToTonne(1))))
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTUUnits/>", "J/tonne")
                 Case 5
-                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(CSng(Me.msngFuelPrice), "0.00"))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelPrice/>", VB6.Format(Me.msngFuelPrice, "0.00"))
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelCostUnits/>", "$/kwh")
-                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(CSng(msngFuelHeatingValue))))
+                    GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTU/>", Round2(BTUtoJ(msngFuelHeatingValue)))
                     GeneralEconomicReport = Replace(GeneralEconomicReport, "<FuelBTUUnits/>", "J/kwh")
             End Select
 
@@ -1962,8 +1962,6 @@ ErrorHandler:
     ''' TermD and TermE carry the makeup-water escalation for cold surfaces.
     ''' </summary>
     Private Sub Acost(ByRef Qs As Single, ByRef Ci As Single, ByRef A As Single, ByRef TermB As Single, ByRef TermC As Single, ByRef TermD As Single, ByRef TermE As Single)
-        System.Diagnostics.Debug.Assert(True, "")
-
         Dim PB As Single
         Dim PA As Single
         Dim Term3 As Single
@@ -2216,7 +2214,7 @@ ErrorHandler:
     ''' <summary>
     ''' Defaults for a new report: no surface selected, report saved, FEA costs, hot surface, new installation.
     ''' </summary>
-    Private Sub Class_Initialize_Renamed()
+    Private Sub Class_Initialize()
         Dim Count As Short
 
         For Count = 0 To 28
@@ -2231,6 +2229,6 @@ ErrorHandler:
 
     Public Sub New()
         MyBase.New()
-        Class_Initialize_Renamed()
+        Class_Initialize()
     End Sub
 End Class
