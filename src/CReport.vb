@@ -1440,17 +1440,13 @@ ErrorHandler:
         Dim Dpp As Single
         Dim U As Single
         Dim Spd As Single
-        Dim Counter As Integer
-        Dim Num As Integer
-        Dim ThermalEff As Single
-        Dim Count2 As Integer
-        Dim Counter3 As Integer
-        Dim Count3 As Integer
-        Dim Count As Integer
-        Dim Index2 As Integer
-        Dim Acst3 As Single
+        Dim LowestCostRow As Integer
+        Dim Surface As Integer
+        Dim Pass As Integer
+        Dim OptionRow As Integer
+        Dim PassCount As Integer
+        Dim RowQ As Single
         Dim Counter5 As Integer
-        Dim Counter6 As Integer
         Dim Counter7 As Integer
 
         ' Percent inputs become fractions, e.g. a 7 % interest rate gives Irf = 0.07. Acost and
@@ -1472,57 +1468,50 @@ ErrorHandler:
         Call Me.UnitFuelCost()
 
         If Not Me.mbIsHotSurface Then
-            ThermalEff = DewPoint()
+            Call DewPoint()
         End If
 
         ' Non-engineering reports fill six passes per surface, one per column of the economic
         ' page. Engineering reports need only the first.
         If Not Me.mbIsEngineeringReport Then
-            Index2 = 6
+            PassCount = 6
         Else
-            Index2 = 1
+            PassCount = 1
         End If
 
-        Num = 0
         ' The investment rate is divided by one million; e.g. 500 becomes 0.0005.
         Spd = Me.msngInvestmentRate / 1000 / 1000
 
-        Count2 = 0
-        For Counter3 = 1 To 29
-            ' Count2 runs in step with Counter3, so both equal the surface number. Count2 indexes
-            ' the result arrays and the cost data. Counter3 indexes the selection, the pipes and
-            ' the coefficients.
-            Count2 = Count2 + 1
-            If mSelectedSurfaces(Counter3 - 1) Or frmMain.optReportAllSurfaces.Checked Then
+        For Surface = 1 To 29
+            If mSelectedSurfaces(Surface - 1) Or frmMain.optReportAllSurfaces.Checked Then
                 frmProgress.ProgressBar1.Value = frmProgress.ProgressBar1.Value + 1
                 System.Windows.Forms.Application.DoEvents()
 
                 ' Only surfaces 1 to 26 have a pipe entry. In SI the metric size is converted so
                 ' that msngPipeSize always holds inches.
-                If Counter3 < 27 Then
+                If Surface < 27 Then
                     If mbIsSI Then
-                        Me.msngPipeSize(Counter3) = MMToInches(CStr(Me.mcolPipes.Item(Counter3).USMetric))
+                        Me.msngPipeSize(Surface) = MMToInches(CStr(Me.mcolPipes.Item(Surface).USMetric))
                     Else
-                        Me.msngPipeSize(Counter3) = Me.mcolPipes.Item(Counter3).USNPS
+                        Me.msngPipeSize(Surface) = Me.mcolPipes.Item(Surface).USNPS
                     End If
                 End If
 
                 ' Complex must run before the cost lines below read msngComplexityCoefficient for
                 ' this surface.
-                Call Complex(Counter3)
+                Call Complex(Surface)
 
-                Num = Num + 1
-                If Counter3 < 27 Then
-                    mHeatLossCalculator.Pipe = Me.mcolPipes.Item(Counter3)
+                If Surface < 27 Then
+                    mHeatLossCalculator.Pipe = Me.mcolPipes.Item(Surface)
                 End If
 
-                For Count3 = 1 To Index2
+                For Pass = 1 To PassCount
                     With mHeatLossCalculator
                         ' Pass n solves at the temperature of the economic page's column n.
                         If Me.mbIsEngineeringReport Then
                             .ProcessTemp = Me.msngProcessTemperature
                         Else
-                            .ProcessTemp = Me.msngStartingTemp + ((Count3 - 1) * Me.msngTempIncrement)
+                            .ProcessTemp = Me.msngStartingTemp + ((Pass - 1) * Me.msngTempIncrement)
                         End If
                         .AmbientTemp = Me.msngAverageTemp
                         .WindSpeed = Me.msngAverageWindSpeed
@@ -1531,12 +1520,12 @@ ErrorHandler:
                         .BaseMetal = mBaseMetal
                     End With
 
-                    For Count = 0 To 18
+                    For OptionRow = 0 To 18
                         ' Row 0 is always solved, as the uninsulated case. Other rows are solved
                         ' only with a positive thickness and a positive catalog or user cost. For
                         ' the rest, Q, Acst, Pbpa and Pvhs are zeroed so that values from an
                         ' earlier run are not read.
-                        If Count = 0 Or ((CostData.data(Count2, Count).Thickness > 0) And ((CostData.data(Count2, Count).Cost > 0) Or (CostData.data(Count2, Count).UserCost > 0))) Then
+                        If OptionRow = 0 Or ((CostData.data(Surface, OptionRow).Thickness > 0) And ((CostData.data(Surface, OptionRow).Cost > 0) Or (CostData.data(Surface, OptionRow).UserCost > 0))) Then
 
                             ' Empties the layer list. The loop bound is read once, so removing
                             ' item 1 that many times removes every layer.
@@ -1545,11 +1534,10 @@ ErrorHandler:
                             Next
 
                             'Surface Geometry
-                            Counter6 = Counter3
                             ' Geometry IDs 1, 5, 6 and 7 serve pipes, the vertical flat surface,
                             ' the top and the bottom. If no entry has the ID, the geometry from
                             ' the previous solve stays in place.
-                            If Counter6 < 27 Then
+                            If Surface < 27 Then
                                 For Counter7 = 1 To Me.mcolSurfaceGeometries.Count
                                     If Me.mcolSurfaceGeometries.Item(Counter7).ID = 1 Then
                                         mHeatLossCalculator.SurfaceGeometry = Me.mcolSurfaceGeometries.Item(Counter7)
@@ -1557,7 +1545,7 @@ ErrorHandler:
                                     End If
                                 Next
 
-                            ElseIf Counter6 = 27 Then
+                            ElseIf Surface = 27 Then
 
                                 For Counter7 = 1 To Me.mcolSurfaceGeometries.Count
                                     If Me.mcolSurfaceGeometries.Item(Counter7).ID = 5 Then
@@ -1566,7 +1554,7 @@ ErrorHandler:
                                     End If
                                 Next
 
-                            ElseIf Counter6 = 28 Then
+                            ElseIf Surface = 28 Then
 
                                 For Counter7 = 1 To Me.mcolSurfaceGeometries.Count
                                     If Me.mcolSurfaceGeometries.Item(Counter7).ID = 6 Then
@@ -1575,7 +1563,7 @@ ErrorHandler:
                                     End If
                                 Next
 
-                            ElseIf Counter6 = 29 Then
+                            ElseIf Surface = 29 Then
                                 For Counter7 = 1 To Me.mcolSurfaceGeometries.Count
                                     If Me.mcolSurfaceGeometries.Item(Counter7).ID = 7 Then
                                         mHeatLossCalculator.SurfaceGeometry = Me.mcolSurfaceGeometries.Item(Counter7)
@@ -1594,20 +1582,20 @@ ErrorHandler:
                             ' outer diameter come from the catalog thickness through mParent; the
                             ' catalog diameter holds for a single layer only.
                             If Not Me.mbIsNew Then
-                                If Count <> 0 Then
+                                If OptionRow <> 0 Then
                                     With mHeatLossCalculator
                                         .InsulationLayers.Add(Me.mExistingInsulationMaterial)
                                         .InsulationLayers.Item(1).Thickness = Me.msngExistingInsulationThickness
                                         .InsulationLayers.Add(Me.mInsulationMaterial)
-                                        .InsulationLayers.Item(2).Thickness = Me.mParent.GetInsulationThickness(.SurfaceGeometry.ID, .InsulationLayers.Item(2).Name, CostData.data(Count2, Count).Thickness, modApplication.mcApplication.SystemUnits, .Pipe, Nothing)
+                                        .InsulationLayers.Item(2).Thickness = Me.mParent.GetInsulationThickness(.SurfaceGeometry.ID, .InsulationLayers.Item(2).Name, CostData.data(Surface, OptionRow).Thickness, modApplication.mcApplication.SystemUnits, .Pipe, Nothing)
                                     End With
                                 End If
                             Else
-                                If Count <> 0 Then
+                                If OptionRow <> 0 Then
                                     With mHeatLossCalculator
                                         .InsulationLayers.Add(Me.mInsulationMaterial)
-                                        .InsulationLayers.Item(1).Thickness = Me.mParent.GetInsulationThickness(.SurfaceGeometry.ID, .InsulationLayers.Item(1).Name, CostData.data(Count2, Count).Thickness, modApplication.mcApplication.SystemUnits, .Pipe, Nothing)
-                                        .InsulationOD = Me.mParent.GetInsulationOD(.SurfaceGeometry.ID, .InsulationLayers.Item(1).Name, CostData.data(Count2, Count).Thickness, .Pipe, Nothing)
+                                        .InsulationLayers.Item(1).Thickness = Me.mParent.GetInsulationThickness(.SurfaceGeometry.ID, .InsulationLayers.Item(1).Name, CostData.data(Surface, OptionRow).Thickness, modApplication.mcApplication.SystemUnits, .Pipe, Nothing)
+                                        .InsulationOD = Me.mParent.GetInsulationOD(.SurfaceGeometry.ID, .InsulationLayers.Item(1).Name, CostData.data(Surface, OptionRow).Thickness, .Pipe, Nothing)
                                     End With
                                 End If
                             End If
@@ -1615,47 +1603,47 @@ ErrorHandler:
 
                             ' TS keeps the outermost surface temperature: the base metal for row
                             ' 0, otherwise the last layer.
-                            Q(Count2, Count) = mHeatLossCalculator.UnitHeatFlow
-                            If Count = 0 Then
-                                TS(Count2, Count) = mHeatLossCalculator.BaseMetal.OutsideTemp
+                            Q(Surface, OptionRow) = mHeatLossCalculator.UnitHeatFlow
+                            If OptionRow = 0 Then
+                                TS(Surface, OptionRow) = mHeatLossCalculator.BaseMetal.OutsideTemp
                             Else
-                                TS(Count2, Count) = mHeatLossCalculator.InsulationLayers.Item(mHeatLossCalculator.InsulationLayers.Count).OutsideTemp
+                                TS(Surface, OptionRow) = mHeatLossCalculator.InsulationLayers.Item(mHeatLossCalculator.InsulationLayers.Count).OutsideTemp
                             End If
 
-                            Acst3 = Q(Count2, Count)
+                            RowQ = Q(Surface, OptionRow)
 
-                            If Not CostData.data(Count2, Count).UserData Then
-                                InsulationCost = CostData.data(Count2, Count).Cost * Me.msngComplexityCoefficient(Counter3)
+                            If Not CostData.data(Surface, OptionRow).UserData Then
+                                InsulationCost = CostData.data(Surface, OptionRow).Cost * Me.msngComplexityCoefficient(Surface)
                             Else
-                                InsulationCost = CostData.data(Count2, Count).UserCost * Me.msngComplexityCoefficient(Counter3)
+                                InsulationCost = CostData.data(Surface, OptionRow).UserCost * Me.msngComplexityCoefficient(Surface)
                             End If
                             ' Acost receives the magnitude of the heat flow, so heat gain on a
                             ' cold surface is costed like heat loss. TermB and TermC come back
                             ' from this call and are reused for U below, so Acost must come first.
-                            Me.Acost(Math.Abs(Acst3), InsulationCost, Acst1, TermB, TermC, TermD, TermE)
+                            Me.Acost(Math.Abs(RowQ), InsulationCost, Acst1, TermB, TermC, TermD, TermE)
 
                             ' Stored as a positive value rounded to cents. Etival ignores zero
                             ' entries, so a cost that rounds to 0.00 drops the row from the
                             ' choice.
-                            Me.Acst(Count2, Count) = Math.Round(Math.Abs(Acst1), 2)
+                            Me.Acst(Surface, OptionRow) = Math.Round(Math.Abs(Acst1), 2)
 
                             ' RefQ and PB hold the reference row. They start as the bare row at
                             ' zero cost. Each later row whose thickness does not exceed
                             ' msngReferenceThickness then replaces them, so the last such row
                             ' visited becomes the reference.
-                            If Count = 0 Then
+                            If OptionRow = 0 Then
                                 AnnCst = 0
                                 PB = 0
-                                RefQ = Q(Count2, 0)
+                                RefQ = Q(Surface, 0)
                             Else
                                 ' A zero coefficient is replaced by 1 from here on.
-                                If Me.msngComplexityCoefficient(Counter3) = 0 Then
-                                    Me.msngComplexityCoefficient(Counter3) = 1
+                                If Me.msngComplexityCoefficient(Surface) = 0 Then
+                                    Me.msngComplexityCoefficient(Surface) = 1
                                 End If
-                                If Not CostData.data(Count2, Count).UserData Then
-                                    AnnCst = CostData.data(Count2, Count).Cost * Me.msngComplexityCoefficient(Counter3)
+                                If Not CostData.data(Surface, OptionRow).UserData Then
+                                    AnnCst = CostData.data(Surface, OptionRow).Cost * Me.msngComplexityCoefficient(Surface)
                                 Else
-                                    AnnCst = CostData.data(Count2, Count).UserCost * Me.msngComplexityCoefficient(Counter3)
+                                    AnnCst = CostData.data(Surface, OptionRow).UserCost * Me.msngComplexityCoefficient(Surface)
                                 End If
                             End If
 
@@ -1666,45 +1654,45 @@ ErrorHandler:
                             ' 0.5, 1.0 and 1.5 in, the 1.5 in row is compared with the 1.0 in row.
                             ' The first two keep a payback of 0. Pvhs is set only for these
                             ' thicker rows.
-                            If Count > 0 And CostData.data(Count2, Count).Thickness > Me.msngReferenceThickness Then
-                                Me.GetDpp(RefQ, PB, AnnCst, Acst3, Dpp, NonCnv)
+                            If OptionRow > 0 And CostData.data(Surface, OptionRow).Thickness > Me.msngReferenceThickness Then
+                                Me.GetDpp(RefQ, PB, AnnCst, RowQ, Dpp, NonCnv)
                                 U = Spd + Ufc * Me.msngOperatingHours / (Me.msngFuelEfficiency / 100) * TermB * TermC * (Ppmf * (1 - Eitrf) - Eitrf + 1)
-                                Me.Pvhs(Count2, Count) = Math.Abs(U * (RefQ - Acst3))
+                                Me.Pvhs(Surface, OptionRow) = Math.Abs(U * (RefQ - RowQ))
                             End If
 
-                            Me.Pbpa(Count2, Count) = Dpp
+                            Me.Pbpa(Surface, OptionRow) = Dpp
 
                             ' The reference is updated after the payback step, so a row never
                             ' serves as its own reference.
-                            If Count > 0 And CostData.data(Count2, Count).Thickness <= Me.msngReferenceThickness Then
+                            If OptionRow > 0 And CostData.data(Surface, OptionRow).Thickness <= Me.msngReferenceThickness Then
                                 PB = AnnCst
-                                RefQ = Acst3
+                                RefQ = RowQ
                             End If
                         Else
-                            Me.Q(Count2, Count) = 0
-                            Me.Acst(Count2, Count) = 0
-                            Me.Pbpa(Count2, Count) = 0
-                            Me.Pvhs(Count2, Count) = 0
+                            Me.Q(Surface, OptionRow) = 0
+                            Me.Acst(Surface, OptionRow) = 0
+                            Me.Pbpa(Surface, OptionRow) = 0
+                            Me.Pvhs(Surface, OptionRow) = 0
                         End If
                     Next
-                    ' Etival returns in Counter the row with the lowest positive annualized cost.
-                    ' That row's values fill this pass of EtiValue.
-                    Call Me.Etival(Count2, Counter)
-                    Me.EtiValue(Counter3, 1, Count3) = CostData.data(Count2, Counter).Thickness
-                    Me.EtiValue(Counter3, 2, Count3) = Me.Q(Count2, Counter)
+                    ' Etival returns in LowestCostRow the row with the lowest positive annualized
+                    ' cost. That row's values fill this pass of EtiValue.
+                    Call Me.Etival(Surface, LowestCostRow)
+                    Me.EtiValue(Surface, 1, Pass) = CostData.data(Surface, LowestCostRow).Thickness
+                    Me.EtiValue(Surface, 2, Pass) = Me.Q(Surface, LowestCostRow)
                     ' On a cold surface whose outer surface ends warmer than ambient, the heat
                     ' flow is stored negated.
-                    If Not Me.mbIsHotSurface And Me.TS(Count2, Counter) > Me.msngAverageTemp Then
-                        Me.EtiValue(Counter3, 2, Count3) = -1 * Me.EtiValue(Counter3, 2, Count3)
+                    If Not Me.mbIsHotSurface And Me.TS(Surface, LowestCostRow) > Me.msngAverageTemp Then
+                        Me.EtiValue(Surface, 2, Pass) = -1 * Me.EtiValue(Surface, 2, Pass)
                     End If
-                    Me.EtiValue(Counter3, 3, Count3) = Me.TS(Count2, Counter)
-                    Me.EtiValue(Counter3, 4, Count3) = Me.Pbpa(Count2, Counter)
-                    Me.EtiValue(Counter3, 5, Count3) = Me.Acst(Count2, Counter)
-                    Me.EtiValue(Counter3, 6, Count3) = Me.Pvhs(Count2, Counter)
+                    Me.EtiValue(Surface, 3, Pass) = Me.TS(Surface, LowestCostRow)
+                    Me.EtiValue(Surface, 4, Pass) = Me.Pbpa(Surface, LowestCostRow)
+                    Me.EtiValue(Surface, 5, Pass) = Me.Acst(Surface, LowestCostRow)
+                    Me.EtiValue(Surface, 6, Pass) = Me.Pvhs(Surface, LowestCostRow)
                     ' Savings is the bare row's annualized cost minus the chosen row's; e.g. 12.40
                     ' − 7.15 = 5.25 per unit per year.
-                    Me.EtiValue(Counter3, 7, Count3) = Me.Acst(Count2, 0) - Me.Acst(Count2, Counter)
-                    Me.EtiValue(Counter3, 8, Count3) = Math.Abs(Me.Q(Count2, 0) - Me.Q(Count2, Counter))
+                    Me.EtiValue(Surface, 7, Pass) = Me.Acst(Surface, 0) - Me.Acst(Surface, LowestCostRow)
+                    Me.EtiValue(Surface, 8, Pass) = Math.Abs(Me.Q(Surface, 0) - Me.Q(Surface, LowestCostRow))
                 Next
 
             End If
