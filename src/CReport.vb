@@ -2018,17 +2018,17 @@ ErrorHandler:
         Dim BmMat As Single
         Dim BMFac As Single
         Dim Counter As Integer
-        Dim tmpIntFirstCount As Integer
-        Dim tmpIntFEAMaterialFirstIndex As Integer
-        Dim tmpSurface As Single(,) = New Single(30, 20) {}
-        Dim tmpIntegerVal As Integer
-        Dim tmpMaterial As Single(,) = New Single(30, 20) {}
+        Dim FieldIndex As Integer
+        Dim MaterialBlock As Integer
+        Dim LaborCost As Single(,) = New Single(30, 20) {}
+        Dim BlockInsulationType As Integer
+        Dim MaterialCost As Single(,) = New Single(30, 20) {}
         Dim FEAData As System.IO.StreamReader
         Dim SplitPiece As String()
         Dim FEAStr As String
-        Dim FEACostPerInch(17) As Single
-        Dim tmpIntFirstIndex As Integer
-        Dim tmpIntFEAInsulationTypeSecondIndex As Integer
+        Dim Thicknesses(17) As Single
+        Dim ThicknessIndex As Integer
+        Dim MaterialColumn As Integer
         On Error GoTo ErrorHandler
 
         If Not Microsoft.VisualBasic.FileIO.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\FEAratio.dta") Then
@@ -2036,16 +2036,15 @@ ErrorHandler:
             Exit Sub
         End If
 
-        FEAStr = ""
         FEAData = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\FEARatio.dta")
-        FEAStr = FEAStr & FEAData.ReadLine()
+        FEAStr = FEAData.ReadLine()
         SplitPiece = Split(FEAStr, ",")
 
         ' Each value is converted to Single using the current culture. A 19th value overflows
-        ' FEACostPerInch and ends the method at the handler.
-        For tmpIntFirstIndex = LBound(SplitPiece) To UBound(SplitPiece)
-            SplitPiece(tmpIntFirstIndex) = Trim(SplitPiece(tmpIntFirstIndex))
-            FEACostPerInch(tmpIntFirstIndex) = SplitPiece(tmpIntFirstIndex)
+        ' Thicknesses and ends the method at the handler.
+        For ThicknessIndex = LBound(SplitPiece) To UBound(SplitPiece)
+            SplitPiece(ThicknessIndex) = Trim(SplitPiece(ThicknessIndex))
+            Thicknesses(ThicknessIndex) = SplitPiece(ThicknessIndex)
         Next
 
         ' A zero labor rate or productivity factor falls back to a default. The factor is a
@@ -2108,36 +2107,36 @@ ErrorHandler:
         For Counter = 0 To 26
             FEAStr = FEAData.ReadLine()
             SplitPiece = Split(FEAStr, ",")
-            For tmpIntFirstCount = LBound(SplitPiece) To UBound(SplitPiece)
-                SplitPiece(tmpIntFirstCount) = Trim(SplitPiece(tmpIntFirstCount))
-                tmpSurface(Counter, tmpIntFirstCount) = SplitPiece(tmpIntFirstCount)
+            For FieldIndex = LBound(SplitPiece) To UBound(SplitPiece)
+                SplitPiece(FieldIndex) = Trim(SplitPiece(FieldIndex))
+                LaborCost(Counter, FieldIndex) = SplitPiece(FieldIndex)
 
                 ' Row 26 is the board row and uses the board multiplier; the pipe rows use the
                 ' pipe one.
                 If Counter = 26 Then
-                    tmpSurface(Counter, tmpIntFirstCount) = tmpSurface(Counter, tmpIntFirstCount) * BmMat
+                    LaborCost(Counter, FieldIndex) = LaborCost(Counter, FieldIndex) * BmMat
                 Else
-                    tmpSurface(Counter, tmpIntFirstCount) = tmpSurface(Counter, tmpIntFirstCount) * BMFac
+                    LaborCost(Counter, FieldIndex) = LaborCost(Counter, FieldIndex) * BMFac
                 End If
 
                 If Counter = 16 Then
-                    Debug.Print(tmpSurface(Counter, tmpIntFirstCount))
+                    Debug.Print(LaborCost(Counter, FieldIndex))
                 End If
 
             Next
         Next
 
-        For tmpIntFEAMaterialFirstIndex = 1 To 4
+        For MaterialBlock = 1 To 4
             FEAStr = FEAData.ReadLine()
             SplitPiece = Split(FEAStr, ",")
-            For tmpIntFirstCount = LBound(SplitPiece) To UBound(SplitPiece)
-                SplitPiece(tmpIntFirstCount) = Trim(SplitPiece(tmpIntFirstCount))
+            For FieldIndex = LBound(SplitPiece) To UBound(SplitPiece)
+                SplitPiece(FieldIndex) = Trim(SplitPiece(FieldIndex))
             Next
 
-            tmpIntegerVal = SplitPiece(0)
+            BlockInsulationType = SplitPiece(0)
 
             ' Blocks for other insulation types are skipped by reading past their 27 lines.
-            If tmpIntegerVal <> mInsulationMaterial.InsulationType Then
+            If BlockInsulationType <> mInsulationMaterial.InsulationType Then
                 For Counter = 1 To 27
                     FEAStr = FEAData.ReadLine()
                 Next
@@ -2145,23 +2144,23 @@ ErrorHandler:
                 For Counter = 0 To 26
                     FEAStr = FEAData.ReadLine()
                     SplitPiece = Split(FEAStr, ",")
-                    For tmpIntFEAInsulationTypeSecondIndex = LBound(SplitPiece) To UBound(SplitPiece)
-                        SplitPiece(tmpIntFEAInsulationTypeSecondIndex) = Trim(SplitPiece(tmpIntFEAInsulationTypeSecondIndex))
-                        tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) = SplitPiece(tmpIntFEAInsulationTypeSecondIndex)
+                    For MaterialColumn = LBound(SplitPiece) To UBound(SplitPiece)
+                        SplitPiece(MaterialColumn) = Trim(SplitPiece(MaterialColumn))
+                        MaterialCost(Counter, MaterialColumn) = SplitPiece(MaterialColumn)
                         ' Zero ratios stay zero. Nonzero board ratios become ratio × board cost +
                         ' labor, and positive pipe ratios become ratio × pipe cost + labor. Pipe
                         ' results under 0.5, including those from negative ratios, are set to 0,
                         ' which the later Cost > 0 filters treat as unavailable.
-                        If tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) <> 0 Then
+                        If MaterialCost(Counter, MaterialColumn) <> 0 Then
                             If Counter = 26 Then
-                                tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) = tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) * Me.msngBoardInsulationCost + tmpSurface(Counter, tmpIntFEAInsulationTypeSecondIndex)
+                                MaterialCost(Counter, MaterialColumn) = MaterialCost(Counter, MaterialColumn) * Me.msngBoardInsulationCost + LaborCost(Counter, MaterialColumn)
                             Else
-                                If tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) > 0 Then
-                                    tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) = tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) * Me.msngPipeInsulationCost + tmpSurface(Counter, tmpIntFEAInsulationTypeSecondIndex)
+                                If MaterialCost(Counter, MaterialColumn) > 0 Then
+                                    MaterialCost(Counter, MaterialColumn) = MaterialCost(Counter, MaterialColumn) * Me.msngPipeInsulationCost + LaborCost(Counter, MaterialColumn)
                                 End If
 
-                                If tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) < 0.5 Then
-                                    tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex) = 0
+                                If MaterialCost(Counter, MaterialColumn) < 0.5 Then
+                                    MaterialCost(Counter, MaterialColumn) = 0
                                 End If
                             End If
                         End If
@@ -2180,14 +2179,14 @@ ErrorHandler:
             CostData.data(Counter + 1, 0).Thickness = 0
             CostData.data(Counter + 1, 0).Cost = 0
             If Counter < 27 Then
-                For tmpIntFEAInsulationTypeSecondIndex = 0 To 17
-                    CostData.data(Counter + 1, tmpIntFEAInsulationTypeSecondIndex + 1).Thickness = FEACostPerInch(tmpIntFEAInsulationTypeSecondIndex)
-                    CostData.data(Counter + 1, tmpIntFEAInsulationTypeSecondIndex + 1).Cost = tmpMaterial(Counter, tmpIntFEAInsulationTypeSecondIndex)
+                For MaterialColumn = 0 To 17
+                    CostData.data(Counter + 1, MaterialColumn + 1).Thickness = Thicknesses(MaterialColumn)
+                    CostData.data(Counter + 1, MaterialColumn + 1).Cost = MaterialCost(Counter, MaterialColumn)
                 Next
             Else
-                For tmpIntFEAInsulationTypeSecondIndex = 0 To 17
-                    CostData.data(Counter + 1, tmpIntFEAInsulationTypeSecondIndex + 1).Thickness = FEACostPerInch(tmpIntFEAInsulationTypeSecondIndex)
-                    CostData.data(Counter + 1, tmpIntFEAInsulationTypeSecondIndex + 1).Cost = tmpMaterial(26, tmpIntFEAInsulationTypeSecondIndex)
+                For MaterialColumn = 0 To 17
+                    CostData.data(Counter + 1, MaterialColumn + 1).Thickness = Thicknesses(MaterialColumn)
+                    CostData.data(Counter + 1, MaterialColumn + 1).Cost = MaterialCost(26, MaterialColumn)
                 Next
             End If
         Next
