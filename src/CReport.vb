@@ -433,77 +433,77 @@ ErrorHandler:
         Dim Pass As Integer
         Dim PageCount As Integer = 3
         Dim Surface As Integer
-        Dim Temp As String
-        Dim TempVal As String
+        Dim Page As String
+        Dim Field As String
         Dim ReportText As System.IO.StreamReader
 
         For Surface = 1 To 29
             If mSelectedSurfaces(Surface - 1) Or Me.mMainForm.optReportAllSurfaces.Checked Then
-                Temp = ""
+                Page = ""
                 frmProgress.ProgressBar1.Value = frmProgress.ProgressBar1.Value + 1
                 System.Windows.Forms.Application.DoEvents()
 
                 ' The template is read again for each surface, so every page starts from an
                 ' unfilled copy.
                 ReportText = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\EconomicTemplate.htm")
-                Temp = Temp & ReportText.ReadToEnd()
+                Page = Page & ReportText.ReadToEnd()
                 ReportText.Close()
 
-                Temp = Replace(Temp, "<CompanyName/>", Me.msCompanyName)
-                Temp = Replace(Temp, "<Address/>", Me.msAddress)
-                Temp = Replace(Temp, "<CityStateZip/>", Me.msCityStateZip)
-                Temp = Replace(Temp, "<PhoneNumber/>", Me.msPhoneNumber)
+                Page = Replace(Page, "<CompanyName/>", Me.msCompanyName)
+                Page = Replace(Page, "<Address/>", Me.msAddress)
+                Page = Replace(Page, "<CityStateZip/>", Me.msCityStateZip)
+                Page = Replace(Page, "<PhoneNumber/>", Me.msPhoneNumber)
 
-                Temp = Replace(Temp, "<SurfaceNumber/>", Surface)
+                Page = Replace(Page, "<SurfaceNumber/>", Surface)
 
                 ' Surface numbers map to geometry: 1 to 26 pipes, 27 vertical flat, 28 top and 29
                 ' bottom of a tank or duct.
                 Select Case Surface
                     Case Is < 27
-                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Horizontal Cylinder")
+                        Page = Replace(Page, "<SurfaceGeometry/>", "Horizontal Cylinder")
                         If mbIsSI Then
                             ' msngPipeSize always holds inches, so SI output converts it back to
                             ' millimetres.
-                            Temp = Replace(Temp, "<PipeSize/>", "Pipe Size = " & VB6.Format(InchesToMM(Me.msngPipeSize(Surface)), "0") & " mm")
+                            Page = Replace(Page, "<PipeSize/>", "Pipe Size = " & VB6.Format(InchesToMM(Me.msngPipeSize(Surface)), "0") & " mm")
                         Else
-                            Temp = Replace(Temp, "<PipeSize/>", "Pipe Size = " & Me.msngPipeSize(Surface) & " inches")
+                            Page = Replace(Page, "<PipeSize/>", "Pipe Size = " & Me.msngPipeSize(Surface) & " inches")
                         End If
                     Case 27
-                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Vertical Flat Surface")
-                        Temp = Replace(Temp, "<PipeSize/>", "")
+                        Page = Replace(Page, "<SurfaceGeometry/>", "Vertical Flat Surface")
+                        Page = Replace(Page, "<PipeSize/>", "")
                     Case 28
-                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Top of Tank or Duct")
-                        Temp = Replace(Temp, "<PipeSize/>", "")
+                        Page = Replace(Page, "<SurfaceGeometry/>", "Top of Tank or Duct")
+                        Page = Replace(Page, "<PipeSize/>", "")
                     Case 29
-                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Bottom of Tank or Duct")
-                        Temp = Replace(Temp, "<PipeSize/>", "")
+                        Page = Replace(Page, "<SurfaceGeometry/>", "Bottom of Tank or Duct")
+                        Page = Replace(Page, "<PipeSize/>", "")
                 End Select
 
-                Temp = Replace(Temp, "<BaseMetalEmittance/>", Me.mBaseMetal.Emittance)
-                Temp = Replace(Temp, "<BaseMetalName/>", Me.mBaseMetal.Name)
+                Page = Replace(Page, "<BaseMetalEmittance/>", Me.mBaseMetal.Emittance)
+                Page = Replace(Page, "<BaseMetalName/>", Me.mBaseMetal.Name)
 
                 ' Codes outside 1 to 4 leave the placeholder in the page.
                 Select Case Me.mlInstallationComplexity
                     Case 1
-                        Temp = Replace(Temp, "<InstallationComplexity/>", "Complex")
+                        Page = Replace(Page, "<InstallationComplexity/>", "Complex")
                     Case 2
-                        Temp = Replace(Temp, "<InstallationComplexity/>", "Average")
+                        Page = Replace(Page, "<InstallationComplexity/>", "Average")
                     Case 3
-                        Temp = Replace(Temp, "<InstallationComplexity/>", "Simple")
+                        Page = Replace(Page, "<InstallationComplexity/>", "Simple")
                     Case 4
-                        Temp = Replace(Temp, "<InstallationComplexity/>", "Very Simple")
+                        Page = Replace(Page, "<InstallationComplexity/>", "Very Simple")
                 End Select
 
-                Temp = Replace(Temp, "<ComplexityFactor/>", Me.msngComplexityCoefficient(Surface))
-                Temp = Replace(Temp, "<LaborRate/>", Me.msngLaborRate)
-                Temp = Replace(Temp, "<ProductivityFactor/>", Me.msngRegionalProductivityFactor)
+                Page = Replace(Page, "<ComplexityFactor/>", Me.msngComplexityCoefficient(Surface))
+                Page = Replace(Page, "<LaborRate/>", Me.msngLaborRate)
+                Page = Replace(Page, "<ProductivityFactor/>", Me.msngRegionalProductivityFactor)
 
                 If mbIsSI Then
-                    Temp = Replace(Temp, "<PipeInstallationCost/>", VB6.Format(Me.msngPipeInsulationCost / FootToMeter(1), "0.00") & " $/m")
-                    Temp = Replace(Temp, "<BoardInstallationCost/>", VB6.Format(Me.msngBoardInsulationCost / SqftToSqm(1), "0.00") & " $/sqm")
+                    Page = Replace(Page, "<PipeInstallationCost/>", VB6.Format(Me.msngPipeInsulationCost / FootToMeter(1), "0.00") & " $/m")
+                    Page = Replace(Page, "<BoardInstallationCost/>", VB6.Format(Me.msngBoardInsulationCost / SqftToSqm(1), "0.00") & " $/sqm")
                 Else
-                    Temp = Replace(Temp, "<PipeInstallationCost/>", Me.msngPipeInsulationCost & " $/lnft")
-                    Temp = Replace(Temp, "<BoardInstallationCost/>", Me.msngBoardInsulationCost & " $/sqft")
+                    Page = Replace(Page, "<PipeInstallationCost/>", Me.msngPipeInsulationCost & " $/lnft")
+                    Page = Replace(Page, "<BoardInstallationCost/>", Me.msngBoardInsulationCost & " $/sqft")
                 End If
 
                 ' Six columns, one per EtiValue pass. The label temperature for column n is start
@@ -512,110 +512,110 @@ ErrorHandler:
                     If mbIsSI Then
                         ' Values are stored in imperial units, and SI output converts each one
                         ' only for display.
-                        TempVal = VB6.Format(FToC(Me.msngStartingTemp + ((Pass - 1) * Me.msngTempIncrement)), "0")
-                        Temp = Replace(Temp, "<Temperature" & Pass & "/>", TempVal)
+                        Field = VB6.Format(FToC(Me.msngStartingTemp + ((Pass - 1) * Me.msngTempIncrement)), "0")
+                        Page = Replace(Page, "<Temperature" & Pass & "/>", Field)
 
-                        TempVal = VB6.Format(InchesToMM(EtiValue(Surface, 1, Pass)), "#####0")
-                        Temp = Replace(Temp, "<Thickness" & Pass & "/>", TempVal)
+                        Field = VB6.Format(InchesToMM(EtiValue(Surface, 1, Pass)), "#####0")
+                        Page = Replace(Page, "<Thickness" & Pass & "/>", Field)
 
                         ' Pipes use the per-length heat flow conversion and flat surfaces the
                         ' per-area one.
                         If Surface < 27 Then
-                            TempVal = VB6.Format(HeatFlowToSILinear(EtiValue(Surface, 2, Pass)), "#######0")
+                            Field = VB6.Format(HeatFlowToSILinear(EtiValue(Surface, 2, Pass)), "#######0")
                         Else
-                            TempVal = VB6.Format(HeatFlowToSI(EtiValue(Surface, 2, Pass)), "#######0")
+                            Field = VB6.Format(HeatFlowToSI(EtiValue(Surface, 2, Pass)), "#######0")
                         End If
-                        Temp = Replace(Temp, "<HeatLoss" & Pass & "/>", TempVal)
+                        Page = Replace(Page, "<HeatLoss" & Pass & "/>", Field)
 
-                        TempVal = VB6.Format(FToC(EtiValue(Surface, 3, Pass)), "#######0")
-                        Temp = Replace(Temp, "<SurfaceTemp" & Pass & "/>", TempVal)
+                        Field = VB6.Format(FToC(EtiValue(Surface, 3, Pass)), "#######0")
+                        Page = Replace(Page, "<SurfaceTemp" & Pass & "/>", Field)
 
-                        TempVal = VB6.Format(EtiValue(Surface, 4, Pass), "#####0.0")
-                        Temp = Replace(Temp, "<Payback" & Pass & "/>", TempVal)
+                        Field = VB6.Format(EtiValue(Surface, 4, Pass), "#####0.0")
+                        Page = Replace(Page, "<Payback" & Pass & "/>", Field)
 
-                        TempVal = VB6.Format(EtiValue(Surface, 5, Pass) / IIf(Surface < 27, FootToMeter(1), SqftToSqm(1)), "####0.00")
-                        Temp = Replace(Temp, "<AnnualCost" & Pass & "/>", TempVal)
+                        Field = VB6.Format(EtiValue(Surface, 5, Pass) / IIf(Surface < 27, FootToMeter(1), SqftToSqm(1)), "####0.00")
+                        Page = Replace(Page, "<AnnualCost" & Pass & "/>", Field)
 
-                        TempVal = VB6.Format(EtiValue(Surface, 7, Pass) / IIf(Surface < 27, FootToMeter(1), SqftToSqm(1)), "####0.00")
-                        Temp = Replace(Temp, "<TotalSavings" & Pass & "/>", TempVal)
+                        Field = VB6.Format(EtiValue(Surface, 7, Pass) / IIf(Surface < 27, FootToMeter(1), SqftToSqm(1)), "####0.00")
+                        Page = Replace(Page, "<TotalSavings" & Pass & "/>", Field)
                     Else
-                        TempVal = VB6.Format(Me.msngStartingTemp + ((Pass - 1) * Me.msngTempIncrement), "0")
-                        Temp = Replace(Temp, "<Temperature" & Pass & "/>", TempVal)
+                        Field = VB6.Format(Me.msngStartingTemp + ((Pass - 1) * Me.msngTempIncrement), "0")
+                        Page = Replace(Page, "<Temperature" & Pass & "/>", Field)
 
-                        TempVal = VB6.Format(EtiValue(Surface, 1, Pass), "#####0.0")
-                        Temp = Replace(Temp, "<Thickness" & Pass & "/>", TempVal)
+                        Field = VB6.Format(EtiValue(Surface, 1, Pass), "#####0.0")
+                        Page = Replace(Page, "<Thickness" & Pass & "/>", Field)
 
-                        TempVal = VB6.Format(EtiValue(Surface, 2, Pass), "#######0")
-                        Temp = Replace(Temp, "<HeatLoss" & Pass & "/>", TempVal)
+                        Field = VB6.Format(EtiValue(Surface, 2, Pass), "#######0")
+                        Page = Replace(Page, "<HeatLoss" & Pass & "/>", Field)
 
-                        TempVal = VB6.Format(EtiValue(Surface, 3, Pass), "#######0")
-                        Temp = Replace(Temp, "<SurfaceTemp" & Pass & "/>", TempVal)
+                        Field = VB6.Format(EtiValue(Surface, 3, Pass), "#######0")
+                        Page = Replace(Page, "<SurfaceTemp" & Pass & "/>", Field)
 
-                        TempVal = VB6.Format(EtiValue(Surface, 4, Pass), "#####0.0")
-                        Temp = Replace(Temp, "<Payback" & Pass & "/>", TempVal)
+                        Field = VB6.Format(EtiValue(Surface, 4, Pass), "#####0.0")
+                        Page = Replace(Page, "<Payback" & Pass & "/>", Field)
 
-                        TempVal = VB6.Format(EtiValue(Surface, 5, Pass), "####0.00")
-                        Temp = Replace(Temp, "<AnnualCost" & Pass & "/>", TempVal)
+                        Field = VB6.Format(EtiValue(Surface, 5, Pass), "####0.00")
+                        Page = Replace(Page, "<AnnualCost" & Pass & "/>", Field)
 
-                        TempVal = VB6.Format(EtiValue(Surface, 7, Pass), "####0.00")
-                        Temp = Replace(Temp, "<TotalSavings" & Pass & "/>", TempVal)
+                        Field = VB6.Format(EtiValue(Surface, 7, Pass), "####0.00")
+                        Page = Replace(Page, "<TotalSavings" & Pass & "/>", Field)
                     End If
                 Next
 
                 If mbIsSI Then
-                    Temp = Replace(Temp, "<TemperatureUnits/>", " °C")
-                    Temp = Replace(Temp, "<ThicknessUnits/>", " mm")
+                    Page = Replace(Page, "<TemperatureUnits/>", " °C")
+                    Page = Replace(Page, "<ThicknessUnits/>", " mm")
 
                     If Surface < 27 Then
-                        Temp = Replace(Temp, "<HeatLossUnits/>", " W/m")
+                        Page = Replace(Page, "<HeatLossUnits/>", " W/m")
                     Else
-                        Temp = Replace(Temp, "<HeatLossUnits/>", " W/m^2")
+                        Page = Replace(Page, "<HeatLossUnits/>", " W/m^2")
                     End If
 
-                    Temp = Replace(Temp, "<SurfaceTempUnits/>", " °C")
-                    Temp = Replace(Temp, "<PaybackUnits/>", " yr")
+                    Page = Replace(Page, "<SurfaceTempUnits/>", " °C")
+                    Page = Replace(Page, "<PaybackUnits/>", " yr")
 
                     If Surface < 27 Then
-                        Temp = Replace(Temp, "<AnnualCostUnits/>", " $/m/yr")
+                        Page = Replace(Page, "<AnnualCostUnits/>", " $/m/yr")
                     Else
-                        Temp = Replace(Temp, "<AnnualCostUnits/>", " $/m^2/yr")
+                        Page = Replace(Page, "<AnnualCostUnits/>", " $/m^2/yr")
                     End If
 
                     If Surface < 27 Then
-                        Temp = Replace(Temp, "<TotalSavingsUnits/>", " $/m/yr")
+                        Page = Replace(Page, "<TotalSavingsUnits/>", " $/m/yr")
                     Else
-                        Temp = Replace(Temp, "<TotalSavingsUnits/>", " $/m^2/yr")
+                        Page = Replace(Page, "<TotalSavingsUnits/>", " $/m^2/yr")
                     End If
                 Else
-                    Temp = Replace(Temp, "<TemperatureUnits/>", " °F")
-                    Temp = Replace(Temp, "<ThicknessUnits/>", " in")
+                    Page = Replace(Page, "<TemperatureUnits/>", " °F")
+                    Page = Replace(Page, "<ThicknessUnits/>", " in")
 
                     If Surface < 27 Then
-                        Temp = Replace(Temp, "<HeatLossUnits/>", " Btu/ft/hr")
+                        Page = Replace(Page, "<HeatLossUnits/>", " Btu/ft/hr")
                     Else
-                        Temp = Replace(Temp, "<HeatLossUnits/>", " Btu/hr/ft^2")
+                        Page = Replace(Page, "<HeatLossUnits/>", " Btu/hr/ft^2")
                     End If
 
-                    Temp = Replace(Temp, "<SurfaceTempUnits/>", " °F")
-                    Temp = Replace(Temp, "<PaybackUnits/>", " yr")
+                    Page = Replace(Page, "<SurfaceTempUnits/>", " °F")
+                    Page = Replace(Page, "<PaybackUnits/>", " yr")
 
                     If Surface < 27 Then
-                        Temp = Replace(Temp, "<AnnualCostUnits/>", " $/ft/yr")
+                        Page = Replace(Page, "<AnnualCostUnits/>", " $/ft/yr")
                     Else
-                        Temp = Replace(Temp, "<AnnualCostUnits/>", " $/ft^2/yr")
+                        Page = Replace(Page, "<AnnualCostUnits/>", " $/ft^2/yr")
                     End If
 
                     If Surface < 27 Then
-                        Temp = Replace(Temp, "<TotalSavingsUnits/>", " $/ft/yr")
+                        Page = Replace(Page, "<TotalSavingsUnits/>", " $/ft/yr")
                     Else
-                        Temp = Replace(Temp, "<TotalSavingsUnits/>", " $/ft^2/yr")
+                        Page = Replace(Page, "<TotalSavingsUnits/>", " $/ft^2/yr")
                     End If
                 End If
 
-                Temp = Replace(Temp, "<PageNumber/>", PageCount)
+                Page = Replace(Page, "<PageNumber/>", PageCount)
                 PageCount = PageCount + 1
 
-                FinalReport = FinalReport & Temp
+                FinalReport = FinalReport & Page
             End If
         Next
 
@@ -644,61 +644,61 @@ ErrorHandler:
                 frmProgress.ProgressBar1.Value = frmProgress.ProgressBar1.Value + 1
                 System.Windows.Forms.Application.DoEvents()
 
-                Dim Temp As String
+                Dim Page As String
                 Dim ReportText As System.IO.StreamReader = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\EconomicEngineerTemplate.htm")
-                Temp = ReportText.ReadToEnd()
+                Page = ReportText.ReadToEnd()
                 ReportText.Close()
 
                 Dim ResultsTable As String
                 Dim HTML As String
 
-                Temp = Replace(Temp, "<CompanyName/>", Me.msCompanyName)
-                Temp = Replace(Temp, "<Address/>", Me.msAddress)
-                Temp = Replace(Temp, "<CityStateZip/>", Me.msCityStateZip)
-                Temp = Replace(Temp, "<PhoneNumber/>", Me.msPhoneNumber)
+                Page = Replace(Page, "<CompanyName/>", Me.msCompanyName)
+                Page = Replace(Page, "<Address/>", Me.msAddress)
+                Page = Replace(Page, "<CityStateZip/>", Me.msCityStateZip)
+                Page = Replace(Page, "<PhoneNumber/>", Me.msPhoneNumber)
 
-                Temp = Replace(Temp, "<SurfaceNumber/>", Surface)
+                Page = Replace(Page, "<SurfaceNumber/>", Surface)
 
                 Select Case Surface
                     Case Is < 27
-                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Horizontal Cylinder")
+                        Page = Replace(Page, "<SurfaceGeometry/>", "Horizontal Cylinder")
                         If mbIsSI Then
-                            Temp = Replace(Temp, "<PipeSize/>", VB6.Format(InchesToMM(Me.msngPipeSize(Surface)), "0") & " mm")
+                            Page = Replace(Page, "<PipeSize/>", VB6.Format(InchesToMM(Me.msngPipeSize(Surface)), "0") & " mm")
                         Else
-                            Temp = Replace(Temp, "<PipeSize/>", Me.msngPipeSize(Surface) & " inches")
+                            Page = Replace(Page, "<PipeSize/>", Me.msngPipeSize(Surface) & " inches")
                         End If
                     Case 27
-                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Vertical Flat Surface")
-                        Temp = Replace(Temp, "<PipeSize/>", "")
+                        Page = Replace(Page, "<SurfaceGeometry/>", "Vertical Flat Surface")
+                        Page = Replace(Page, "<PipeSize/>", "")
                     Case 28
-                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Top of Tank or Duct")
-                        Temp = Replace(Temp, "<PipeSize/>", "")
+                        Page = Replace(Page, "<SurfaceGeometry/>", "Top of Tank or Duct")
+                        Page = Replace(Page, "<PipeSize/>", "")
                     Case 29
-                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Bottom of Tank or Duct")
-                        Temp = Replace(Temp, "<PipeSize/>", "")
+                        Page = Replace(Page, "<SurfaceGeometry/>", "Bottom of Tank or Duct")
+                        Page = Replace(Page, "<PipeSize/>", "")
                 End Select
 
-                Temp = Replace(Temp, "<BaseMetalEmittance/>", Me.mBaseMetal.Emittance)
-                Temp = Replace(Temp, "<BaseMetalName/>", Me.mBaseMetal.Name)
+                Page = Replace(Page, "<BaseMetalEmittance/>", Me.mBaseMetal.Emittance)
+                Page = Replace(Page, "<BaseMetalName/>", Me.mBaseMetal.Name)
 
-                Temp = Replace(Temp, "<LaborRate/>", Me.msngLaborRate)
-                Temp = Replace(Temp, "<ProductivityFactor/>", Me.msngRegionalProductivityFactor)
-                Temp = Replace(Temp, "<ComplexityFactor/>", Me.msngComplexityCoefficient(Surface))
+                Page = Replace(Page, "<LaborRate/>", Me.msngLaborRate)
+                Page = Replace(Page, "<ProductivityFactor/>", Me.msngRegionalProductivityFactor)
+                Page = Replace(Page, "<ComplexityFactor/>", Me.msngComplexityCoefficient(Surface))
 
-                Temp = Replace(Temp, "<InsulationName/>", Me.mInsulationMaterial.Name)
+                Page = Replace(Page, "<InsulationName/>", Me.mInsulationMaterial.Name)
 
                 ' Ambient above process temperature means heat flows in.
                 If msngAverageTemp > msngProcessTemperature Then
-                    Temp = Replace(Temp, "<HeatGain/>", "Gain")
+                    Page = Replace(Page, "<HeatGain/>", "Gain")
                 Else
-                    Temp = Replace(Temp, "<HeatGain/>", "Loss")
+                    Page = Replace(Page, "<HeatGain/>", "Loss")
                 End If
 
                 If mbIsSI Then
-                    Temp = Replace(Temp, "<PipeInstallationCost/>", VB6.Format((Me.msngPipeInsulationCost / FootToMeter(1)), "0.00") & "$/m")
-                    Temp = Replace(Temp, "<BoardInstallationCost/>", VB6.Format(Me.msngBoardInsulationCost / SqftToSqm(1), "0.00") & "$/sqm")
+                    Page = Replace(Page, "<PipeInstallationCost/>", VB6.Format((Me.msngPipeInsulationCost / FootToMeter(1)), "0.00") & "$/m")
+                    Page = Replace(Page, "<BoardInstallationCost/>", VB6.Format(Me.msngBoardInsulationCost / SqftToSqm(1), "0.00") & "$/sqm")
 
-                    Temp = Replace(Temp, "<Temperature/>", (VB6.Format(FToC(Me.msngProcessTemperature), "0") & "°C"))
+                    Page = Replace(Page, "<Temperature/>", (VB6.Format(FToC(Me.msngProcessTemperature), "0") & "°C"))
 
                     ' Header rows of the six-column table; the units depend on whether the surface
                     ' is a pipe or flat.
@@ -719,10 +719,10 @@ ErrorHandler:
 
                     HTML = HTML & "<td align=""center""><font size=2>°C</font></td></tr>"
                 Else
-                    Temp = Replace(Temp, "<PipeInstallationCost/>", Me.msngPipeInsulationCost & "$/lnft")
-                    Temp = Replace(Temp, "<BoardInstallationCost/>", Me.msngBoardInsulationCost & "$/sqft")
+                    Page = Replace(Page, "<PipeInstallationCost/>", Me.msngPipeInsulationCost & "$/lnft")
+                    Page = Replace(Page, "<BoardInstallationCost/>", Me.msngBoardInsulationCost & "$/sqft")
 
-                    Temp = Replace(Temp, "<Temperature/>", Me.msngProcessTemperature & "°F")
+                    Page = Replace(Page, "<Temperature/>", Me.msngProcessTemperature & "°F")
 
                     HTML = "<table border><tr><td align=""center""><font size=2>Insulation Thickness</font></td><td align=""center""><font size=2>Insulation Cost</font></td><td align=""center""><font size=2>Annualized Cost</font></td><td align=""center""><font size=2>Payback Period</font></td><td align=""center""><font size=2>Heat Loss</font></td><td align=""center""><font size=2>Surface Temp</font></td></tr>"
                     HTML = HTML & "<tr><td align=""center""><font size=2>Inches</font></td>"
@@ -819,7 +819,7 @@ ErrorHandler:
 
                 ResultsTable = ResultsTable & "</table>"
 
-                Temp = Replace(Temp, "<ResultsTable/>", ResultsTable & vbCr)
+                Page = Replace(Page, "<ResultsTable/>", ResultsTable & vbCr)
 
                 ' LowestCostRow receives the lowest-cost row. Rows under 7 are single layer, 7 to 12
                 ' double and 13 up triple, matching the table's group labels. The thickness shown
@@ -836,9 +836,9 @@ ErrorHandler:
 
                     If Surface < 27 Then
                         ' Savings come from EtiValue field 7, pass 1.
-                        Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Surface, 7, 1) / FootToMeter(1), "0.00") & " $/m/yr")
+                        Page = Replace(Page, "<Savings/>", VB6.Format(Me.EtiValue(Surface, 7, 1) / FootToMeter(1), "0.00") & " $/m/yr")
                     Else
-                        Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Surface, 7, 1) / SqftToSqm(1), "0.00") & " $/sqm/yr")
+                        Page = Replace(Page, "<Savings/>", VB6.Format(Me.EtiValue(Surface, 7, 1) / SqftToSqm(1), "0.00") & " $/sqm/yr")
                     End If
                 Else
                     If LowestCostRow < 7 Then
@@ -850,17 +850,17 @@ ErrorHandler:
                     End If
 
                     If Surface < 27 Then
-                        Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Surface, 7, 1), "0.00") & " $/lnft/yr")
+                        Page = Replace(Page, "<Savings/>", VB6.Format(Me.EtiValue(Surface, 7, 1), "0.00") & " $/lnft/yr")
                     Else
-                        Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Surface, 7, 1), "0.00") & " $/sqft/yr")
+                        Page = Replace(Page, "<Savings/>", VB6.Format(Me.EtiValue(Surface, 7, 1), "0.00") & " $/sqft/yr")
                     End If
                 End If
 
-                Temp = Replace(Temp, "<EconomicThickness/>", HTML)
-                Temp = Replace(Temp, "<PageNumber/>", PageCount)
+                Page = Replace(Page, "<EconomicThickness/>", HTML)
+                Page = Replace(Page, "<PageNumber/>", PageCount)
                 PageCount = PageCount + 1
 
-                FinalReport = FinalReport & Temp
+                FinalReport = FinalReport & Page
             End If
         Next
 
@@ -876,174 +876,174 @@ ErrorHandler:
     ''' spaces, plus pollutant reductions for the fuel.
     ''' </summary>
     Private Sub PrintEngineeringEnvironmental()
-        Dim Counter2 As Integer
-        Dim Counter As Integer
+        Dim OptionRow As Integer
+        Dim LowestCostRow As Integer
         On Error GoTo ErrorHandler
         Dim PageCount As Integer = 3
-        Dim tmpIntBufferSize As Integer
-        Dim Thickness As Integer
-        Dim Temp As String
+        Dim PadCount As Integer
+        Dim Surface As Integer
+        Dim Page As String
         Dim EnvironmentalStr As String
         Dim ReportText As System.IO.StreamReader
         Dim HTML As String
-        Dim CompanyName As String
-        Dim tempPollutant As CPollutant
+        Dim Field As String
+        Dim Pollutant As CPollutant
 
-        For Thickness = 1 To 29
-            If mSelectedSurfaces(Thickness - 1) Or frmMain.optReportAllSurfaces.Checked Then
+        For Surface = 1 To 29
+            If mSelectedSurfaces(Surface - 1) Or frmMain.optReportAllSurfaces.Checked Then
                 frmProgress.ProgressBar1.Value = frmProgress.ProgressBar1.Value + 1
                 System.Windows.Forms.Application.DoEvents()
 
                 ReportText = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\EnvironmentalEngineerTemplate.htm")
-                Temp = ReportText.ReadToEnd()
+                Page = ReportText.ReadToEnd()
 
-                CompanyName = Me.msCompanyName
+                Field = Me.msCompanyName
                 ' Centres text within 80 characters using (80 − length) / 2 spaces, rounded to
                 ' even on assignment. Example: a 21-character name gets 30 spaces (29.5 rounded).
                 ' Text over 80 characters gives a negative count, so Space raises an error that
                 ' ends at the handler.
-                tmpIntBufferSize = (80 - Len(CompanyName)) / 2
-                Temp = Replace(Temp, "<CompanyName/>", Space(tmpIntBufferSize) & CompanyName)
+                PadCount = (80 - Len(Field)) / 2
+                Page = Replace(Page, "<CompanyName/>", Space(PadCount) & Field)
 
-                CompanyName = Me.msAddress
-                tmpIntBufferSize = (80 - Len(CompanyName)) / 2
-                Temp = Replace(Temp, "<Address/>", Space(tmpIntBufferSize) & CompanyName)
+                Field = Me.msAddress
+                PadCount = (80 - Len(Field)) / 2
+                Page = Replace(Page, "<Address/>", Space(PadCount) & Field)
 
-                CompanyName = Me.msCityStateZip
-                tmpIntBufferSize = (80 - Len(CompanyName)) / 2
-                Temp = Replace(Temp, "<CityStateZip/>", Space(tmpIntBufferSize) & CompanyName)
+                Field = Me.msCityStateZip
+                PadCount = (80 - Len(Field)) / 2
+                Page = Replace(Page, "<CityStateZip/>", Space(PadCount) & Field)
 
-                CompanyName = Me.msPhoneNumber
-                tmpIntBufferSize = (80 - Len(CompanyName)) / 2
-                Temp = Replace(Temp, "<PhoneNumber/>", Space(tmpIntBufferSize) & CompanyName)
+                Field = Me.msPhoneNumber
+                PadCount = (80 - Len(Field)) / 2
+                Page = Replace(Page, "<PhoneNumber/>", Space(PadCount) & Field)
 
-                Temp = Replace(Temp, "<SurfaceNumber/>", Thickness)
+                Page = Replace(Page, "<SurfaceNumber/>", Surface)
 
-                Select Case Thickness
+                Select Case Surface
                     Case Is < 27
-                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Horizontal Cylinder")
-                        Temp = Replace(Temp, "<PipeSize/>", "Pipe Size = " & Me.msngPipeSize(Thickness) & " inches")
+                        Page = Replace(Page, "<SurfaceGeometry/>", "Horizontal Cylinder")
+                        Page = Replace(Page, "<PipeSize/>", "Pipe Size = " & Me.msngPipeSize(Surface) & " inches")
                     Case 27
-                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Vertical Flat Surface")
+                        Page = Replace(Page, "<SurfaceGeometry/>", "Vertical Flat Surface")
                     Case 28
-                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Top of Tank or Duct")
+                        Page = Replace(Page, "<SurfaceGeometry/>", "Top of Tank or Duct")
                     Case 29
-                        Temp = Replace(Temp, "<SurfaceGeometry/>", "Bottom of Tank or Duct")
+                        Page = Replace(Page, "<SurfaceGeometry/>", "Bottom of Tank or Duct")
                 End Select
 
-                Temp = Replace(Temp, "<BaseMetalEmittance/>", Me.mBaseMetal.Emittance)
-                Temp = Replace(Temp, "<BaseMetalName/>", Me.mBaseMetal.Name)
+                Page = Replace(Page, "<BaseMetalEmittance/>", Me.mBaseMetal.Emittance)
+                Page = Replace(Page, "<BaseMetalName/>", Me.mBaseMetal.Name)
 
                 Select Case Me.mlInstallationComplexity
                     Case 1
-                        Temp = Replace(Temp, "<InstallationComplexity/>", "Complex")
+                        Page = Replace(Page, "<InstallationComplexity/>", "Complex")
                     Case 2
-                        Temp = Replace(Temp, "<InstallationComplexity/>", "Average")
+                        Page = Replace(Page, "<InstallationComplexity/>", "Average")
                     Case 3
-                        Temp = Replace(Temp, "<InstallationComplexity/>", "Simple")
+                        Page = Replace(Page, "<InstallationComplexity/>", "Simple")
                     Case 4
-                        Temp = Replace(Temp, "<InstallationComplexity/>", "Very Simple")
+                        Page = Replace(Page, "<InstallationComplexity/>", "Very Simple")
                 End Select
 
-                Temp = Replace(Temp, "<ComplexityFactor/>", Me.msngComplexityCoefficient(Thickness))
-                Temp = Replace(Temp, "<LaborRate/>", Me.msngLaborRate)
-                Temp = Replace(Temp, "<ProductivityFactor/>", Me.msngRegionalProductivityFactor)
-                Temp = Replace(Temp, "<PipeInstallationCost/>", Me.msngPipeInsulationCost)
-                Temp = Replace(Temp, "<BoardInstallationCost/>", Me.msngBoardInsulationCost)
+                Page = Replace(Page, "<ComplexityFactor/>", Me.msngComplexityCoefficient(Surface))
+                Page = Replace(Page, "<LaborRate/>", Me.msngLaborRate)
+                Page = Replace(Page, "<ProductivityFactor/>", Me.msngRegionalProductivityFactor)
+                Page = Replace(Page, "<PipeInstallationCost/>", Me.msngPipeInsulationCost)
+                Page = Replace(Page, "<BoardInstallationCost/>", Me.msngBoardInsulationCost)
 
-                Temp = Replace(Temp, "<Temperature/>", Me.msngStartingTemp)
+                Page = Replace(Page, "<Temperature/>", Me.msngStartingTemp)
 
-                CompanyName = VB6.Format(Me.msngStartingTemp + ((Counter2 - 1) * Me.msngTempIncrement), "0")
-                tmpIntBufferSize = 8 - Len(CompanyName)
-                Temp = Replace(Temp, "<Temperature" & Counter2 & "/>", Space(tmpIntBufferSize) & CompanyName)
+                Field = VB6.Format(Me.msngStartingTemp + ((OptionRow - 1) * Me.msngTempIncrement), "0")
+                PadCount = 8 - Len(Field)
+                Page = Replace(Page, "<Temperature" & OptionRow & "/>", Space(PadCount) & Field)
 
                 HTML = ""
 
-                For Counter2 = 0 To 18
-                    If CostData.GetCostData(Thickness, Counter2).Thickness > 0 And CostData.GetCostData(Thickness, Counter2).Cost > 0 Then
-                        If Counter2 = 0 Then
+                For OptionRow = 0 To 18
+                    If CostData.GetCostData(Surface, OptionRow).Thickness > 0 And CostData.GetCostData(Surface, OptionRow).Cost > 0 Then
+                        If OptionRow = 0 Then
                             If Me.mbIsNew Then
-                                CompanyName = Space(16) & "Bare" & Space(4)
+                                Field = Space(16) & "Bare" & Space(4)
                             Else
-                                CompanyName = Space(13) & "Do Nothing" & Space(1)
+                                Field = Space(13) & "Do Nothing" & Space(1)
                             End If
-                            HTML = HTML & CompanyName
+                            HTML = HTML & Field
                         Else
-                            If Counter2 = 7 Then
+                            If OptionRow = 7 Then
                                 HTML = HTML & Space(12) & "Double Layer" & vbCr
                             End If
 
-                            If Counter2 = 13 Then
+                            If OptionRow = 13 Then
                                 HTML = HTML & Space(12) & "Triple Layer" & vbCr
                             End If
 
-                            CompanyName = VB6.Format(CostData.GetCostData(Thickness, Counter2).Thickness, "0.0")
+                            Field = VB6.Format(CostData.GetCostData(Surface, OptionRow).Thickness, "0.0")
                             ' Right-aligns each value in a fixed width: 16 for thickness, 8 for
                             ' cost, then 8, 9, 13, 10 and 10 for the rest.
-                            tmpIntBufferSize = 16 - Len(CompanyName)
-                            HTML = HTML & Space(tmpIntBufferSize) & CompanyName
+                            PadCount = 16 - Len(Field)
+                            HTML = HTML & Space(PadCount) & Field
 
-                            CompanyName = VB6.Format(CostData.GetCostData(Thickness, Counter2).Cost, "0.00")
-                            tmpIntBufferSize = 8 - Len(CompanyName)
-                            HTML = HTML & Space(tmpIntBufferSize) & CompanyName
+                            Field = VB6.Format(CostData.GetCostData(Surface, OptionRow).Cost, "0.00")
+                            PadCount = 8 - Len(Field)
+                            HTML = HTML & Space(PadCount) & Field
                         End If
 
-                        CompanyName = VB6.Format(Me.Acst(Thickness, Counter2), "0.00")
-                        tmpIntBufferSize = 8 - Len(CompanyName)
-                        HTML = HTML & Space(tmpIntBufferSize) & CompanyName
+                        Field = VB6.Format(Me.Acst(Surface, OptionRow), "0.00")
+                        PadCount = 8 - Len(Field)
+                        HTML = HTML & Space(PadCount) & Field
 
-                        CompanyName = VB6.Format(Me.Pbpa(Thickness, Counter2), "0.00")
-                        tmpIntBufferSize = 9 - Len(CompanyName)
-                        HTML = HTML & Space(tmpIntBufferSize) & CompanyName
+                        Field = VB6.Format(Me.Pbpa(Surface, OptionRow), "0.00")
+                        PadCount = 9 - Len(Field)
+                        HTML = HTML & Space(PadCount) & Field
 
-                        CompanyName = VB6.Format(Me.Pvhs(Thickness, Counter2), "0.00")
-                        tmpIntBufferSize = 13 - Len(CompanyName)
-                        HTML = HTML & Space(tmpIntBufferSize) & CompanyName
+                        Field = VB6.Format(Me.Pvhs(Surface, OptionRow), "0.00")
+                        PadCount = 13 - Len(Field)
+                        HTML = HTML & Space(PadCount) & Field
 
-                        CompanyName = VB6.Format(Me.Q(Thickness, Counter2), "0")
-                        tmpIntBufferSize = 10 - Len(CompanyName)
-                        HTML = HTML & Space(tmpIntBufferSize) & CompanyName
+                        Field = VB6.Format(Me.Q(Surface, OptionRow), "0")
+                        PadCount = 10 - Len(Field)
+                        HTML = HTML & Space(PadCount) & Field
 
-                        CompanyName = VB6.Format(Me.TS(Thickness, Counter2), "0")
-                        tmpIntBufferSize = 10 - Len(CompanyName)
-                        HTML = HTML & Space(tmpIntBufferSize) & CompanyName
+                        Field = VB6.Format(Me.TS(Surface, OptionRow), "0")
+                        PadCount = 10 - Len(Field)
+                        HTML = HTML & Space(PadCount) & Field
 
                         HTML = HTML & vbCr
                     End If
                 Next
 
-                Temp = Replace(Temp, "<TableData/>", HTML & vbCr)
+                Page = Replace(Page, "<TableData/>", HTML & vbCr)
 
-                Call Me.Etival(Thickness, Counter)
-                If Counter < 7 Then
-                    CompanyName = "single layer " & VB6.Format(Me.EtiValue(Thickness, 1, 1), "0.00")
-                ElseIf Counter < 13 Then
-                    CompanyName = "double layer " & VB6.Format(Me.EtiValue(Thickness, 1, 1), "0.0")
+                Call Me.Etival(Surface, LowestCostRow)
+                If LowestCostRow < 7 Then
+                    Field = "single layer " & VB6.Format(Me.EtiValue(Surface, 1, 1), "0.00")
+                ElseIf LowestCostRow < 13 Then
+                    Field = "double layer " & VB6.Format(Me.EtiValue(Surface, 1, 1), "0.0")
                 Else
-                    CompanyName = "triple layer " & VB6.Format(Me.EtiValue(Thickness, 1, 1), "0.0")
+                    Field = "triple layer " & VB6.Format(Me.EtiValue(Surface, 1, 1), "0.0")
                 End If
-                Temp = Replace(Temp, "<EconomicThickness/>", CompanyName)
-                Temp = Replace(Temp, "<Savings/>", VB6.Format(Me.EtiValue(Thickness, 7, 1), "0.00"))
+                Page = Replace(Page, "<EconomicThickness/>", Field)
+                Page = Replace(Page, "<Savings/>", VB6.Format(Me.EtiValue(Surface, 7, 1), "0.00"))
 
                 EnvironmentalStr = ""
-                For Each tempPollutant In mFuel.Pollutants
-                    EnvironmentalStr = EnvironmentalStr & Space(9) & "The reduction in " & tempPollutant.Name & " is "
+                For Each Pollutant In mFuel.Pollutants
+                    EnvironmentalStr = EnvironmentalStr & Space(9) & "The reduction in " & Pollutant.Name & " is "
                     ' Pollutant reduction: heat saved × hours ÷ 1,000,000 ÷ efficiency fraction ×
                     ' the pollutant's Amount. Example: 50 Btu/hr/ft, 8760 h, 80 % and Amount 100
                     ' give about 54.75 per foot per year.
-                    EnvironmentalStr = EnvironmentalStr & VB6.Format(Me.EtiValue(Thickness, 8, 1) * Me.msngOperatingHours / 1000000 / (msngFuelEfficiency / 100) * tempPollutant.Amount, "0.0")
-                    If Thickness < 27 Then
+                    EnvironmentalStr = EnvironmentalStr & VB6.Format(Me.EtiValue(Surface, 8, 1) * Me.msngOperatingHours / 1000000 / (msngFuelEfficiency / 100) * Pollutant.Amount, "0.0")
+                    If Surface < 27 Then
                         EnvironmentalStr = EnvironmentalStr & " Lbs/lnft/yr" & vbCr
                     Else
                         EnvironmentalStr = EnvironmentalStr & " Lbs/sqft/yr" & vbCr
                     End If
                 Next
 
-                Temp = Replace(Temp, "<PollutionData/>", EnvironmentalStr & vbCr)
-                Temp = Replace(Temp, "<PageNumber/>", PageCount)
+                Page = Replace(Page, "<PollutionData/>", EnvironmentalStr & vbCr)
+                Page = Replace(Page, "<PageNumber/>", PageCount)
                 PageCount = PageCount + 1
 
-                FinalReport = FinalReport & Temp
+                FinalReport = FinalReport & Page
             End If
         Next
 
@@ -1267,7 +1267,7 @@ ErrorHandler:
         Dim Theta As Single
         Dim Ftdb As Single
 
-        Dim Temp As Single, Temp2 As Single, Temp3 As Single
+        Dim LogpAmbient As Single, LogpDew As Single, DewPointTemp As Single
         Dim Count As Short
 
         Theta = 273.16 / ((((5 * (Me.msngAverageTemp - 32)) / 9) + 273.16))
@@ -1277,21 +1277,21 @@ ErrorHandler:
             msngChillerRelativeHumidity = 1
         End If
 
-        Temp = Logp(Theta)
+        LogpAmbient = Logp(Theta)
         ' Target value: Logp at ambient plus log10 of the humidity fraction; e.g. 50 % humidity
         ' lowers it by about 0.301.
-        Temp2 = Temp + Log10(msngChillerRelativeHumidity / 100)
+        LogpDew = LogpAmbient + Log10(msngChillerRelativeHumidity / 100)
         ' Starting guess: ambient minus 29 °F scaled by the dryness; e.g. 80 °F at 50 % starts at
         ' 65.5 °F.
-        Temp3 = msngAverageTemp - (29 * (1 - (msngChillerRelativeHumidity / 100)))
-        Theta = Me.Theta(Temp3)
+        DewPointTemp = msngAverageTemp - (29 * (1 - (msngChillerRelativeHumidity / 100)))
+        Theta = Me.Theta(DewPointTemp)
 
         Count = 0
         ' Runs at least 11 Newton steps, then continues only while the relative step stays above
         ' 0.00001.
         Do While Count < 11 Or DeltaTheta > 0.00001
             Count = Count + 1
-            Ftdb = Logp(Theta) - Temp2
+            Ftdb = Logp(Theta) - LogpDew
             PDP = Dedx(Theta)
             NewTheta = Theta - (Ftdb / PDP)
             DeltaTheta = Math.Abs((NewTheta - Theta) / NewTheta)
@@ -1300,20 +1300,18 @@ ErrorHandler:
 
         ' Inverse of Theta: 2458.44 is 9 × 273.16, so this turns the ratio back into °F. Example:
         ' a ratio of 1 gives 32 °F.
-        Temp3 = 32 + 2458.44 * ((1 / NewTheta) - 1) / 5
+        DewPointTemp = 32 + 2458.44 * ((1 / NewTheta) - 1) / 5
 
-        DewPoint = Temp3
+        DewPoint = DewPointTemp
     End Function
 
     ''' <summary>
-    ''' Slope used as the Newton derivative in DewPoint; Gamma is a Theta ratio.
+    ''' Slope used as the Newton derivative in DewPoint; Xx is a Theta ratio.
     ''' </summary>
     Private Function Dedx(ByRef Xx As Single) As Single
-        Dim Gamma As Single
-        Gamma = Xx
-        Dedx = -10.79586 + (2.1836188058 / Gamma) + _
-            ((0.0012484375524 * 10 ^ (-8.29692 * ((1.0 / Gamma) - 1.0))) / Gamma ^ 2) - _
-            (0.0020448491715 * 10 ^ (4.76955 * (1.0 - Gamma)))
+        Dedx = -10.79586 + (2.1836188058 / Xx) + _
+            ((0.0012484375524 * 10 ^ (-8.29692 * ((1.0 / Xx) - 1.0))) / Xx ^ 2) - _
+            (0.0020448491715 * 10 ^ (4.76955 * (1.0 - Xx)))
     End Function
 
     ''' <summary>
@@ -1446,8 +1444,8 @@ ErrorHandler:
         Dim OptionRow As Integer
         Dim PassCount As Integer
         Dim RowQ As Single
-        Dim Counter5 As Integer
-        Dim Counter7 As Integer
+        Dim Layer As Integer
+        Dim GeometryIndex As Integer
 
         ' Percent inputs become fractions, e.g. a 7 % interest rate gives Irf = 0.07. Acost and
         ' GetDpp read these fields, so they must be set before the first call.
@@ -1529,7 +1527,7 @@ ErrorHandler:
 
                             ' Empties the layer list. The loop bound is read once, so removing
                             ' item 1 that many times removes every layer.
-                            For Counter5 = 1 To mHeatLossCalculator.InsulationLayers.Count
+                            For Layer = 1 To mHeatLossCalculator.InsulationLayers.Count
                                 Call mHeatLossCalculator.InsulationLayers.Remove(1)
                             Next
 
@@ -1538,35 +1536,35 @@ ErrorHandler:
                             ' the top and the bottom. If no entry has the ID, the geometry from
                             ' the previous solve stays in place.
                             If Surface < 27 Then
-                                For Counter7 = 1 To Me.mcolSurfaceGeometries.Count
-                                    If Me.mcolSurfaceGeometries.Item(Counter7).ID = 1 Then
-                                        mHeatLossCalculator.SurfaceGeometry = Me.mcolSurfaceGeometries.Item(Counter7)
+                                For GeometryIndex = 1 To Me.mcolSurfaceGeometries.Count
+                                    If Me.mcolSurfaceGeometries.Item(GeometryIndex).ID = 1 Then
+                                        mHeatLossCalculator.SurfaceGeometry = Me.mcolSurfaceGeometries.Item(GeometryIndex)
                                         Exit For
                                     End If
                                 Next
 
                             ElseIf Surface = 27 Then
 
-                                For Counter7 = 1 To Me.mcolSurfaceGeometries.Count
-                                    If Me.mcolSurfaceGeometries.Item(Counter7).ID = 5 Then
-                                        mHeatLossCalculator.SurfaceGeometry = Me.mcolSurfaceGeometries.Item(Counter7)
+                                For GeometryIndex = 1 To Me.mcolSurfaceGeometries.Count
+                                    If Me.mcolSurfaceGeometries.Item(GeometryIndex).ID = 5 Then
+                                        mHeatLossCalculator.SurfaceGeometry = Me.mcolSurfaceGeometries.Item(GeometryIndex)
                                         Exit For
                                     End If
                                 Next
 
                             ElseIf Surface = 28 Then
 
-                                For Counter7 = 1 To Me.mcolSurfaceGeometries.Count
-                                    If Me.mcolSurfaceGeometries.Item(Counter7).ID = 6 Then
-                                        mHeatLossCalculator.SurfaceGeometry = Me.mcolSurfaceGeometries.Item(Counter7)
+                                For GeometryIndex = 1 To Me.mcolSurfaceGeometries.Count
+                                    If Me.mcolSurfaceGeometries.Item(GeometryIndex).ID = 6 Then
+                                        mHeatLossCalculator.SurfaceGeometry = Me.mcolSurfaceGeometries.Item(GeometryIndex)
                                         Exit For
                                     End If
                                 Next
 
                             ElseIf Surface = 29 Then
-                                For Counter7 = 1 To Me.mcolSurfaceGeometries.Count
-                                    If Me.mcolSurfaceGeometries.Item(Counter7).ID = 7 Then
-                                        mHeatLossCalculator.SurfaceGeometry = Me.mcolSurfaceGeometries.Item(Counter7)
+                                For GeometryIndex = 1 To Me.mcolSurfaceGeometries.Count
+                                    If Me.mcolSurfaceGeometries.Item(GeometryIndex).ID = 7 Then
+                                        mHeatLossCalculator.SurfaceGeometry = Me.mcolSurfaceGeometries.Item(GeometryIndex)
                                         Exit For
                                     End If
                                 Next
