@@ -245,7 +245,6 @@ ErrorHandler:
     ''' rows already written.
     ''' </summary>
     Private Sub CreateOutputTable(ByRef MainForm As Ralmetor.frmMain)
-        Dim ActualSurfaceCount As Integer
         On Error GoTo ErrorHandler
         Dim Surface As Integer
         Dim RowCount As Integer
@@ -302,10 +301,7 @@ ErrorHandler:
 
             MainForm.SetResultsRows(RowCount + 1)
 
-            ' ActualSurfaceCount starts at 0 and is raised before the selection test, so it always
-            ' equals Surface, the surface number used to index Q.
             For Surface = 1 To 29
-                ActualSurfaceCount += 1
                 If mSelectedSurfaces(Surface - 1) Or frmMain.optReportAllSurfaces.Checked Then
                     For OptionRow = 0 To 18
                         ' Same row filter as Analyze, so only solved rows are shown; row 0 always
@@ -370,37 +366,37 @@ ErrorHandler:
 
                             If mbIsSI Then
                                 If mSelectedSurfaces(26) Or mSelectedSurfaces(27) Or mSelectedSurfaces(28) Then
-                                    .Item(2, RowCount).Value = RoundDollars(Math.Abs((((Q(ActualSurfaceCount, OptionRow) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / SqftToSqm(1))))
+                                    .Item(2, RowCount).Value = RoundDollars(Math.Abs((((Q(Surface, OptionRow) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / SqftToSqm(1))))
                                     If OptionRow > 0 Then
-                                        .Item(3, RowCount).Value = RoundDollars(Math.Abs(((((Q(ActualSurfaceCount, OptionRow) - Q(ActualSurfaceCount, 0)) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / SqftToSqm(1))))
+                                        .Item(3, RowCount).Value = RoundDollars(Math.Abs(((((Q(Surface, OptionRow) - Q(Surface, 0)) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / SqftToSqm(1))))
                                         .Item(4, RowCount).Value = Format((.Item(1, RowCount).Value / .Item(3, RowCount).Value), "0.0")
                                     End If
-                                    .Item(5, RowCount).Value = Format(((HeatFlowToSI(Math.Abs(Q(ActualSurfaceCount, OptionRow))) * Me.msngOperatingHours) / 1000), "0")
+                                    .Item(5, RowCount).Value = Format(((HeatFlowToSI(Math.Abs(Q(Surface, OptionRow))) * Me.msngOperatingHours) / 1000), "0")
                                 Else
-                                    .Item(2, RowCount).Value = RoundDollars(Math.Abs((((Q(ActualSurfaceCount, OptionRow) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / FootToMeter(1))))
+                                    .Item(2, RowCount).Value = RoundDollars(Math.Abs((((Q(Surface, OptionRow) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / FootToMeter(1))))
                                     If OptionRow > 0 Then
-                                        .Item(3, RowCount).Value = RoundDollars(Math.Abs(((((Q(ActualSurfaceCount, OptionRow) - Q(ActualSurfaceCount, 0)) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / FootToMeter(1))))
+                                        .Item(3, RowCount).Value = RoundDollars(Math.Abs(((((Q(Surface, OptionRow) - Q(Surface, 0)) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100)) * msngFuelPrice * Me.mFuel.UnitCostFactor) / FootToMeter(1))))
                                         .Item(4, RowCount).Value = Format((.Item(1, RowCount).Value / .Item(3, RowCount).Value), "0.0")
                                     End If
-                                    .Item(5, RowCount).Value = Format(((HeatFlowToSILinear(Math.Abs(Q(ActualSurfaceCount, OptionRow))) * Me.msngOperatingHours) / 1000), "0")
+                                    .Item(5, RowCount).Value = Format(((HeatFlowToSILinear(Math.Abs(Q(Surface, OptionRow))) * Me.msngOperatingHours) / 1000), "0")
                                 End If
                             Else
                                 ' Yearly fuel cost: |Q| × hours ÷ (heating value × efficiency
                                 ' fraction) × price × the fuel's UnitCostFactor. Example: 100
                                 ' Btu/hr/ft, 8760 h, heating value 1000, 80 % efficiency, price
                                 ' 0.01 and factor 1 give 10.95 $/ft/yr.
-                                .Item(2, RowCount).Value = RoundDollars(Math.Abs((Q(ActualSurfaceCount, OptionRow) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100) * msngFuelPrice * Me.mFuel.UnitCostFactor)))
+                                .Item(2, RowCount).Value = RoundDollars(Math.Abs((Q(Surface, OptionRow) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100) * msngFuelPrice * Me.mFuel.UnitCostFactor)))
                                 If OptionRow > 0 Then
                                     ' The saving uses the difference from row 0, so it is the
                                     ' yearly fuel cost that row avoids.
-                                    .Item(3, RowCount).Value = RoundDollars(Math.Abs(((Q(ActualSurfaceCount, OptionRow) - Q(ActualSurfaceCount, 0)) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100) * msngFuelPrice * Me.mFuel.UnitCostFactor)))
+                                    .Item(3, RowCount).Value = RoundDollars(Math.Abs(((Q(Surface, OptionRow) - Q(Surface, 0)) * Me.msngOperatingHours / (msngFuelHeatingValue * msngFuelEfficiency / 100) * msngFuelPrice * Me.mFuel.UnitCostFactor)))
                                     ' Payback in years is installed cost over yearly saving; e.g.
                                     ' 12.50 over 2.50 gives 5.0.
                                     .Item(4, RowCount).Value = Format((CSng(.Item(1, RowCount).Value) / CSng(.Item(3, RowCount).Value)), "0.0")
                                 End If
                                 ' Yearly heat flow in thousands; e.g. 100 Btu/hr/ft over 8760 h is
                                 ' 876 kBtu/ft/yr.
-                                .Item(5, RowCount).Value = Format(Math.Abs((Q(ActualSurfaceCount, OptionRow) * Me.msngOperatingHours) / 1000), "0")
+                                .Item(5, RowCount).Value = Format(Math.Abs((Q(Surface, OptionRow) * Me.msngOperatingHours) / 1000), "0")
                             End If
 
                             RowCount = RowCount + 1
@@ -628,18 +624,15 @@ ErrorHandler:
 
     ''' <summary>
     ''' Appends one engineering page per included surface from EconomicEngineerTemplate.htm, with an
-    ''' HTML table of the solved rows and the economic thickness. ActualSurfaceCount is raised
-    ''' before the selection test, so it equals Surface.
+    ''' HTML table of the solved rows and the economic thickness.
     ''' </summary>
     Private Sub PrintEngineeringEconomic()
         Dim LowestCostRow As Integer
         On Error GoTo ErrorHandler
         Dim PageCount As Integer = 3
         Dim Surface As Integer
-        Dim ActualSurfaceCount As Integer = 0
 
         For Surface = 1 To 29
-            ActualSurfaceCount = ActualSurfaceCount + 1
             If mSelectedSurfaces(Surface - 1) Or frmMain.optReportAllSurfaces.Checked Then
                 frmProgress.ProgressBar1.Value = frmProgress.ProgressBar1.Value + 1
                 System.Windows.Forms.Application.DoEvents()
@@ -794,23 +787,23 @@ ErrorHandler:
                         End If
 
                         If mbIsSI Then
-                            HTML = VB6.Format(Me.Acst(ActualSurfaceCount, OptionRow) / IIf(Surface < 27, FootToMeter(1), SqftToSqm(1)), "0.00")
+                            HTML = VB6.Format(Me.Acst(Surface, OptionRow) / IIf(Surface < 27, FootToMeter(1), SqftToSqm(1)), "0.00")
                             ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                            HTML = VB6.Format(Me.Pbpa(ActualSurfaceCount, OptionRow), "0.00")
+                            HTML = VB6.Format(Me.Pbpa(Surface, OptionRow), "0.00")
                             ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                            HTML = VB6.Format(BTUtoJ(Math.Abs(Me.Q(ActualSurfaceCount, OptionRow))) / IIf(Surface < 27, FootToMeter(1), 1000 * SqftToSqm(1)), "0")
+                            HTML = VB6.Format(BTUtoJ(Math.Abs(Me.Q(Surface, OptionRow))) / IIf(Surface < 27, FootToMeter(1), 1000 * SqftToSqm(1)), "0")
                             ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                            HTML = VB6.Format(FToC(Me.TS(ActualSurfaceCount, OptionRow)), "0")
+                            HTML = VB6.Format(FToC(Me.TS(Surface, OptionRow)), "0")
                             ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
                             ResultsTable = ResultsTable & "</tr>"
                         Else
-                            HTML = VB6.Format(Me.Acst(ActualSurfaceCount, OptionRow), "0.00")
+                            HTML = VB6.Format(Me.Acst(Surface, OptionRow), "0.00")
                             ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                            HTML = VB6.Format(Me.Pbpa(ActualSurfaceCount, OptionRow), "0.00")
+                            HTML = VB6.Format(Me.Pbpa(Surface, OptionRow), "0.00")
                             ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                            HTML = VB6.Format(Math.Abs(Me.Q(ActualSurfaceCount, OptionRow)), "0")
+                            HTML = VB6.Format(Math.Abs(Me.Q(Surface, OptionRow)), "0")
                             ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
-                            HTML = VB6.Format(Me.TS(ActualSurfaceCount, OptionRow), "0")
+                            HTML = VB6.Format(Me.TS(Surface, OptionRow), "0")
                             ResultsTable = ResultsTable & "<td align=""center""><font size=2>" & HTML & "</font></td>"
                             ResultsTable = ResultsTable & "</tr>"
                         End If
@@ -824,7 +817,7 @@ ErrorHandler:
                 ' LowestCostRow receives the lowest-cost row. Rows under 7 are single layer, 7 to 12
                 ' double and 13 up triple, matching the table's group labels. The thickness shown
                 ' is EtiValue pass 1, which Analyze took from the same choice.
-                Call Me.Etival(ActualSurfaceCount, LowestCostRow)
+                Call Me.Etival(Surface, LowestCostRow)
                 If mbIsSI Then
                     If LowestCostRow < 7 Then
                         HTML = "single layer " & VB6.Format(InchesToMM(Me.EtiValue(Surface, 1, 1)), "0") & " mm"
