@@ -71,7 +71,7 @@ Friend Class CReport
     Public msngBoardInsulationCost As Single
     Public msngLaborRate As Single
     Public msngRegionalProductivityFactor As Single
-    Public mlCurrectCostDataSurface As Integer
+    Public mlCurrentCostDataSurface As Integer
     Public CostData As New Ralmetor.CCostData
     ''' <summary>
     ''' Indexed by surface number 1 to 26.
@@ -406,8 +406,8 @@ ErrorHandler:
             Next
         End With
 
-        For intColumCounter = 0 To MainForm.flxResults.ColumnCount - 1
-            MainForm.flxResults.Columns.Item(intColumCounter).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        For intColumnCounter = 0 To MainForm.flxResults.ColumnCount - 1
+            MainForm.flxResults.Columns.Item(intColumnCounter).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             MainForm.flxResults.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         Next
 
